@@ -1,0 +1,53 @@
+Partial Class frmMonitoring
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckBoxRestartDienst1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxRestartDienst2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonDienst3 As System.Windows.Forms.Button
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents CheckBoxRestartDienst3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBoxSoDienst3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSaDienst3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxFrDienst3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxDoDienst3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMiDienst3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxDiDienst3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMoDienst3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonDienst4 As System.Windows.Forms.Button
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents CheckBoxRestartDienst4 As System.Windows.Forms.CheckBox
+    Friend WithEvents ComboBox4 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBoxSoDienst4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSaDienst4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxFrDienst4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxDoDienst4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMiDienst4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxDiDienst4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMoDienst4 As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonDienst5 As System.Windows.Forms.Button
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents CheckBoxRestartDienst5 As System.Windows.Forms.CheckBox
+    Friend WithEvents ComboBox5 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBoxSoDienst5 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSaDienst5 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxFrDienst5 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxDoDienst5 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMiDienst5 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxDiDienst5 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMoDienst5 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents CheckBoxRestartDienst6 As System.Windows.Forms.CheckBox
+    Friend WithEvents ComboBox6 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBoxSoDienst6 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSaDienst6 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxFrDienst6 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxDoDienst6 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMiDienst6 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxDiDienst6 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMoDienst6 As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonDienst6 As System.Windows.Forms.Button
+    Friend WithEvents ButtonDienst7 As System.Windows.Forms.Button
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents CheckBoxRestartDienst7 As System.Windows.Forms.CheckBox
+End Class
