@@ -16,22 +16,6 @@ Module Module1
 
 #Region "Variablen"
 
-    ' Pfad INI und Log vom Dienst
-    Public sFileTaskman_event As String
-    ' Dienst Logdatei
-    Public sFileAlertLine_Set_tmp As String
-    ' Dienst Einstellungsdateien
-    Public Datei_set_tmp As String
-    Public sFileApp_Set_tmp As String
-    Public sFileDienst_Set_tmp As String
-    Public sFileOrdner_Set_tmp As String
-    Public sFileLaufwerk_Set_tmp As String
-    Public sFileNetzwerk_Set_tmp As String
-    Public sFileCPU_Set_tmp As String
-    Public sFileMemory_Set_tmp As String
-    Public sFileConnect_Set_tmp As String
-    Public sFileDateisystem_Set_tmp As String
-    Public sFileACSLog_Set_tmp As String
     ' Dienst Log Empfängerdateien
     Public sFileEmpfänger1_temp As String
     Public sFileEmpfänger2_temp As String

@@ -140,7 +140,9 @@ Partial Module Module1
 
         app_set_anzahl_zeile = FileLineCount(sFileAppSet)
 
-        If app_set_anzahl_zeile <> 160 Then
+        ' Only a file of the old version (156 lines) is updated; the current file has 159 to 161
+        ' line ends (160 default lines, 161 after this update, one less after Text_Save's TrimEnd).
+        If app_set_anzahl_zeile < 157 Then
 
             'App Date Update
             Dim objWriter As StreamWriter

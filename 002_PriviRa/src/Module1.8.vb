@@ -46,13 +46,6 @@ Partial Module Module1
         Next
     End Function
 
-    Public Enum eActionState
-        DoNothing = 0
-        DoActivate = 1
-        DoClose = 2
-        DoKill = 3
-    End Enum
-
     Public Function IsValidAddress(ByVal Address As String) As Boolean
         ' Requires exactly three dots, so "1.2.3" and "1.2.3.4.5" fail before any parsing.
         If (Address.Length - Address.Replace(".", "").Length) <> 3 Then
@@ -95,9 +88,9 @@ Partial Module Module1
                 intBytesRead = fs.Read(bytBuff, 0, intBufSize)
                 Dim intIndex As Integer = -1
                 Do
-                    ' Counts CR bytes only. For "a\r\nb\r\n" the result is 2. Files with LF-only
-                    ' line ends count 0, and a final line without CR is not counted.
-                    intIndex = Array.IndexOf(bytBuff, CType(13, Byte), intIndex + 1, intBytesRead - intIndex - 1)
+                    ' Counts LF bytes, so CRLF and LF-only line ends count alike. For "a\r\nb\r\n"
+                    ' the result is 2, and a final line without line end is not counted.
+                    intIndex = Array.IndexOf(bytBuff, CType(10, Byte), intIndex + 1, intBytesRead - intIndex - 1)
                     If intIndex >= 0 Then
                         intLineCount += 1
                     End If

@@ -466,9 +466,9 @@ Partial Module Module1
         Dim Dateiinhalt_temp As String = objSR.ReadToEnd()
         objSR.Close()
 
-        ' The split is only on CRLF, so a file with bare LF line ends stays one element and index
-        ' 0 replaces all of it. An empty file gives one empty element.
-        DateiInhalt = Dateiinhalt_temp.Split(New String() {vbCrLf}, StringSplitOptions.None)
+        ' The split is on CRLF or bare LF (AppendLine and WriteLine write LF under Mono). An
+        ' empty file gives one empty element.
+        DateiInhalt = Dateiinhalt_temp.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.None)
         ' The index is zero-based. Lines between the old end and sIndex come out as empty lines,
         ' because ReDim Preserve fills them with Nothing. Example: with "a" CRLF "b" and sIndex 4,
         ' the file becomes a, b, "", "", Text_String. A negative index throws.

@@ -8,15 +8,6 @@ Imports System.Text.RegularExpressions
 Partial Public Class frmEinstellung
     Inherits System.Windows.Forms.Form
 
-    'Deklaration für diese Constante hinzufügen:
-    Public Const iPOSITION As Int32 = &HF060
-
-    'Declare-Anweisung einfügen:
-    Public Declare Function GetSystemMenu Lib "user32" ( _
-      ByVal hwnd As Int32, ByVal bRevert As Int32) As Int32
-    Public Declare Function RemoveMenu Lib "user32" ( _
-      ByVal hMenu As Int32, ByVal nPosition As Int32, ByVal wFlags As Int32) As Int32
-
     'Dies sorgt dafür, dass die Close-Funktion deaktiviert ist:
     Public Function NoFormCloseButton(ByVal iHWND As Int32) As Int32
         Dim iHMenu As Int32

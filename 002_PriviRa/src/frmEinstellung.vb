@@ -288,10 +288,10 @@ Partial Public Class frmEinstellung
     Public Const iFLAGS As Integer = &H0
 
     ''' <summary>
-    ''' This is only declared here, not created. It stays Nothing until some code assigns an
-    ''' instance, so any use before that throws NullReferenceException.
+    ''' The web server settings config_setting.ini, which Button16 writes and then copies to
+    ''' config.ini.
     ''' </summary>
-    Dim ini As IniReader
+    Dim ini As New IniReader(sFileIni_setting)
 
     ''' <summary>
     ''' Returns the handle of the window's system menu. bRevert = 0 gives the copy that may be

@@ -43,7 +43,7 @@ Partial Class frmMonitoring
     Friend WithEvents CheckBoxDiDienst10 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxMoDienst10 As System.Windows.Forms.CheckBox
     Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents NewITSupportImInternetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QuadaZoImInternetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
     Friend WithEvents ACSynchro2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PriviRa2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

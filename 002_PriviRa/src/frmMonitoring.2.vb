@@ -104,4 +104,15 @@ Partial Public Class frmMonitoring
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         End
     End Sub
+
+    ''' <summary>
+    ''' Closing the main window ends the program as Beenden does, unless it closes itself after
+    ''' showing another window (Einstellung, Log, ...).
+    ''' </summary>
+    Private Sub frmMonitoring_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        For Each frm As Form In Application.OpenForms
+            If frm IsNot Me AndAlso frm.Visible Then Exit Sub
+        Next
+        End
+    End Sub
 End Class

@@ -2030,7 +2030,7 @@ Partial Public Class frmMonitoring
         ' full-version branch.
         If MyVersion = "Demo" Then
             ToolStripMenuItem4.Visible = True
-            NewITSupportImInternetToolStripMenuItem1.Visible = True
+            QuadaZoImInternetToolStripMenuItem.Visible = True
             ACSynchro2ToolStripMenuItem2.Visible = True
             ToolStripSeparator1.Visible = True
             ' The demo label is appended to the current caption, while the full version replaces
@@ -2043,7 +2043,7 @@ Partial Public Class frmMonitoring
             Panel_fernwartung_demo.Visible = True
         Else
             ToolStripMenuItem4.Visible = False
-            NewITSupportImInternetToolStripMenuItem1.Visible = False
+            QuadaZoImInternetToolStripMenuItem.Visible = False
             ACSynchro2ToolStripMenuItem2.Visible = False
             ToolStripSeparator1.Visible = False
             Text = "Systemüberwachung (PriviRa2)"

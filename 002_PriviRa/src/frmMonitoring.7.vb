@@ -675,4 +675,148 @@ MyErrorWarning:
 			MsgBox(sFileAppSet & vbNewLine & "nicht vorhanden!", 0 + 64)
 		End If
 	End Sub
+
+	Private Sub CheckBoxDienst7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBoxDienst7.Click
+		Dim sMSG As String
+		If System.IO.File.Exists(sFileAppSet) = True Then 'Wenn Überwachungsdatei existiert
+			If GroupBoxDienst7.Text = "Running" Then 'Aktiviert
+				Text_Save(CheckBoxDienst7.Checked.ToString, sFileAppSet, 6)
+				If CheckBoxDienst7.Checked = True Then
+					PictureDienst_7OK.Visible = True
+					PictureWarningDienst7.Visible = False
+					PictureCancelDienst7.Visible = False
+				Else
+					PictureDienst_7OK.Visible = False
+					PictureWarningDienst7.Visible = False
+					PictureCancelDienst7.Visible = True
+				End If
+			Else
+				If CheckBoxDienst7.Checked = True Then
+					CheckBoxDienst7.Checked = False
+					sMSG = "Da der Dienst nicht ausgeführt wird können Sie die Überwachung für diesen Dienst nicht aktivieren."
+					MsgBox(sMSG, 0 + 64, "Überwachung aktivieren")
+				End If
+				Text_Save(CheckBoxDienst7.Checked.ToString, sFileAppSet, 6)
+				If CheckBoxDienst7.Checked = True Then
+					PictureDienst_7OK.Visible = False
+					PictureWarningDienst7.Visible = True
+					PictureCancelDienst7.Visible = False
+				Else
+					PictureDienst_7OK.Visible = False
+					PictureWarningDienst7.Visible = False
+					PictureCancelDienst7.Visible = True
+				End If
+			End If
+		Else
+			MsgBox(sFileAppSet & vbNewLine & "nicht vorhanden!", 0 + 64)
+		End If
+	End Sub
+
+	Private Sub CheckBoxDienst8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBoxDienst8.Click
+		Dim sMSG As String
+		If System.IO.File.Exists(sFileAppSet) = True Then 'Wenn Überwachungsdatei existiert
+			If GroupBoxDienst8.Text = "Running" Then 'Aktiviert
+				Text_Save(CheckBoxDienst8.Checked.ToString, sFileAppSet, 7)
+				If CheckBoxDienst8.Checked = True Then
+					PictureDienst_8OK.Visible = True
+					PictureWarningDienst8.Visible = False
+					PictureCancelDienst8.Visible = False
+				Else
+					PictureDienst_8OK.Visible = False
+					PictureWarningDienst8.Visible = False
+					PictureCancelDienst8.Visible = True
+				End If
+			Else
+				If CheckBoxDienst8.Checked = True Then
+					CheckBoxDienst8.Checked = False
+					sMSG = "Da der Dienst nicht ausgeführt wird können Sie die Überwachung für diesen Dienst nicht aktivieren."
+					MsgBox(sMSG, 0 + 64, "Überwachung aktivieren")
+				End If
+				Text_Save(CheckBoxDienst8.Checked.ToString, sFileAppSet, 7)
+				If CheckBoxDienst8.Checked = True Then
+					PictureDienst_8OK.Visible = False
+					PictureWarningDienst8.Visible = True
+					PictureCancelDienst8.Visible = False
+				Else
+					PictureDienst_8OK.Visible = False
+					PictureWarningDienst8.Visible = False
+					PictureCancelDienst8.Visible = True
+				End If
+			End If
+		Else
+			MsgBox(sFileAppSet & vbNewLine & "nicht vorhanden!", 0 + 64)
+		End If
+	End Sub
+
+	Private Sub CheckBoxDienst9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBoxDienst9.Click
+		Dim sMSG As String
+		If System.IO.File.Exists(sFileAppSet) = True Then 'Wenn Überwachungsdatei existiert
+			If GroupBoxDienst9.Text = "Running" Then 'Aktiviert
+				Text_Save(CheckBoxDienst9.Checked.ToString, sFileAppSet, 8)
+				If CheckBoxDienst9.Checked = True Then
+					PictureDienst_9OK.Visible = True
+					PictureWarningDienst9.Visible = False
+					PictureCancelDienst9.Visible = False
+				Else
+					PictureDienst_9OK.Visible = False
+					PictureWarningDienst9.Visible = False
+					PictureCancelDienst9.Visible = True
+				End If
+			Else
+				If CheckBoxDienst9.Checked = True Then
+					CheckBoxDienst9.Checked = False
+					sMSG = "Da der Dienst nicht ausgeführt wird können Sie die Überwachung für diesen Dienst nicht aktivieren."
+					MsgBox(sMSG, 0 + 64, "Überwachung aktivieren")
+				End If
+				Text_Save(CheckBoxDienst9.Checked.ToString, sFileAppSet, 8)
+				If CheckBoxDienst9.Checked = True Then
+					PictureDienst_9OK.Visible = False
+					PictureWarningDienst9.Visible = True
+					PictureCancelDienst9.Visible = False
+				Else
+					PictureDienst_9OK.Visible = False
+					PictureWarningDienst9.Visible = False
+					PictureCancelDienst9.Visible = True
+				End If
+			End If
+		Else
+			MsgBox(sFileAppSet & vbNewLine & "nicht vorhanden!", 0 + 64)
+		End If
+	End Sub
+
+	Private Sub CheckBoxDienst10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBoxDienst10.Click
+		Dim sMSG As String
+		If System.IO.File.Exists(sFileAppSet) = True Then 'Wenn Überwachungsdatei existiert
+			If GroupBoxDienst10.Text = "Running" Then 'Aktiviert
+				Text_Save(CheckBoxDienst10.Checked.ToString, sFileAppSet, 9)
+				If CheckBoxDienst10.Checked = True Then
+					PictureDienst_10OK.Visible = True
+					PictureWarningDienst10.Visible = False
+					PictureCancelDienst10.Visible = False
+				Else
+					PictureDienst_10OK.Visible = False
+					PictureWarningDienst10.Visible = False
+					PictureCancelDienst10.Visible = True
+				End If
+			Else
+				If CheckBoxDienst10.Checked = True Then
+					CheckBoxDienst10.Checked = False
+					sMSG = "Da der Dienst nicht ausgeführt wird können Sie die Überwachung für diesen Dienst nicht aktivieren."
+					MsgBox(sMSG, 0 + 64, "Überwachung aktivieren")
+				End If
+				Text_Save(CheckBoxDienst10.Checked.ToString, sFileAppSet, 9)
+				If CheckBoxDienst10.Checked = True Then
+					PictureDienst_10OK.Visible = False
+					PictureWarningDienst10.Visible = True
+					PictureCancelDienst10.Visible = False
+				Else
+					PictureDienst_10OK.Visible = False
+					PictureWarningDienst10.Visible = False
+					PictureCancelDienst10.Visible = True
+				End If
+			End If
+		Else
+			MsgBox(sFileAppSet & vbNewLine & "nicht vorhanden!", 0 + 64)
+		End If
+	End Sub
 End Class
