@@ -316,9 +316,9 @@ Module Module1
         Dim sText As String = reader.ReadToEnd
         reader.Close()
 
-        ' Splits on CRLF only. A file with LF-only endings reads as a single element. Example: "a"
-        ' CRLF "b" gives {"a", "b"}, and sIndex 1 replaces "b".
-        Dim aText() As String = sText.Split(New String() {vbCrLf}, StringSplitOptions.None)
+        ' Splits on CRLF and on LF alike. Example: "a" CRLF "b" or "a" LF "b" gives {"a", "b"},
+        ' and sIndex 1 replaces "b".
+        Dim aText() As String = sText.Replace(vbCrLf, vbLf).Split(New String() {vbLf}, StringSplitOptions.None)
         aText(sIndex) = Text_String
 
         Dim sb As New Text.StringBuilder

@@ -38,7 +38,7 @@ Partial Public Class frmStart
         Button6.Enabled = False
         PriviRa2WebDienstToolStripMenuItem.Image = My.Resources.Cancel_grau_16x16
         PriviRa2WebDienstToolStripMenuItem.Enabled = False
-        PriviRa2WebDienstToolStripMenuItem.ToolTipText = "PriviRaService ist nicht installiert!"
+        PriviRa2WebDienstToolStripMenuItem.ToolTipText = "PriviRaWebService ist nicht installiert!"
         PictureBox11.BackgroundImage = My.Resources.webserver_access_grau16
         ToolTip1.SetToolTip(PictureBox11, "Webmanager öffnen... (Sie müssen im PriviRa2 Einstellung zuerst den WebDienst installieren!)")
         ' An empty msgbox_webdienst_installiert means the web service is running, and then both
@@ -175,11 +175,13 @@ L0:
                 ' Start.
                 If oService.Status = ServiceControllerStatus.Paused Then
                     oService.Stop()
+                    oService.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
                     oService.Start()
                 ElseIf oService.Status = ServiceControllerStatus.Stopped Then
                     oService.Start()
                 Else
                     oService.Stop()
+                    oService.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
                     oService.Start()
                 End If
             End If
@@ -214,7 +216,7 @@ L0:
         ' Any failure, such as PriviRa.exe not being found, is passed over silently.
         On Error Resume Next
         Dim PR As New Process
-        PR.StartInfo.FileName = "PriviRa.exe"
+        PR.StartInfo.FileName = Application.StartupPath & "\PriviRa.exe"
         If IsAppRunning("PriviRa.exe", False, eActionState.DoActivate) = False Then
             PR.Start()
         End If

@@ -382,7 +382,7 @@ L0:
     Private Sub PictureBox13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox13.Click
         On Error Resume Next
         Dim myprocess As System.Diagnostics.Process = New System.Diagnostics.Process
-        myprocess.StartInfo.FileName = "PriviRa.exe"
+        myprocess.StartInfo.FileName = Application.StartupPath & "\PriviRa.exe"
         ' The program is started only when IsAppRunning returns False. Because of On Error Resume
         ' Next, a failed start is ignored without a message.
         If IsAppRunning("PriviRa.exe", False, eActionState.DoActivate) = False Then

@@ -46,7 +46,7 @@ Partial Public Class frmStart
             ' Creating the three event files with a default line guarantees that the readers below
             ' always find a file to open on the first start.
             Dim FS As New StreamWriter(sFileTaskman_event)
-            FS.WriteLine("Fehlerspeicher leer")
+            FS.WriteLine("Fehlerspeicher leer.")
             FS.Close()
         End If
         If Not prüf_dienst.Exists Then ' Wenn die Datei nicht vorhanden ist, die Datei erstellen
@@ -438,7 +438,7 @@ update_end_webserver:
         ' Errors here are ignored. A failed start of PriviRa.exe gives the user no message.
         On Error Resume Next
         Dim ISDNStopper_run As New System.Diagnostics.Process
-        ISDNStopper_run.StartInfo.FileName = "PriviRa.exe"
+        ISDNStopper_run.StartInfo.FileName = Application.StartupPath & "\PriviRa.exe"
         Dim bIsStarted As Boolean
         ' A new process is started only when IsAppRunning reports False, so a second menu click
         ' does not start a second instance.
