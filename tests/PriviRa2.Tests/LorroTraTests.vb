@@ -239,4 +239,28 @@ Public Class LorroTraTests
                            End Try
                        End Sub)
     End Sub
+    <Fact>
+    Public Sub PriviRaOeffnen_StartetPriviRaAusDemProgrammordner()
+        Vorbereiten()
+        Dienste(Nothing, Nothing)
+        Dim vorher() As Integer = Process.GetProcesses().Select(Function(p) p.Id).ToArray()
+        Gui.Ausfuehren(Sub()
+                           Dim f As Form = Laden()
+                           Try
+                               Klicken(f, "PictureBox13")
+                           Finally
+                               f.Dispose()
+                           End Try
+                       End Sub)
+        Dim privira As Process = Nothing
+        For i As Integer = 1 To 40
+            privira = Process.GetProcesses().FirstOrDefault(Function(p) Not vorher.Contains(p.Id) AndAlso File.Exists("/proc/" & p.Id & "/cmdline") AndAlso File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("PriviRa.exe"))
+            If privira IsNot Nothing Then Exit For
+            Threading.Thread.Sleep(250)
+        Next
+        Assert.NotNull(privira)
+        ' Läuft nach einigen Sekunden noch: Module1 fand seinen Ordner in der Befehlszeile.
+        Assert.False(privira.WaitForExit(5000))
+        privira.Kill()
+    End Sub
 End Class
