@@ -105,11 +105,11 @@ Partial Module Module1
         Dim Data() As Byte = New Byte(1024) {}
         Dim X As Int32 = 0
 
+        ' Daten senden lassen
+        Client.Client.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.Broadcast, 1)
+
         ' Verbindung aufbauen
         Client.Connect("255.255.255.255", 12287)
-
-        ' Daten senden lassen
-        Client.Client.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.Broadcast, 0)
 
         ' MagicPacket aufbauen
         For k = 0 To 5

@@ -126,10 +126,12 @@ Partial Module Module1
         Dim MacAddr(6) As Byte, lenMac As Int32
         lenMac = MacAddr.Length
 
-        SendARP(CUInt(Target.Address), 0, MacAddr, lenMac)
+        Dim ArpResult As Int32 = -1
+        ArpResult = SendARP(CUInt(Target.Address), 0, MacAddr, lenMac)
 
         ' Formats the first lenMac bytes as hyphen-separated hex, e.g. "00-1A-2B-3C-4D-5E".
-        GetMAC = BitConverter.ToString(MacAddr, 0, lenMac)
+        ' Without an answer from SendARP the result stays empty.
+        If ArpResult = 0 Then GetMAC = BitConverter.ToString(MacAddr, 0, lenMac)
     End Function
     Public Sub getWin32_Fan(ByRef array As ArrayList)
         ' Queries the local machine, not a remote one.

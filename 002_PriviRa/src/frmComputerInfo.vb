@@ -27,7 +27,7 @@ Public Class frmComputerInfo
 
         ' The icon depends on matching this exact message text, so changing the text in
         ' RemoteLanIP breaks the check. RemoteLanIP is called a second time here.
-        If RemoteLanIP(Label2.Text) = "IP Adresse kann nicht angezeigt werden!" Then
+        If RemoteLanIP(Label2.Text) = "IP Adresse kann nicht angezeigt werden! Kein zugriff oder nicht erreichbar." Then
             PictureBox7.BackgroundImage = My.Resources.Cancel16x16
         Else
             PictureBox7.BackgroundImage = My.Resources.accept16x16

@@ -17,14 +17,19 @@ Public Class frmFernwartungService
         Prozesse_anzeigen()
     End Sub
 
+    ''' <summary>
+    ''' Die Prozesse kommen wie die Rechnerinformationen über WMI (RPC Dienst) vom Rechner in Label1.
+    ''' </summary>
     Private Sub Prozesse_anzeigen()
         ListView1.Items.Clear()
         Cursor.Current = Cursors.WaitCursor
         Try
-            For Each p As Process In Process.GetProcesses(Label1.Text)
-                Dim Eintrag As ListViewItem = ListView1.Items.Add(p.ProcessName)
-                Eintrag.SubItems.Add(p.Id.ToString)
-                Eintrag.SubItems.Add((p.WorkingSet64 \ 1024).ToString)
+            Dim Bereich As New Management.ManagementScope("\\" & Label1.Text & "\root\cimv2")
+            Dim Suche As New Management.ManagementObjectSearcher(Bereich, New Management.ObjectQuery("SELECT * FROM Win32_Process"))
+            For Each p As Management.ManagementObject In Suche.Get()
+                Dim Eintrag As ListViewItem = ListView1.Items.Add(p("Name").ToString)
+                Eintrag.SubItems.Add(p("ProcessId").ToString)
+                Eintrag.SubItems.Add((CULng(p("WorkingSetSize")) \ 1024).ToString)
             Next
         Catch ex As Exception
             MsgBox("Die Prozesse von <" & Label1.Text & "> können nicht angezeigt werden. Fehler: " & ex.Message, MsgBoxStyle.Information, "Fernwartung Alle Prozese anzeigen")

@@ -148,11 +148,12 @@ Public Class frmLaufwerk
     End Sub
 
     ''' <summary>
-    ''' Selection is handled here on TextChanged; SelectedIndexChanged is empty. Every change starts
+    ''' Selection is handled here on SelectedIndexChanged: the DropDownList changes its text only by
+    ''' selection, and Mono raises no TextChanged for it. Every change starts
     ''' by hiding the size display and disabling Add, and only a readable drive re-enables it
     ''' through the timer.
     ''' </summary>
-    Private Sub ComboBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.TextChanged
+    Private Sub ComboBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
 
         Label8.Visible = False
         Button2.Enabled = False

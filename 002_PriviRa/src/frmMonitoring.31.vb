@@ -18,7 +18,7 @@ Partial Public Class frmMonitoring
             ListBox_Read(frmLog.ListBox1, sFileLogSet)
             frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString()
         Else
-            MsgBox(sFileAppSet & vbCrLf & "nicht vorhanden!", MsgBoxStyle.Information)
+            MsgBox(sFileCPUSet & vbCrLf & "nicht vorhanden!", MsgBoxStyle.Information)
         End If
     End Sub
 
@@ -62,7 +62,7 @@ Partial Public Class frmMonitoring
                 CPU_PictureBox.BackgroundImage = My.Resources.cpu_symbol_disable
             End If
         Else
-            MsgBox(sFileAppSet & vbCrLf & "nicht vorhanden!", MsgBoxStyle.Information)
+            MsgBox(sFileCPUSet & vbCrLf & "nicht vorhanden!", MsgBoxStyle.Information)
         End If
     End Sub
 
@@ -109,7 +109,7 @@ Partial Public Class frmMonitoring
                 Memory_PictureBox.BackgroundImage = My.Resources.ram_symbol_disable
             End If
         Else
-            MsgBox(sFileAppSet & vbCrLf & "nicht vorhanden!", MsgBoxStyle.Information)
+            MsgBox(sFileMemorySet & vbCrLf & "nicht vorhanden!", MsgBoxStyle.Information)
         End If
     End Sub
 
@@ -125,7 +125,7 @@ Partial Public Class frmMonitoring
             ListBox_Read(frmLog.ListBox1, sFileLogSet)
             frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString()
         Else
-            MsgBox(sFileAppSet & vbCrLf & "nicht vorhanden!", MsgBoxStyle.Information)
+            MsgBox(sFileMemorySet & vbCrLf & "nicht vorhanden!", MsgBoxStyle.Information)
         End If
         Timer4.Enabled = True
     End Sub
@@ -180,7 +180,7 @@ Partial Public Class frmMonitoring
                 ToolTip1.SetToolTip(PictureBox2, "")
             End If
         Else
-            MsgBox(sFileAppSet & vbCrLf & "nicht vorhanden!", MsgBoxStyle.Information)
+            MsgBox(sFileConnectSet & vbCrLf & "nicht vorhanden!", MsgBoxStyle.Information)
         End If
     End Sub
 

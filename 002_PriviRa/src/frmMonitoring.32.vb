@@ -11,7 +11,7 @@ Partial Public Class frmMonitoring
     Friend WithEvents LabelSelectIndex5 As System.Windows.Forms.Label
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
 
-    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
         Dim y As Integer
         ' A result of -1 means the host is unreachable, and the process view is not opened.
         y = ServerPing(Label1_host_remot.Text)
@@ -28,7 +28,7 @@ Partial Public Class frmMonitoring
         End If
     End Sub
 
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         ' Only backspace (8) and the digits 0 to 9 are accepted; every other typed key is
         ' swallowed.
         If Asc(e.KeyChar) <> 8 Then
@@ -38,13 +38,13 @@ Partial Public Class frmMonitoring
         End If
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
     End Sub
 
-    Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox5.Click
         MsgBox("Geben Sie eine Zahl an in wieviel Sekunden der Server heruntergefahren werden soll oder in wieviele Sekunden der Neustart durchgeführt werden soll. Wenn Sie 0 (Standard) eingeben wird sofort der Befehl ausgeführt.", MsgBoxStyle.Information, "Anzahl Sekunden")
     End Sub
-    Private Sub EintragLöschenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EintragLöschenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EintragLöschenToolStripMenuItem.Click, Button5.Click
         ' The label holds the selected index as text, and an empty value or -1 means nothing is
         ' selected.
         If LabelSelectIndex.Text = "" Or LabelSelectIndex.Text = "-1" Then
@@ -60,7 +60,7 @@ Partial Public Class frmMonitoring
             LabelSelectIndex.Text = LabelSelectIndex.Text - 1
         End If
     End Sub
-    Private Sub AlleEinträgeLöschenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AlleEinträgeLöschenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlleEinträgeLöschenToolStripMenuItem.Click, Button3.Click
         Dim oFile As System.IO.FileInfo
         ' Both branches leave an empty file, because StreamWriter creates or truncates it.
         ' Reloading from that file empties the list through the normal read path.
@@ -80,9 +80,8 @@ Partial Public Class frmMonitoring
         ' The count is refreshed after the reload, so it shows 0.
         LabelCount.Text = ListView1.Items.Count
     End Sub
-    Private Sub AlleEinträgeLöschenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AlleEinträgeLöschenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlleEinträgeLöschenToolStripMenuItem1.Click, Button7.Click
         Dim oFile As System.IO.FileInfo
-        ' This handler does exactly the same as the one for ListView2 below.
         oFile = New System.IO.FileInfo(sFileOrdnerSet)
         If oFile.Exists Then
             File.Delete(sFileOrdnerSet)
@@ -98,7 +97,7 @@ Partial Public Class frmMonitoring
         End If
         LabelCount2.Text = ListView2.Items.Count
     End Sub
-    Private Sub EintragLöschenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EintragLöschenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EintragLöschenToolStripMenuItem1.Click, Button6.Click
         If LabelSelectIndex2.Text = "" Or LabelSelectIndex2.Text = "-1" Then
             MsgBox("Markieren Sie zuerst einen Eintrag (Ordner) um irgendetwas löschen zu können!", MsgBoxStyle.Information, "Nichts markiert!")
         Else
@@ -110,24 +109,24 @@ Partial Public Class frmMonitoring
             LabelSelectIndex2.Text = LabelSelectIndex2.Text - 1
         End If
     End Sub
-    Private Sub AlleEinträgeLöschenToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AlleEinträgeLöschenToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlleEinträgeLöschenToolStripMenuItem3.Click, Button13.Click
         Dim oFile As System.IO.FileInfo
-        oFile = New System.IO.FileInfo(sFileOrdnerSet)
+        oFile = New System.IO.FileInfo(sFileNetzwerkSet)
         If oFile.Exists Then
-            File.Delete(sFileOrdnerSet)
+            File.Delete(sFileNetzwerkSet)
             Dim sw As StreamWriter
-            sw = New StreamWriter(sFileOrdnerSet)
+            sw = New StreamWriter(sFileNetzwerkSet)
             sw.Close()
-            Call Listview_TextRead_Ordner(ListView2, sFileOrdnerSet)
+            Call Listview_TextRead_Netzwerk(ListView4, sFileNetzwerkSet)
         Else
             Dim sw As StreamWriter
-            sw = New StreamWriter(sFileOrdnerSet)
+            sw = New StreamWriter(sFileNetzwerkSet)
             sw.Close()
-            Call Listview_TextRead_Ordner(ListView2, sFileOrdnerSet)
+            Call Listview_TextRead_Netzwerk(ListView4, sFileNetzwerkSet)
         End If
-        LabelCount2.Text = ListView2.Items.Count
+        LabelCount4.Text = ListView4.Items.Count
     End Sub
-    Private Sub EintragLöschenToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EintragLöschenToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EintragLöschenToolStripMenuItem2.Click, Button9.Click
         If LabelSelectIndex3.Text = "" Or LabelSelectIndex3.Text = "-1" Then
             MsgBox("Markieren Sie zuerst einen Eintrag (Laufwerk) um irgendetwas löschen zu können!", MsgBoxStyle.Information, "Nichts markiert!")
         Else
@@ -139,7 +138,7 @@ Partial Public Class frmMonitoring
             LabelSelectIndex3.Text = LabelSelectIndex3.Text - 1
         End If
     End Sub
-    Private Sub AlleEinträgeLöschenToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AlleEinträgeLöschenToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlleEinträgeLöschenToolStripMenuItem2.Click, Button10.Click
         Dim oFile As System.IO.FileInfo
         oFile = New System.IO.FileInfo(sFileLaufwerkSet)
         If oFile.Exists Then
@@ -156,7 +155,7 @@ Partial Public Class frmMonitoring
         End If
         LabelCount3.Text = ListView3.Items.Count
     End Sub
-    Private Sub EintragLöschenToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EintragLöschenToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EintragLöschenToolStripMenuItem3.Click, Button12.Click
         If LabelSelectIndex4.Text = "" Or LabelSelectIndex4.Text = "-1" Then
             MsgBox("Markieren Sie zuerst einen Eintrag (Netzwerkgerät) um irgendetwas löschen zu können!", MsgBoxStyle.Information, "Nichts markiert!")
         Else
@@ -170,11 +169,11 @@ Partial Public Class frmMonitoring
         End If
     End Sub
 
-    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
         Timer10.Enabled = True
     End Sub
 
-    Private Sub ListView5_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListView5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListView5.Click
         Dim idx As Integer
         For Each lItem As ListViewItem In ListView5.SelectedItems
             ' The label briefly shows a 1-based position, e.g. Index 2 becomes 3.
@@ -205,7 +204,7 @@ Partial Public Class frmMonitoring
     ''' The double-click handler does the same as the single click, so the icon and the file match
     ''' the check state after either one.
     ''' </summary>
-    Private Sub ListView5_DoubleClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListView5_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles ListView5.DoubleClick
         Dim idx As Integer
         For Each lItem As ListViewItem In ListView5.SelectedItems
             idx = lItem.Index + 1
@@ -227,11 +226,102 @@ Partial Public Class frmMonitoring
 
     End Sub
 
-    Private Sub ListView5_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub ListView5_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles ListView5.MouseMove
 
     End Sub
 
-    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListView1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListView1.Click, ListView1.DoubleClick
+        Dim idx As Integer
+        For Each lItem As ListViewItem In ListView1.SelectedItems
+            idx = lItem.Index + 1
+            LabelSelectIndex.Text = idx
+        Next
+        idx = idx - 1
+        If LabelSelectIndex.Text = "" Or LabelSelectIndex.Text = "-1" Then
+            MsgBox("Markieren Sie zuerst einen Eintrag (Datei) um irgendetwas löschen zu können!", MsgBoxStyle.Information, "Nichts markiert!")
+        Else
+            If ListView1.Items(idx).Checked Then
+                ListView1.Items(idx).ImageIndex = 0
+            Else
+                ListView1.Items(idx).ImageIndex = 1
+            End If
+            LabelCount.Text = ListView1.Items.Count
+            Call Listview_TextSave_Datei(ListView1, Datei_set)
+            LabelSelectIndex.Text = LabelSelectIndex.Text - 1
+        End If
+    End Sub
+
+    Private Sub ListView2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListView2.Click, ListView2.DoubleClick
+        Dim idx As Integer
+        For Each lItem As ListViewItem In ListView2.SelectedItems
+            idx = lItem.Index + 1
+            LabelSelectIndex2.Text = idx
+        Next
+        idx = idx - 1
+        If LabelSelectIndex2.Text = "" Or LabelSelectIndex2.Text = "-1" Then
+            MsgBox("Markieren Sie zuerst einen Eintrag (Ordner) um irgendetwas löschen zu können!", MsgBoxStyle.Information, "Nichts markiert!")
+        Else
+            If ListView2.Items(idx).Checked Then
+                ListView2.Items(idx).ImageIndex = 0
+            Else
+                ListView2.Items(idx).ImageIndex = 1
+            End If
+            LabelCount2.Text = ListView2.Items.Count
+            Call Listview_TextSave_Ordner(ListView2, sFileOrdnerSet)
+            LabelSelectIndex2.Text = LabelSelectIndex2.Text - 1
+        End If
+    End Sub
+
+    Private Sub ListView3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListView3.Click, ListView3.DoubleClick
+        Dim idx As Integer
+        For Each lItem As ListViewItem In ListView3.SelectedItems
+            idx = lItem.Index + 1
+            LabelSelectIndex3.Text = idx
+        Next
+        idx = idx - 1
+        If LabelSelectIndex3.Text = "" Or LabelSelectIndex3.Text = "-1" Then
+            MsgBox("Markieren Sie zuerst einen Eintrag (Laufwerk) um irgendetwas löschen zu können!", MsgBoxStyle.Information, "Nichts markiert!")
+        Else
+            If ListView3.Items(idx).Checked Then
+                ListView3.Items(idx).ImageIndex = 0
+            Else
+                ListView3.Items(idx).ImageIndex = 1
+            End If
+            LabelCount3.Text = ListView3.Items.Count
+            Call Listview_TextSave_Laufwerk(ListView3, sFileLaufwerkSet)
+            LabelSelectIndex3.Text = LabelSelectIndex3.Text - 1
+        End If
+    End Sub
+
+    Private Sub ListView4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListView4.Click, ListView4.DoubleClick
+        Dim idx As Integer
+        For Each lItem As ListViewItem In ListView4.SelectedItems
+            idx = lItem.Index + 1
+            LabelSelectIndex4.Text = idx
+        Next
+        idx = idx - 1
+        If LabelSelectIndex4.Text = "" Or LabelSelectIndex4.Text = "-1" Then
+            MsgBox("Markieren Sie zuerst einen Eintrag (Netzwerkgerät) um irgendetwas löschen zu können!", MsgBoxStyle.Information, "Nichts markiert!")
+        Else
+            If ListView4.Items(idx).Checked Then
+                ListView4.Items(idx).ImageIndex = 0
+            Else
+                ListView4.Items(idx).ImageIndex = 1
+            End If
+            'Host und MAC (Feld "MAC | Bemerkung") für Fernwartung und Wake on LAN
+            Label1_host_remot.Text = ListView4.Items(idx).Text
+            If ListView4.Items(idx).SubItems(2).Text.EndsWith("nicht erreichbar.") Then
+                Label_mac.Text = "Keine MAC Adresse Information."
+            Else
+                Label_mac.Text = Split(ListView4.Items(idx).SubItems(2).Text, " | ")(0)
+            End If
+            LabelCount4.Text = ListView4.Items.Count
+            Call Listview_TextSave(ListView4, sFileNetzwerkSet)
+            LabelSelectIndex4.Text = LabelSelectIndex4.Text - 1
+        End If
+    End Sub
+
+    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click, AlleEinträgeLöschenToolStripMenuItem4.Click
         Dim oFile As System.IO.FileInfo
         oFile = New System.IO.FileInfo(sFileDateisystemSet)
         If oFile.Exists Then
@@ -251,7 +341,7 @@ Partial Public Class frmMonitoring
     End Sub
 
 
-    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         If LabelSelectIndex5.Text = "" Or LabelSelectIndex5.Text = "-1" Then
             MsgBox("Markieren Sie zuerst einen Eintrag (Ordner) um irgendetwas löschen zu können!", MsgBoxStyle.Information, "Nichts markiert!")
         Else
@@ -265,7 +355,7 @@ Partial Public Class frmMonitoring
         End If
     End Sub
 
-    Private Sub EintragLöschenToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EintragLöschenToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EintragLöschenToolStripMenuItem4.Click
         If LabelSelectIndex5.Text = "" Or LabelSelectIndex5.Text = "-1" Then
             MsgBox("Markieren Sie zuerst einen Eintrag (Ordner) um irgendetwas löschen zu können!", MsgBoxStyle.Information, "Nichts markiert!")
         Else
@@ -279,7 +369,7 @@ Partial Public Class frmMonitoring
         End If
     End Sub
 
-    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
         frmHelpSystemwatcher.Show()
         ' The form is hidden, not closed, so its lists and labels remain for when it is shown
         ' again.

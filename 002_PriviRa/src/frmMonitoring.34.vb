@@ -26,7 +26,7 @@ Partial Public Class frmMonitoring
             ' runs on the UI thread, so it cannot fire before the mode is set on the next
             ' lines.
             Timer13.Enabled = False
-            WakeOnLAN(Label_mac.Text)
+            WakeOnLAN(Label_mac.Text.Replace(":", "").Replace("-", ""))
             Timer13.Enabled = True
             ' This must match the "wol" check in Timer13_Tick. Any other value makes Tick do
             ' nothing, and the timer keeps running.

@@ -154,7 +154,7 @@ Partial Public Class frmMonitoring
 
         If fileConnectSet.Exists = False Then
             Dim writefileINI As TextWriter = New StreamWriter(sFileConnectSet)
-            writefileINI.WriteLine("True;0False")
+            writefileINI.WriteLine("True;0;False")
             writefileINI.Close()
             SaveLogFile(sFileLogSet, CStr(DateTime.Now) & ";" & "Connect-Set" & ";" & "Konfigurationsdatei für Netzwerkverfügbarkeitsüberwachung (" & sFileConnectSet & ") wurde erstellt.")
             ListBox_Read(frmLog.ListBox1, sFileLogSet)

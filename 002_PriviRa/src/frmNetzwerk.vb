@@ -282,7 +282,7 @@ Public Class frmNetzwerk
         Button1.Visible = True
         ' The "Cancel" caption means a ping is outstanding: it is cancelled, then a new one is
         ' sent.
-        If cmdPing.Text = mCmdText(0) Then
+        If cmdPing.Text <> mCmdText(1) Then
             SendPing()
         Else
             mPing.SendAsyncCancel()

@@ -3,7 +3,7 @@
 ' ManagementObject, PropertyDataCollection, PropertyData und ManagementDateTimeConverter mit den
 ' Membern, die PriviRa aufruft. Beantwortet werden die Abfragen "SELECT <*|Eigenschaften> FROM <Klasse>
 ' [WHERE <Eigenschaft> = <Wert> [AND ...]]" auf Win32_ComputerSystem, Win32_OperatingSystem,
-' Win32_NetworkAdapterConfiguration, Win32_NetworkAdapter und Win32_MemoryDevice, nur für diesen
+' Win32_NetworkAdapterConfiguration, Win32_NetworkAdapter, Win32_MemoryDevice und Win32_Process, nur für diesen
 ' Rechner (".", localhost, Loopback-Adressen, eigener Rechnername, eigene IP-Adressen oder kein
 ' Rechner) und aus dessen eigenen Daten (Environment, /proc/meminfo, /proc/stat, /sys, /etc/os-release,
 ' Netzwerkschnittstellen). Jeder andere Rechner wird ohne Verbindungsversuch wie ein nicht
@@ -256,6 +256,7 @@ Namespace System.Management
                 Case "win32_networkadapterconfiguration" : Return Netzwerkkonfiguration()
                 Case "win32_networkadapter" : Return Netzwerkadapter()
                 Case "win32_memorydevice" : Return Speichergeraete()
+                Case "win32_process" : Return Prozesse()
             End Select
             Throw New ArgumentException("Ungültige Klasse: " & name)
         End Function
@@ -354,6 +355,21 @@ Namespace System.Management
                     New PropertyData("StartingAddress", lBereiche(i)(0) * uBlock \ 1024UL),
                     New PropertyData("SystemCreationClassName", "Win32_ComputerSystem"),
                     New PropertyData("SystemName", Environment.MachineName)})
+            Next
+            Return lObjekte
+        End Function
+
+        ''' <summary>Je laufendem Prozess dieses Rechners; WorkingSetSize in Byte wie bei WMI. Ein inzwischen beendeter Prozess fehlt.</summary>
+        Private Function Prozesse() As List(Of List(Of PropertyData))
+            Dim lObjekte As New List(Of List(Of PropertyData))
+            For Each oProzess As Diagnostics.Process In Diagnostics.Process.GetProcesses()
+                Try
+                    lObjekte.Add(New List(Of PropertyData) From {
+                        New PropertyData("Name", oProzess.ProcessName),
+                        New PropertyData("ProcessId", CUInt(oProzess.Id)),
+                        New PropertyData("WorkingSetSize", CULng(oProzess.WorkingSet64))})
+                Catch ex As InvalidOperationException
+                End Try
             Next
             Return lObjekte
         End Function
