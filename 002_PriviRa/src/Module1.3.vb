@@ -243,7 +243,7 @@ Partial Module Module1
         If PanelClose.Width = 245 Then
             TimerClose.Enabled = False
         Else
-            PanelClose.Width = PanelClose.Width + 5
+            PanelClose.Width = Math.Min(PanelClose.Width + 5, 245) 'Mono legt ein Panel der Breite 0 mit Breite 1 an, darum genau bis 245
         End If
 
     End Sub

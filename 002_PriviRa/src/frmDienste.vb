@@ -477,6 +477,10 @@ err1:
         ' Mirrors the double-click add, triggered by Enter. KeyData equals Keys.Enter only when no
         ' modifier key is held.
         If e.KeyData = Keys.Enter Then
+            If Listinhalt.Text = "PriviRaService" Or Listinhalt.Text = "PriviRaWebService" Then
+                MsgBox("Die beiden eigenen Dienste von PriviRa2, PriviRaService und PriviRaWebService, können nicht hinzugefügt werden. Diese beiden Dienste müssen über den Task-Manager von PriviRa2 überwacht werden. Denn wenn der eigener Dienst, Überwachungsdienst, unerwartet beendet wird würde dann die gesammte Überwachung nicht mehr funktionieren. Darum müssen diese beiden Dienste über den Task-Mamager von PriviRa2 überwacht werden. Das bedinngt aber dass der Task-Manager gestartet ist. Task-Manager kann auch in der Startleiste im Infobereich minimiert werden und ausgeführt werden.", MsgBoxStyle.Information, "Dienste von PriviRa2 können hier nicht überwacht werden!")
+                Exit Sub
+            End If
             If ListBox_Read_vergleich(ListBox1, Listinhalt.Text) Then
                 MsgBox("Den Dienst <" & Listinhalt.Text & "> haben Sie schon zur Liste hinzugefügt.", MsgBoxStyle.Information, "Doppelter Eintrag")
             Else

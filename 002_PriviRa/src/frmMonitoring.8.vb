@@ -3,6 +3,216 @@ Partial Public Class frmMonitoring
     Inherits System.Windows.Forms.Form
 #Region "Penaltybox"
     ''' <summary>
+    ''' Same handling for service 1: 57 is the flag, 58 the time and 59 to 65 are Monday to Sunday
+    ''' (the slots frmMonitoring_Activated writes for schedule 1).
+    ''' </summary>
+    Private Sub CheckBoxRestartDienst1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxRestartDienst1.Click
+        Call Text_Save(CheckBoxRestartDienst1.Checked.ToString, sFileAppSet, 57)
+        If CheckBoxRestartDienst1.Checked = True Then
+            CheckBoxMoDienst1.Enabled = True
+            CheckBoxDiDienst1.Enabled = True
+            CheckBoxMiDienst1.Enabled = True
+            CheckBoxDoDienst1.Enabled = True
+            CheckBoxFrDienst1.Enabled = True
+            CheckBoxSaDienst1.Enabled = True
+            CheckBoxSoDienst1.Enabled = True
+
+            Call Text_Save(ComboBox1.Text, sFileAppSet, 58)
+            Call Text_Save(CheckBoxMoDienst1.Checked.ToString, sFileAppSet, 59)
+            Call Text_Save(CheckBoxDiDienst1.Checked.ToString, sFileAppSet, 60)
+            Call Text_Save(CheckBoxMiDienst1.Checked.ToString, sFileAppSet, 61)
+            Call Text_Save(CheckBoxDoDienst1.Checked.ToString, sFileAppSet, 62)
+            Call Text_Save(CheckBoxFrDienst1.Checked.ToString, sFileAppSet, 63)
+            Call Text_Save(CheckBoxSaDienst1.Checked.ToString, sFileAppSet, 64)
+            Call Text_Save(CheckBoxSoDienst1.Checked.ToString, sFileAppSet, 65)
+
+            ButtonDienst1.BackColor = Color.Gray
+            ToolTip1.SetToolTip(ButtonDienst1, "Restart-Plan aktiviert.")
+            CheckBoxMoDienst1.BackColor = Color.LightSteelBlue
+            CheckBoxDiDienst1.BackColor = Color.Gainsboro
+            CheckBoxMiDienst1.BackColor = Color.LightSteelBlue
+            CheckBoxDoDienst1.BackColor = Color.Gainsboro
+            CheckBoxFrDienst1.BackColor = Color.LightSteelBlue
+            CheckBoxSaDienst1.BackColor = Color.Gainsboro
+            CheckBoxSoDienst1.BackColor = Color.LightSteelBlue
+        Else
+            CheckBoxMoDienst1.Enabled = False
+            CheckBoxMoDienst1.Checked = False
+            CheckBoxDiDienst1.Enabled = False
+            CheckBoxDiDienst1.Checked = False
+            CheckBoxMiDienst1.Enabled = False
+            CheckBoxMiDienst1.Checked = False
+            CheckBoxDoDienst1.Enabled = False
+            CheckBoxDoDienst1.Checked = False
+            CheckBoxFrDienst1.Enabled = False
+            CheckBoxFrDienst1.Checked = False
+            CheckBoxSaDienst1.Enabled = False
+            CheckBoxSaDienst1.Checked = False
+            CheckBoxSoDienst1.Enabled = False
+            CheckBoxSoDienst1.Checked = False
+            ComboBox1.Text = "00:00"
+
+            Call Text_Save(ComboBox1.Text, sFileAppSet, 58)
+            Call Text_Save(CheckBoxMoDienst1.Checked.ToString, sFileAppSet, 59)
+            Call Text_Save(CheckBoxDiDienst1.Checked.ToString, sFileAppSet, 60)
+            Call Text_Save(CheckBoxMiDienst1.Checked.ToString, sFileAppSet, 61)
+            Call Text_Save(CheckBoxDoDienst1.Checked.ToString, sFileAppSet, 62)
+            Call Text_Save(CheckBoxFrDienst1.Checked.ToString, sFileAppSet, 63)
+            Call Text_Save(CheckBoxSaDienst1.Checked.ToString, sFileAppSet, 64)
+            Call Text_Save(CheckBoxSoDienst1.Checked.ToString, sFileAppSet, 65)
+
+            ButtonDienst1.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst1, "")
+            CheckBoxMoDienst1.BackColor = Color.Transparent
+            CheckBoxDiDienst1.BackColor = Color.Transparent
+            CheckBoxMiDienst1.BackColor = Color.Transparent
+            CheckBoxDoDienst1.BackColor = Color.Transparent
+            CheckBoxFrDienst1.BackColor = Color.Transparent
+            CheckBoxSaDienst1.BackColor = Color.Transparent
+            CheckBoxSoDienst1.BackColor = Color.Transparent
+        End If
+    End Sub
+
+    Private Sub ComboBox1_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.LostFocus
+        Call Text_Save(ComboBox1.Text, sFileAppSet, 58)
+    End Sub
+
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+
+    End Sub
+
+    Private Sub CheckBoxMoDienst1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxMoDienst1.Click
+        Call Text_Save(CheckBoxMoDienst1.Checked.ToString, sFileAppSet, 59)
+    End Sub
+
+    Private Sub CheckBoxDiDienst1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxDiDienst1.Click
+        Call Text_Save(CheckBoxDiDienst1.Checked.ToString, sFileAppSet, 60)
+    End Sub
+
+    Private Sub CheckBoxMiDienst1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxMiDienst1.Click
+        Call Text_Save(CheckBoxMiDienst1.Checked.ToString, sFileAppSet, 61)
+    End Sub
+
+    Private Sub CheckBoxDoDienst1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxDoDienst1.Click
+        Call Text_Save(CheckBoxDoDienst1.Checked.ToString, sFileAppSet, 62)
+    End Sub
+
+    Private Sub CheckBoxFrDienst1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxFrDienst1.Click
+        Call Text_Save(CheckBoxFrDienst1.Checked.ToString, sFileAppSet, 63)
+    End Sub
+
+    Private Sub CheckBoxSaDienst1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxSaDienst1.Click
+        Call Text_Save(CheckBoxSaDienst1.Checked.ToString, sFileAppSet, 64)
+    End Sub
+
+    Private Sub CheckBoxSoDienst1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxSoDienst1.Click
+        Call Text_Save(CheckBoxSoDienst1.Checked.ToString, sFileAppSet, 65)
+    End Sub
+
+    ''' <summary>
+    ''' Same handling for service 2, nine slots on: 66 is the flag, 67 the time and 68 to 74 are
+    ''' Monday to Sunday.
+    ''' </summary>
+    Private Sub CheckBoxRestartDienst2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxRestartDienst2.Click
+        Call Text_Save(CheckBoxRestartDienst2.Checked.ToString, sFileAppSet, 66)
+        If CheckBoxRestartDienst2.Checked = True Then
+            CheckBoxMoDienst2.Enabled = True
+            CheckBoxDiDienst2.Enabled = True
+            CheckBoxMiDienst2.Enabled = True
+            CheckBoxDoDienst2.Enabled = True
+            CheckBoxFrDienst2.Enabled = True
+            CheckBoxSaDienst2.Enabled = True
+            CheckBoxSoDienst2.Enabled = True
+
+            Call Text_Save(ComboBox2.Text, sFileAppSet, 67)
+            Call Text_Save(CheckBoxMoDienst2.Checked.ToString, sFileAppSet, 68)
+            Call Text_Save(CheckBoxDiDienst2.Checked.ToString, sFileAppSet, 69)
+            Call Text_Save(CheckBoxMiDienst2.Checked.ToString, sFileAppSet, 70)
+            Call Text_Save(CheckBoxDoDienst2.Checked.ToString, sFileAppSet, 71)
+            Call Text_Save(CheckBoxFrDienst2.Checked.ToString, sFileAppSet, 72)
+            Call Text_Save(CheckBoxSaDienst2.Checked.ToString, sFileAppSet, 73)
+            Call Text_Save(CheckBoxSoDienst2.Checked.ToString, sFileAppSet, 74)
+
+            ButtonDienst2.BackColor = Color.Gray
+            ToolTip1.SetToolTip(ButtonDienst2, "Restart-Plan aktiviert.")
+            CheckBoxMoDienst2.BackColor = Color.LightSteelBlue
+            CheckBoxDiDienst2.BackColor = Color.Gainsboro
+            CheckBoxMiDienst2.BackColor = Color.LightSteelBlue
+            CheckBoxDoDienst2.BackColor = Color.Gainsboro
+            CheckBoxFrDienst2.BackColor = Color.LightSteelBlue
+            CheckBoxSaDienst2.BackColor = Color.Gainsboro
+            CheckBoxSoDienst2.BackColor = Color.LightSteelBlue
+        Else
+            CheckBoxMoDienst2.Enabled = False
+            CheckBoxMoDienst2.Checked = False
+            CheckBoxDiDienst2.Enabled = False
+            CheckBoxDiDienst2.Checked = False
+            CheckBoxMiDienst2.Enabled = False
+            CheckBoxMiDienst2.Checked = False
+            CheckBoxDoDienst2.Enabled = False
+            CheckBoxDoDienst2.Checked = False
+            CheckBoxFrDienst2.Enabled = False
+            CheckBoxFrDienst2.Checked = False
+            CheckBoxSaDienst2.Enabled = False
+            CheckBoxSaDienst2.Checked = False
+            CheckBoxSoDienst2.Enabled = False
+            CheckBoxSoDienst2.Checked = False
+            ComboBox2.Text = "00:00"
+
+            Call Text_Save(ComboBox2.Text, sFileAppSet, 67)
+            Call Text_Save(CheckBoxMoDienst2.Checked.ToString, sFileAppSet, 68)
+            Call Text_Save(CheckBoxDiDienst2.Checked.ToString, sFileAppSet, 69)
+            Call Text_Save(CheckBoxMiDienst2.Checked.ToString, sFileAppSet, 70)
+            Call Text_Save(CheckBoxDoDienst2.Checked.ToString, sFileAppSet, 71)
+            Call Text_Save(CheckBoxFrDienst2.Checked.ToString, sFileAppSet, 72)
+            Call Text_Save(CheckBoxSaDienst2.Checked.ToString, sFileAppSet, 73)
+            Call Text_Save(CheckBoxSoDienst2.Checked.ToString, sFileAppSet, 74)
+
+            ButtonDienst2.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst2, "")
+            CheckBoxMoDienst2.BackColor = Color.Transparent
+            CheckBoxDiDienst2.BackColor = Color.Transparent
+            CheckBoxMiDienst2.BackColor = Color.Transparent
+            CheckBoxDoDienst2.BackColor = Color.Transparent
+            CheckBoxFrDienst2.BackColor = Color.Transparent
+            CheckBoxSaDienst2.BackColor = Color.Transparent
+            CheckBoxSoDienst2.BackColor = Color.Transparent
+        End If
+    End Sub
+
+    Private Sub ComboBox2_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.LostFocus
+        Call Text_Save(ComboBox2.Text, sFileAppSet, 67)
+    End Sub
+
+    Private Sub CheckBoxMoDienst2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxMoDienst2.Click
+        Call Text_Save(CheckBoxMoDienst2.Checked.ToString, sFileAppSet, 68)
+    End Sub
+
+    Private Sub CheckBoxDiDienst2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxDiDienst2.Click
+        Call Text_Save(CheckBoxDiDienst2.Checked.ToString, sFileAppSet, 69)
+    End Sub
+
+    Private Sub CheckBoxMiDienst2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxMiDienst2.Click
+        Call Text_Save(CheckBoxMiDienst2.Checked.ToString, sFileAppSet, 70)
+    End Sub
+
+    Private Sub CheckBoxDoDienst2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxDoDienst2.Click
+        Call Text_Save(CheckBoxDoDienst2.Checked.ToString, sFileAppSet, 71)
+    End Sub
+
+    Private Sub CheckBoxFrDienst2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxFrDienst2.Click
+        Call Text_Save(CheckBoxFrDienst2.Checked.ToString, sFileAppSet, 72)
+    End Sub
+
+    Private Sub CheckBoxSaDienst2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxSaDienst2.Click
+        Call Text_Save(CheckBoxSaDienst2.Checked.ToString, sFileAppSet, 73)
+    End Sub
+
+    Private Sub CheckBoxSoDienst2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxSoDienst2.Click
+        Call Text_Save(CheckBoxSoDienst2.Checked.ToString, sFileAppSet, 74)
+    End Sub
+
+    ''' <summary>
     ''' Switches the restart plan of service 3 on or off and writes the whole plan to the settings
     ''' file, so the file matches the screen as soon as the click is handled.
     ''' </summary>

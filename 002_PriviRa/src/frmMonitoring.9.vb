@@ -532,6 +532,44 @@ Partial Public Class frmMonitoring
             End If
         End If
     End Sub
+
+    ''' <summary>
+    ''' Timer1 (10 ms) moves the plan panel named in Label1 ("Open1" to "Open10") 5 pixels at a
+    ''' time to width 0; PanelOpen stops the timer there.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Select Case Label1.Text
+            Case "Open1" : PanelOpen(Panel1, Timer1)
+            Case "Open2" : PanelOpen(Panel2, Timer1)
+            Case "Open3" : PanelOpen(Panel3, Timer1)
+            Case "Open4" : PanelOpen(Panel4, Timer1)
+            Case "Open5" : PanelOpen(Panel5, Timer1)
+            Case "Open6" : PanelOpen(Panel6, Timer1)
+            Case "Open7" : PanelOpen(Panel7, Timer1)
+            Case "Open8" : PanelOpen(Panel8, Timer1)
+            Case "Open9" : PanelOpen(Panel9, Timer1)
+            Case "Open10" : PanelOpen(Panel10, Timer1)
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Timer2 (10 ms) widens the plan panel named in Label1 ("Close1" to "Close10") 5 pixels at a
+    ''' time to 245; PanelClose stops the timer there.
+    ''' </summary>
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
+        Select Case Label1.Text
+            Case "Close1" : PanelClose(Panel1, Timer2)
+            Case "Close2" : PanelClose(Panel2, Timer2)
+            Case "Close3" : PanelClose(Panel3, Timer2)
+            Case "Close4" : PanelClose(Panel4, Timer2)
+            Case "Close5" : PanelClose(Panel5, Timer2)
+            Case "Close6" : PanelClose(Panel6, Timer2)
+            Case "Close7" : PanelClose(Panel7, Timer2)
+            Case "Close8" : PanelClose(Panel8, Timer2)
+            Case "Close9" : PanelClose(Panel9, Timer2)
+            Case "Close10" : PanelClose(Panel10, Timer2)
+        End Select
+    End Sub
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
 
         ' Opens the order page in a browser started as a separate process. Process.Start raises a
