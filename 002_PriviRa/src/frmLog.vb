@@ -72,6 +72,7 @@ Public Class frmLog
 
         ListBox_Read(ListBox1, sFileLogSet)
         listCount.Text = ListBox1.Items.Count.ToString
+        frmLog_Resize(Me, e) ' Schaltflächen nach der Skalierung des Formulars neu setzen
 
     End Sub
 

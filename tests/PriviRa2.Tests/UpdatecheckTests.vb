@@ -1,6 +1,6 @@
 Imports Xunit
 
-''' <summary>U1: die Versionsprüfung über den Proxy des Steuerelements (lokaler Server auf 127.0.0.1).</summary>
+''' <summary>U1-U3: Versionsprüfung und Download über den Proxy des Steuerelements (lokaler Server auf 127.0.0.1), Versionsdatei.</summary>
 Public Class UpdatecheckTests
 
     ''' <summary>Klickt "prüfen" über den Proxy; gibt Label1, Label2, btn_download.Enabled, newversion und die Anfragezeile zurück.</summary>
@@ -39,5 +39,66 @@ Public Class UpdatecheckTests
         Assert.Equal(" Verfügbare Version: 2.0.0.0", ergebnis(1))
         Assert.True(CBool(ergebnis(2)))
         Assert.True(CBool(ergebnis(3)))
+    End Sub
+
+    ''' <summary>
+    ''' Beantwortet den nächsten Speichern-Dialog (SaveFileDialog2) des Steuerelements wie ein Benutzer:
+    ''' Dateiname eintragen, Speichern klicken.
+    ''' </summary>
+    Friend Shared Sub SpeichernBeantworten(ByVal uc As updatecheck.Updatechecker, ByVal sPfad As String)
+        Dim dlg As FileDialog = CType(uc.GetType().GetProperty("SaveFileDialog2", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(uc), FileDialog)
+        Dim feld = Function(t As Type, sName As String) t.GetField(sName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dlg)
+        Dim uhr As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler uhr.Tick, Sub()
+                                 Dim f As Form = CType(feld(GetType(CommonDialog), "form"), Form)
+                                 If f Is Nothing OrElse Not f.Visible Then Return
+                                 uhr.Dispose()
+                                 CType(feld(GetType(FileDialog), "fileNameComboBox"), ComboBox).Text = sPfad
+                                 CType(feld(GetType(FileDialog), "openSaveButton"), Button).PerformClick()
+                             End Sub
+        uhr.Start()
+    End Sub
+
+    ''' <summary>U2: ist der Server nach der Prüfung weg, meldet der Download den Fehler und legt keine Datei an (Erfolg: PriviRaFensterTests J48).</summary>
+    <Fact>
+    Public Sub Download_ServerWeg_NichtErfolgreich_KeineDatei()
+        Dim sZiel As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".zip")
+        Dim sStatus As String = Nothing
+        Dim server As New LokalerServer(Text.Encoding.ASCII.GetBytes("2.0.0.0" & vbCrLf & "1067625" & vbCrLf))
+        Gui.Ausfuehren(Sub()
+                           Dim f As New Form()
+                           Dim uc As New updatecheck.Updatechecker()
+                           f.Controls.Add(uc)
+                           f.Show()
+                           uc.Aufrufer = Me
+                           uc.checkurl = "http://privira2version.vendor.example/privira2_version.txt"
+                           uc.useProxy = True
+                           uc.Proxy = server.Adresse
+                           CType(uc.Controls.Find("btn_check", True)(0), Button).PerformClick()
+                           server.Dispose()
+                           Gui.Meldungen.Clear()
+                           SpeichernBeantworten(uc, sZiel)
+                           CType(uc.Controls.Find("btn_download", True)(0), Button).PerformClick()
+                           sStatus = uc.labelStatusOnlineCheck
+                           f.Close()
+                       End Sub)
+        Assert.Equal("Download nicht erfolgreich beendet.", sStatus)
+        Assert.Contains("ConnectFailure", Gui.Meldungen.Single())
+        Assert.False(IO.File.Exists(sZiel))
+    End Sub
+
+    ''' <summary>U3: die Versionsdatei enthält die Version des Aufrufers und die Dateigröße aus dem Feld.</summary>
+    <Fact>
+    Public Sub Versionsdatei_VersionDesAufrufersUndDateigroesse()
+        Dim sDatei As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
+        Dim bGespeichert As Boolean
+        Gui.Ausfuehren(Sub()
+                           Dim uc As New updatecheck.Updatechecker()
+                           uc.Aufrufer = Me
+                           uc.FileSizeTextBox = "4711"
+                           bGespeichert = uc.writeVersionsDatei(sDatei)
+                       End Sub)
+        Assert.True(bGespeichert)
+        Assert.Equal({GetType(UpdatecheckTests).Assembly.GetName().Version.ToString(), "4711"}, IO.File.ReadAllLines(sDatei))
     End Sub
 End Class
