@@ -13,9 +13,10 @@ Partial Module Module1
 #Region "Prozessliste überwachen"
     Public Sub PriviRaServiceGestartet_prozess()
         PriviRaServiceGestartet_prozess_ja_nein = False
-        ' ProcessName has no ".exe" and is compared case-sensitively. "." means the local machine.
-        For Each p As System.Diagnostics.Process In System.Diagnostics.Process.GetProcesses(".")
-            If p.ProcessName = "PriviRaService" Then PriviRaServiceGestartet_prozess_ja_nein = True : Exit For
+        ' The name has no ".exe". "." means the local machine. Unlike reading ProcessName of every
+        ' process, this does not fail when a process ends while the list is read.
+        For Each p As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName("PriviRaService", ".")
+            PriviRaServiceGestartet_prozess_ja_nein = True : Exit For
         Next
         If PriviRaServiceGestartet_prozess_ja_nein = True Then
             frmEinstellung.PictureBox7.BackgroundImage = My.Resources.bullet_ball_glass_green
@@ -28,8 +29,8 @@ Partial Module Module1
     End Sub
     Public Sub PriviRaWebServiceGestartet_prozess()
         PriviRaWebServiceGestartet_prozess_ja_nein = False
-        For Each p As System.Diagnostics.Process In System.Diagnostics.Process.GetProcesses(".")
-            If p.ProcessName = "PriviRaWebService" Then PriviRaWebServiceGestartet_prozess_ja_nein = True : Exit For
+        For Each p As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName("PriviRaWebService", ".")
+            PriviRaWebServiceGestartet_prozess_ja_nein = True : Exit For
         Next
         If PriviRaWebServiceGestartet_prozess_ja_nein = True Then
             frmEinstellung.PictureBox8.BackgroundImage = My.Resources.bullet_ball_glass_green

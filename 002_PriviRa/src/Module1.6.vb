@@ -89,7 +89,7 @@ Partial Module Module1
             WebLogCode(sFileACSLog_Set_tmp)
         Else
             ' falls Protokoll Datei nicht vorhanden ist.
-            web_log_zeilen_code = "vbNewLine & PriviRaWebService: Achtung, Protokolldatei nicht vorhanden und kann im Webmanager nicht angezeigt werden. Starten Sie PriviRaService und ACSysmmonWebService neu (Dienst Beenden/Starten)."
+            web_log_zeilen_code = vbNewLine & "PriviRaWebService: Achtung, Protokolldatei nicht vorhanden und kann im Webmanager nicht angezeigt werden. Starten Sie PriviRaService und ACSysmmonWebService neu (Dienst Beenden/Starten)."
             ' The same warning is also passed through SaveLogFile to sFileLogSet, the path
             ' that was just found missing.
             SaveLogFile(sFileLogSet, System.DateTime.Now & ";" & "PriviRaWebService: Achtung, Protokolldatei nicht vorhanden und kann im Webmanager nicht angezeigt werden. Starten Sie PriviRaService und ACSysmmonWebService neu (Dienst Beenden/Starten).")

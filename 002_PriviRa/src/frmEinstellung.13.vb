@@ -576,21 +576,5 @@ Partial Public Class frmEinstellung
     End Sub
 
     Private Sub TextBox_alarmtext_email_CPU_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_alarmtext_email_CPU_2.TextChanged
-        'Email Benachrichtigung bei CPU Ereignis gestartet
-        'Email Benachrichtigung CPUüberwachung gestartet Textbaustein in Einstellungsdatei "PriviRaAlert_set.ini" Zeile 29 Index 28 schreiben. Neu
-        If System.IO.File.Exists(sFileAlertLine_set) = True Then 'überprüfen ob PriviRaAlert_set.ini vorhanden
-            If TextBox_alarmtext_email_CPU_1.Text = sLine_setAlertFile29 Then
-                'Textbox Text ist gleich mit eingelesenem Text in Variable
-                Exit Sub
-            Else
-                Text_Save(TextBox_alarmtext_email_CPU_1.Text, sFileAlertLine_set, 29) 'schreiben und speichern. in Datei PriviRaAlert_set Zeile 29 Index 28 schreiben. 
-                SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung CPUüberwachung;1. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_CPU_1.Text & ">.")
-                ListBox_Read(frmLog.ListBox1, sFileLogSet)
-                frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
-            End If
-        Else
-            MsgBox(sFileAlertLine_set & vbNewLine & "nicht vorhanden!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
-        End If
-        'Email Benachrichtigung CPUüberwachung gestartet Textbaustein in Einstellungsdatei "PriviRaAlert_set.ini"Zeile 29 Index 28 schreiben. Ende
     End Sub
 End Class

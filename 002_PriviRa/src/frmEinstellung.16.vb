@@ -133,12 +133,13 @@ Partial Public Class frmEinstellung
 #Region "Emailversand Einstellung senden"
 
     ''' <summary>
-    ''' MouseDown fires before Click. The wait text is therefore shown, and the previous label text
-    ''' kept in label_empfänger, before any Click handler of Button6 runs.
+    ''' MouseDown fires before Click. The previous label text is kept in label_empfänger, and the
+    ''' wait text is shown only when a recipient is selected, so that Button6_Click still sees an
+    ''' empty selection.
     ''' </summary>
     Private Sub Button6_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Button6.MouseDown
         label_empfänger = LabelSelectText.Text
-        LabelSelectText.Text = "Bitte warten...Testmail wird versendet..."
+        If label_empfänger <> "" And label_empfänger <> "LabelSelectText" Then LabelSelectText.Text = "Bitte warten...Testmail wird versendet..."
     End Sub
 
 #End Region
@@ -422,7 +423,7 @@ Partial Public Class frmEinstellung
 
         ' The task manager is started only when IsAppRunning reports it is not running.
         ' IsAppRunning is called with eActionState.DoActivate.
-        If Not IsAppRunning(Application.StartupPath & "\LorroTra.exe", False, eActionState.DoActivate) Then
+        If Not IsAppRunning("LorroTra.exe", False, eActionState.DoActivate) Then
             ' End right after Start ends this whole program at once, so FormClosing and Closed
             ' handlers do not run.
             task.Start()

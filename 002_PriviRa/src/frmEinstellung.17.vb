@@ -327,7 +327,7 @@ Partial Public Class frmEinstellung
 
     Private Sub ComboBox10_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox10.SelectedIndexChanged
     End Sub
-    Private Sub ComboBox10_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox10.TextChanged
+    Private Sub ComboBox10_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox10.SelectedIndexChanged
         Line_Konto_Dienst = ComboBox10.Text
         ItemKonto_Dienst = Split(Line_Konto_Dienst, ";")
         If File.Exists(sFileAppSet) Then

@@ -6,10 +6,10 @@ Partial Public Class frmEinstellung
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' TextChanged fires on every edit of the text, not only on a selection, so each change
-    ''' rewrites both settings and adds two log entries.
+    ''' Runs on each pick from the list (a DropDownList, so nothing can be typed; Mono raises no
+    ''' TextChanged for it), so each pick rewrites both settings and adds two log entries.
     ''' </summary>
-    Private Sub ComboBox11_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox11.TextChanged
+    Private Sub ComboBox11_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox11.SelectedIndexChanged
         'Email Account -Datenkontentyp;Benutzername;Passwort;Port;Authentifizierung
         'Email Account-Datenkontentyp;Benutzername;Passwort;Port;Authentifizierung
         'Daten aus dem File holen: smtp.ch,Domain\gmail.com;passwort;212;true.

@@ -138,9 +138,7 @@ Partial Public Class frmEinstellung
                     Button18.Enabled = False
                     Button19.Enabled = False
                 End If
-                ' Leaving here skips the weekday checkbox update below, so that update only runs
-                ' when no service matched.
-                Exit Sub
+                Exit For
             Else
                 Button20.Enabled = True
                 Button21.Enabled = False

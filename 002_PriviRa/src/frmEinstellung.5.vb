@@ -458,7 +458,8 @@ Partial Public Class frmEinstellung
         ComboBox8.Text = sLine_setAppFile158
         CheckBox7.Checked = sLine_setAppFile159
         CheckBox8.Checked = sLine_setAppFile160
-        Label138.Text = sLine_setAppFile161
+        ' Without a chosen folder (#161 empty) the log is archived in ArchivRoot.
+        Label138.Text = If(sLine_setAppFile161 = "", ArchivRoot, sLine_setAppFile161)
 
         ComboBox7.Text = (sLine_setAppFile156)
 

@@ -65,9 +65,7 @@ Namespace System.ServiceProcess
                     Console.Error.WriteLine("OnStart von " & dienst.ServiceName & " fehlgeschlagen: " & ex.Message)
                     Beenden(ServicesToRun, 1)
                 End Try
-                If ServiceController.DienstStatus(dienst.ServiceName) = ServiceControllerStatus.StartPending Then
-                    ServiceController.Schreiben(dienst.ServiceName, "Status", ServiceControllerStatus.Running.ToString())
-                End If
+                ServiceController.Schreiben(dienst.ServiceName, "Status", ServiceControllerStatus.Running.ToString(), ServiceControllerStatus.StartPending.ToString())
             Next
             Thread.Sleep(Timeout.Infinite)
         End Sub

@@ -157,16 +157,30 @@ Namespace System.ServiceProcess
             Return ""
         End Function
 
-        Friend Shared Sub Schreiben(ByVal name As String, ByVal sSchluessel As String, ByVal sWert As String)
+        ''' <summary>
+        ''' Setzt einen Schlüssel des Eintrags, mit einer Sperre über alle Programme; mit sNurBeiStatus nur,
+        ''' wenn der Eintrag noch diesen Status hat. Die Datei wird ersetzt, Leser sehen sie nie halb.
+        ''' </summary>
+        Friend Shared Sub Schreiben(ByVal name As String, ByVal sSchluessel As String, ByVal sWert As String, Optional ByVal sNurBeiStatus As String = Nothing)
             SyncLock GetType(ServiceController)
-                Dim zeilen As New List(Of String)
-                If File.Exists(Datei(name)) Then zeilen.AddRange(File.ReadAllLines(Datei(name)))
-                zeilen.RemoveAll(Function(z) z.StartsWith(sSchluessel & "="))
-                zeilen.Add(sSchluessel & "=" & sWert)
-                Dim sTemp As String = Datei(name) & "." & Process.GetCurrentProcess().Id & ".tmp"
-                File.WriteAllLines(sTemp, zeilen)
-                If File.Exists(Datei(name)) Then File.Delete(Datei(name))
-                File.Move(sTemp, Datei(name))
+                Using sperre As New FileStream(Datei(name) & ".sperre", FileMode.OpenOrCreate, FileAccess.ReadWrite, FileShare.ReadWrite)
+                    Do
+                        Try
+                            sperre.Lock(0, 1)
+                            Exit Do
+                        Catch ex As IOException
+                            Thread.Sleep(20)
+                        End Try
+                    Loop
+                    Dim zeilen As New List(Of String)
+                    If File.Exists(Datei(name)) Then zeilen.AddRange(File.ReadAllLines(Datei(name)))
+                    If sNurBeiStatus IsNot Nothing AndAlso Not zeilen.Contains("Status=" & sNurBeiStatus) Then Exit Sub
+                    zeilen.RemoveAll(Function(z) z.StartsWith(sSchluessel & "="))
+                    zeilen.Add(sSchluessel & "=" & sWert)
+                    Dim sTemp As String = Datei(name) & "." & Process.GetCurrentProcess().Id & ".tmp"
+                    File.WriteAllLines(sTemp, zeilen)
+                    If File.Exists(Datei(name)) Then File.Replace(sTemp, Datei(name), Nothing) Else File.Move(sTemp, Datei(name))
+                End Using
             End SyncLock
         End Sub
     End Class

@@ -28,7 +28,7 @@ Public Class LokalerServer
                                             s.Write(inhalt, 0, inhalt.Length)
                                         End Using
                                     Loop
-                                Catch ex As SocketException
+                                Catch ex As Exception
                                 End Try
                             End Sub)
         t.IsBackground = True
