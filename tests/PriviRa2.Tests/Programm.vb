@@ -30,6 +30,22 @@ Public Module Programm
         Return ServiceController.GetServices().FirstOrDefault(Function(sc) sc.DisplayName = sName)
     End Function
 
+    ''' <summary>
+    ''' Webserver-Einstellungen in config_setting.ini und config.ini (wie Button16 der Einstellungen),
+    ''' denn fehlt config_setting.ini, ersetzt der Webdienst config.ini durch Standardwerte.
+    ''' </summary>
+    Public Sub Webeinstellungen(ByVal iPort As Integer)
+        For Each sDatei As String In {"config_setting.ini", "config.ini"}
+            Dim ini As New PriviRaWebService.IniReader(Path.Combine(Ordner, sDatei))
+            ini.Write("GENERAL", "IPADDRESS", "127.0.0.1")
+            ini.Write("GENERAL", "Port", CStr(iPort))
+            ini.Write("GENERAL", "WebServerPath", Path.Combine(Ordner, "webservice"))
+            ini.Write("GENERAL", "DefaultPage", "index.html")
+        Next
+        Directory.CreateDirectory(Path.Combine(Ordner, "webservice"))
+        File.WriteAllText(Path.Combine(Ordner, "webservice", "index.html"), "<html>PriviRa2</html>")
+    End Sub
+
     ''' <summary>Zeilen der Protokolldatei acs_log.dat im Programmordner.</summary>
     Public Function Protokollzeilen() As String()
         Dim sDatei As String = Path.Combine(Ordner, "acs_log.dat")

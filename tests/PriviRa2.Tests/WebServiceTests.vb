@@ -51,13 +51,7 @@ Public Class WebServiceTests
     <Fact>
     Public Sub MitPriviRaService_DientSeitenAus_UndEndetMitStop()
         NeueDienste("PriviRaService", "PriviRaWebService")
-        Dim ini As New PriviRaWebService.IniReader(Path.Combine(Ordner, "config.ini"))
-        ini.Write("GENERAL", "IPADDRESS", "127.0.0.1")
-        ini.Write("GENERAL", "Port", "18089")
-        ini.Write("GENERAL", "WebServerPath", Path.Combine(Ordner, "webservice"))
-        ini.Write("GENERAL", "DefaultPage", "index.html")
-        Directory.CreateDirectory(Path.Combine(Ordner, "webservice"))
-        File.WriteAllText(Path.Combine(Ordner, "webservice", "index.html"), "<html>PriviRa2</html>")
+        Webeinstellungen(18089)
 
         Dim dienst As ServiceController = Programm.Dienst("PriviRaService")
         dienst.Start()
