@@ -64,9 +64,8 @@ Partial Module Module1
         If file_web_log.Exists Then
             'Logdatei auslesen
             Dim objReader As StreamReader
-            ' The file is decoded as UTF-7, so it must have been written in that encoding for
-            ' non-ASCII characters to come through unchanged.
-            objReader = New StreamReader(sFile_weblog, System.Text.Encoding.UTF7)
+            ' The file is decoded in the system encoding that SaveLogFile (FileOpen) writes.
+            objReader = New StreamReader(sFile_weblog, System.Text.Encoding.Default)
             Do
                 Dim long_lines As String = objReader.ReadLine
                 ' ReadLine returns Nothing only at the end of the stream. An empty line comes back

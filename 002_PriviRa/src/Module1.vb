@@ -428,8 +428,8 @@ Partial Module Module1
         ListBox.Items.Clear() 'LB leeren
         objFile = New FileInfo(sFile) 'Objekt erzeugen
         If objFile.Exists Then ' auf existenz prüfen
-            ' Reads as UTF-7, while Text_Save reads and writes UTF-8.
-            br = New StreamReader(sFile, System.Text.Encoding.UTF7)
+            ' Reads in the system encoding that SaveLogFile (FileOpen) writes, while Text_Save reads and writes UTF-8.
+            br = New StreamReader(sFile, System.Text.Encoding.Default)
             Do
                 sTextline = br.ReadLine()
                 ' ReadLine returns Nothing only at the end of the file; empty lines still become

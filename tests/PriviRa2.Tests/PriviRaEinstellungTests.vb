@@ -88,6 +88,7 @@ Public Class PriviRaEinstellungTests
             ImFenster(Sub(f)
                           f.TextBox5.Text = iPort.ToString()
                           Druecken(f.Button16)
+                          PriviRa.Module1.SaveLogFile(PriviRa.Module1.sFileLogSet, "5;Prüfung + Ü;Seite")
                           Druecken(f.Button17)
                           Assert.Equal("Running", f.Label23.Text)
                           For Each sSeite As String In {"index.html", "html_dienst_set.html", "html_datei_set.html", "html_ordner_set.html",
@@ -107,6 +108,7 @@ Public Class PriviRaEinstellungTests
                           End Using
                           Assert.Equal(File.ReadAllText(Path.Combine(Datei("webservice"), "index.html")), sIndex)
                           Assert.Contains("html_hardware_set.html", sIndex)
+                          Assert.Contains("""5;Prüfung + Ü;Seite""", sIndex)
                           ' Stoppen (Button18 "Pause" ist im Entwurf verborgen)
                           Druecken(f.Button19)
                           Assert.Equal("Stopped", f.Label23.Text)

@@ -68,15 +68,17 @@ Public Class PriviRaFensterTests
                                Assert.Equal("3", l.listCount.Text)
                                Assert.True(l.Button4.Right <= l.ClientSize.Width AndAlso l.Button4.Bottom <= l.ClientSize.Height)
 
-                               PriviRa.Module1.SaveLogFile(PriviRa.Module1.sFileLogSet, "4;Test;vier")
+                               PriviRa.Module1.SaveLogFile(PriviRa.Module1.sFileLogSet, "4;Prüfung + Ü;vier")
                                l.Button1.PerformClick()
                                Assert.Equal("4", l.listCount.Text)
+                               Assert.Equal("4;Prüfung + Ü;vier", l.ListBox1.Items(3))
 
                                l.ListBox1.SelectedIndex = 1
                                Ereignis(l.ListBox1, "OnClick", EventArgs.Empty)
                                l.Button5.PerformClick()
-                               Assert.Equal({"1;Test;eins", "3;Test;drei", "4;Test;vier"}, File.ReadAllLines(PriviRaFenster.Datei("acs_log.dat")))
+                               Assert.Equal({"1;Test;eins", "3;Test;drei", "4;Prüfung + Ü;vier"}, File.ReadAllLines(PriviRaFenster.Datei("acs_log.dat"), Text.Encoding.Default))
                                Assert.Equal("3", l.listCount.Text)
+                               Assert.Equal("4;Prüfung + Ü;vier", l.ListBox1.Items(2))
 
                                l.Button4.PerformClick()
                                Assert.Matches("^[^;]+;Log gelöscht;Alle Einträge in der Logdatei entfernt\.$", File.ReadAllLines(PriviRaFenster.Datei("acs_log.dat")).Single())
