@@ -50,6 +50,29 @@ Public Module Gui
         Loop
     End Sub
 
+    ''' <summary>Verarbeitet Fensternachrichten, bis die Bedingung erfüllt ist; nach iSekunden schlägt der Test fehl.</summary>
+    Public Sub WartenBis(ByVal bedingung As Func(Of Boolean), Optional ByVal iSekunden As Integer = 20)
+        Dim ende As Date = Date.Now.AddSeconds(iSekunden)
+        Do Until bedingung()
+            If Date.Now > ende Then Throw New TimeoutException("Bedingung nicht erfüllt.")
+            Warten(50)
+        Loop
+    End Sub
+
+    ''' <summary>Löst ein Ereignis aus wie eine Benutzeraktion (geschützte OnX-Methode), für die es keinen öffentlichen Weg gibt.</summary>
+    Public Sub Ereignis(ByVal ziel As Object, ByVal sMethode As String, ByVal e As EventArgs)
+        ziel.GetType().GetMethod(sMethode, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(ziel, {e})
+    End Sub
+
+    ''' <summary>Wählt die Registerkarte, auf der das Steuerelement liegt (nur dort ist es bedienbar).</summary>
+    Public Sub Zeigen(ByVal c As Control)
+        Dim p As Control = c.Parent
+        Do While p IsNot Nothing
+            If TypeOf p Is TabPage Then CType(p.Parent, TabControl).SelectedTab = CType(p, TabPage)
+            p = p.Parent
+        Loop
+    End Sub
+
     Private Sub MeldungenBeantworten(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then

@@ -120,7 +120,7 @@ Public Class PriviRaDiensteTests
                            Dim m = PriviRa.My.MyProject.Forms.frmMonitoring
                            m.Show()
                            m.ButtonDienst1.PerformClick()
-                           WartenBis(Function() m.Panel1.Width = 245)
+                           WartenBis(Function() m.Panel1.Width = 245, 10)
                            Ereignis(m.CheckBoxRestartDienst1, "OnClick", EventArgs.Empty)
                            Ereignis(m.CheckBoxMoDienst1, "OnClick", EventArgs.Empty)
                            m.ComboBox1.Text = "06:30"
@@ -128,10 +128,10 @@ Public Class PriviRaDiensteTests
                            Assert.Equal({"True", "06:30", "True", "False", "False", "False", "False", "False", "False"}, File.ReadAllLines(Datei("app_set.dat")).Skip(57).Take(9))
                            Assert.Equal(Color.Gray, m.ButtonDienst1.BackColor)
                            m.ButtonDienst1.PerformClick()
-                           WartenBis(Function() m.Panel1.Width = 0)
+                           WartenBis(Function() m.Panel1.Width = 0, 10)
 
                            m.ButtonDienst2.PerformClick()
-                           WartenBis(Function() m.Panel2.Width = 245)
+                           WartenBis(Function() m.Panel2.Width = 245, 10)
                            Ereignis(m.CheckBoxRestartDienst2, "OnClick", EventArgs.Empty)
                            Ereignis(m.CheckBoxSoDienst2, "OnClick", EventArgs.Empty)
                            Assert.Equal({"True", "00:00", "False", "False", "False", "False", "False", "False", "True"}, File.ReadAllLines(Datei("app_set.dat")).Skip(66).Take(9))
@@ -148,11 +148,11 @@ Public Class PriviRaDiensteTests
         Gui.Ausfuehren(Sub()
                            Dim m = PriviRa.My.MyProject.Forms.frmMonitoring
                            m.Show()
-                           WartenBis(Function() m.ToolTip1.GetToolTip(m.PictureBox12) = "Überwachungsdienst läuft...ok.")
+                           WartenBis(Function() m.ToolTip1.GetToolTip(m.PictureBox12) = "Überwachungsdienst läuft...ok.", 10)
                            Dienst("PriviRaService", "Stopped")
-                           WartenBis(Function() m.ToolTip1.GetToolTip(m.PictureBox12) = "Überwachungsdienst angehalten!")
+                           WartenBis(Function() m.ToolTip1.GetToolTip(m.PictureBox12) = "Überwachungsdienst angehalten!", 10)
                            File.Delete(Path.Combine(ServiceController.Dienstordner(), "PriviRaService.dienst"))
-                           WartenBis(Function() m.ToolTip1.GetToolTip(m.PictureBox12) = "Überwachungsdienst nicht installiert!")
+                           WartenBis(Function() m.ToolTip1.GetToolTip(m.PictureBox12) = "Überwachungsdienst nicht installiert!", 10)
                            PriviRaFenster.AlleSchliessen()
                        End Sub)
     End Sub
@@ -234,18 +234,5 @@ Public Class PriviRaDiensteTests
         lv.SelectedItems.Clear()
         lv.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = sDienst).Selected = True
         Ereignis(lv, "OnClick", EventArgs.Empty)
-    End Sub
-
-    ''' <summary>Löst ein Ereignis des Steuerelements aus wie eine Benutzeraktion (geschützte OnX-Methode), für die es keinen öffentlichen Weg gibt.</summary>
-    Private Shared Sub Ereignis(ByVal c As Control, ByVal sMethode As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(sMethode, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-
-    Private Shared Sub WartenBis(ByVal bedingung As Func(Of Boolean))
-        Dim ende As Date = Date.Now.AddSeconds(10)
-        Do Until bedingung()
-            If Date.Now > ende Then Throw New System.TimeoutException("Bedingung nicht erreicht.")
-            Gui.Warten(50)
-        Loop
     End Sub
 End Class

@@ -24,7 +24,7 @@ Public Class PriviRaEinstellungTests
                       ' J24: Überwachungsdienst über InstallUtil.exe installieren, Timer1 stellt die Knöpfe.
                       Druecken(f.Button1)
                       Assert.NotNull(Programm.Dienst("PriviRaService"))
-                      WartenBis(Function() Not f.Timer1.Enabled)
+                      WartenBis(Function() Not f.Timer1.Enabled, 60)
                       Assert.Equal("Stopped", f.Label4.Text)
                       Assert.True(f.Button3.Enabled)
                       ' J25: starten, pausieren, fortsetzen, stoppen.
@@ -38,20 +38,20 @@ Public Class PriviRaEinstellungTests
                       Fenstermanager.Aktivieren(f)
                       Druecken(f.Button20)
                       Assert.NotNull(Programm.Dienst("PriviRaWebService"))
-                      WartenBis(Function() Not f.Timer3.Enabled)
+                      WartenBis(Function() Not f.Timer3.Enabled, 60)
                       Assert.Equal("Stopped", f.Label23.Text)
                       Assert.True(f.Button17.Enabled)
                       ' Timer8: Symbole und Knöpfe folgen dem Dienst, auch wenn er anderswo beendet wird.
                       Programm.Dienst("PriviRaService").Stop()
-                      WartenBis(Function() f.ToolTip1.GetToolTip(f.PictureBox1) = "Überwachungsdienst angehalten!")
+                      WartenBis(Function() f.ToolTip1.GetToolTip(f.PictureBox1) = "Überwachungsdienst angehalten!", 60)
                       Assert.True(f.Button3.Enabled)
                       Assert.False(f.Button5.Enabled)
                       Druecken(f.Button21)
                       Assert.Null(Programm.Dienst("PriviRaWebService"))
-                      WartenBis(Function() Not f.Timer4.Enabled)
+                      WartenBis(Function() Not f.Timer4.Enabled, 60)
                       Druecken(f.Button2)
                       Assert.Null(Programm.Dienst("PriviRaService"))
-                      WartenBis(Function() Not f.Timer2.Enabled)
+                      WartenBis(Function() Not f.Timer2.Enabled, 60)
                       Assert.Equal({"Nicht installiert", "Nicht installiert"}, {f.Label4.Text, f.Label23.Text})
                       Assert.True(f.Button1.Enabled)
                   End Sub)
@@ -315,13 +315,13 @@ Public Class PriviRaEinstellungTests
         Directory.CreateDirectory(Path.GetDirectoryName(sProgramm))
         File.Copy("/bin/sleep", sProgramm)
         ImFenster(Sub(f)
-                      WartenBis(Function() f.Label101.Text.EndsWith(" % CPUAuslastung") AndAlso f.Label_Uptime.Text.StartsWith("Up-Time: "))
+                      WartenBis(Function() f.Label101.Text.EndsWith(" % CPUAuslastung") AndAlso f.Label_Uptime.Text.StartsWith("Up-Time: "), 60)
                       Assert.Equal("PriviRaService ist nicht gestartet!", f.ToolTip1.GetToolTip(f.PictureBox7))
                       Dim p As Process = Process.Start(sProgramm, "60")
-                      WartenBis(Function() f.ToolTip1.GetToolTip(f.PictureBox7) = "PriviRaService ist gestartet")
+                      WartenBis(Function() f.ToolTip1.GetToolTip(f.PictureBox7) = "PriviRaService ist gestartet", 60)
                       p.Kill()
                       p.WaitForExit()
-                      WartenBis(Function() f.ToolTip1.GetToolTip(f.PictureBox7) = "PriviRaService ist nicht gestartet!")
+                      WartenBis(Function() f.ToolTip1.GetToolTip(f.PictureBox7) = "PriviRaService ist nicht gestartet!", 60)
                       Assert.Equal("PriviRaWebService (Webserver) ist nicht gestartet!", f.ToolTip1.GetToolTip(f.PictureBox8))
                       ' J45 WMI Win32_MemoryDevice
                       Druecken(f.Button64)
@@ -429,23 +429,6 @@ Public Class PriviRaEinstellungTests
                                PriviRaFenster.AlleSchliessen()
                            End Try
                        End Sub)
-    End Sub
-
-    Private Shared Sub WartenBis(ByVal bedingung As Func(Of Boolean))
-        Dim ende As Date = Date.Now.AddSeconds(60)
-        Do Until bedingung()
-            If Date.Now > ende Then Throw New TimeoutException("Bedingung nicht erfüllt.")
-            Gui.Warten(50)
-        Loop
-    End Sub
-
-    ''' <summary>Wählt die Registerkarte, auf der das Steuerelement liegt (nur dort ist es bedienbar).</summary>
-    Private Shared Sub Zeigen(ByVal c As Control)
-        Dim p As Control = c.Parent
-        Do While p IsNot Nothing
-            If TypeOf p Is TabPage Then CType(p.Parent, TabControl).SelectedTab = CType(p, TabPage)
-            p = p.Parent
-        Loop
     End Sub
 
     Private Shared Sub Druecken(ByVal b As Button)
@@ -574,7 +557,7 @@ Public Class PriviRaEinstellungTests
             Dim w As IntPtr = f.Handle
             XChangeProperty(d, XDefaultRootWindow(d), XInternAtom(d, "_NET_ACTIVE_WINDOW", 0), New IntPtr(33), 32, 0, w, 1)
             XCloseDisplay(d)
-            WartenBis(Function() Form.ActiveForm Is f)
+            WartenBis(Function() Form.ActiveForm Is f, 60)
             Gui.Warten(100)
         End Sub
     End Class

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports Xunit
 
 ''' <summary>
@@ -19,19 +18,6 @@ Public Class PriviRaFensterTests
         m.Show()
         Return m
     End Function
-
-    ''' <summary>Löst ein Ereignis aus, für das es keinen öffentlichen Weg gibt (OnClick, OnLinkClicked).</summary>
-    Private Shared Sub Ereignis(ByVal ziel As Object, ByVal sMethode As String, ByVal e As EventArgs)
-        ziel.GetType().GetMethod(sMethode, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ziel, New Object() {e})
-    End Sub
-
-    ''' <summary>Wählt den Reiter, auf dem das Steuerelement liegt, wie ein Benutzer.</summary>
-    Private Shared Sub Reiter(ByVal c As Control)
-        Do Until TypeOf c Is TabPage
-            c = c.Parent
-        Loop
-        CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
-    End Sub
 
     Private Shared Sub Verweis(ByVal l As LinkLabel)
         Ereignis(l, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(l.Links(0)))
@@ -216,7 +202,7 @@ Public Class PriviRaFensterTests
                                f.frmAboutBox.OKButton.PerformClick()
                                Assert.Equal("frmMonitoring", f.frmEinstellung.Label1.Text)
 
-                               Reiter(f.frmEinstellung.Button33)
+                               Zeigen(f.frmEinstellung.Button33)
                                f.frmEinstellung.Button33.PerformClick()
                                Assert.True(f.frmHelp.Visible)
                                Assert.False(f.frmEinstellung.Visible)
@@ -251,7 +237,7 @@ Public Class PriviRaFensterTests
                                Gui.Antwort = DialogResult.OK
                                Verweis(m.LinkLabel1)
 
-                               Reiter(m.Button25)
+                               Zeigen(m.Button25)
                                m.Button25.PerformClick()
                                Assert.True(f.frmHelpSystemwatcher.Visible)
                                f.frmHelpSystemwatcher.Button1.PerformClick()

@@ -376,11 +376,6 @@ Public Class PriviRaListenTests
         CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
     End Sub
 
-    ''' <summary>Löst ein Ereignis des Steuerelements aus wie eine Benutzeraktion (geschützte OnX-Methode), für die es keinen öffentlichen Weg gibt.</summary>
-    Private Shared Sub Ereignis(ByVal c As Control, ByVal sMethode As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(sMethode, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-
     Private Shared Function Inhalt(ByVal sName As String) As String
         Return File.ReadAllText(Datei(sName)).TrimEnd(ChrW(10), ChrW(13))
     End Function
@@ -393,12 +388,4 @@ Public Class PriviRaListenTests
         File.WriteAllBytes(sDatei, New Byte(iBytes - 1) {})
         Return sDatei
     End Function
-
-    Private Shared Sub WartenBis(ByVal bedingung As Func(Of Boolean))
-        Dim ende As Date = Date.Now.AddSeconds(20)
-        Do Until bedingung() OrElse Date.Now > ende
-            Gui.Warten(50)
-        Loop
-        Assert.True(bedingung(), "Zeit abgelaufen")
-    End Sub
 End Class

@@ -181,12 +181,4 @@ Public Class PriviRaNetzwerkTests
     Private Shared Function Formular(ByVal sName As String) As Form
         Return Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = sName AndAlso f.Visible)
     End Function
-
-    Private Shared Sub WartenBis(ByVal bedingung As Func(Of Boolean))
-        Dim ende As Date = Date.Now.AddSeconds(20)
-        Do Until bedingung() OrElse Date.Now > ende
-            Gui.Warten(50)
-        Loop
-        Assert.True(bedingung(), "Zeit abgelaufen")
-    End Sub
 End Class
