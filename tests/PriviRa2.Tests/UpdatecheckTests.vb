@@ -3,23 +3,29 @@ Imports Xunit
 ''' <summary>U1-U3: Versionsprüfung und Download über den Proxy des Steuerelements (lokaler Server auf 127.0.0.1), Versionsdatei.</summary>
 Public Class UpdatecheckTests
 
+    ''' <summary>Zeigt das Steuerelement in einem Formular und klickt "prüfen" über den Proxy des lokalen Servers (auf dem Oberflächen-Thread).</summary>
+    Private Function Geprueft(ByVal server As LokalerServer) As updatecheck.Updatechecker
+        Dim f As New Form()
+        Dim uc As New updatecheck.Updatechecker()
+        f.Controls.Add(uc)
+        f.Show()
+        uc.Aufrufer = Me
+        uc.checkurl = "http://privira2version.vendor.example/privira2_version.txt"
+        uc.useProxy = True
+        uc.Proxy = server.Adresse
+        CType(uc.Controls.Find("btn_check", True)(0), Button).PerformClick()
+        Return uc
+    End Function
+
     ''' <summary>Klickt "prüfen" über den Proxy; gibt Label1, Label2, btn_download.Enabled, newversion und die Anfragezeile zurück.</summary>
     Private Function Pruefen(ByVal sOnlineVersion As String) As Object()
         Dim ergebnis() As Object = Nothing
         Using server As New LokalerServer(Text.Encoding.ASCII.GetBytes(sOnlineVersion & vbCrLf & "1067625" & vbCrLf))
             Gui.Ausfuehren(Sub()
-                               Dim f As New Form()
-                               Dim uc As New updatecheck.Updatechecker()
-                               f.Controls.Add(uc)
-                               f.Show()
-                               uc.Aufrufer = Me
-                               uc.checkurl = "http://privira2version.vendor.example/privira2_version.txt"
-                               uc.useProxy = True
-                               uc.Proxy = server.Adresse
-                               CType(uc.Controls.Find("btn_check", True)(0), Button).PerformClick()
+                               Dim uc As updatecheck.Updatechecker = Geprueft(server)
                                ergebnis = {uc.Controls.Find("Label1", True)(0).Text, uc.Controls.Find("Label2", True)(0).Text,
                                            uc.Controls.Find("btn_download", True)(0).Enabled, uc.newversion(Me, uc.Proxy), Nothing}
-                               f.Close()
+                               uc.FindForm().Close()
                            End Sub)
             ergebnis(4) = server.Anfragen(0)
         End Using
@@ -66,21 +72,13 @@ Public Class UpdatecheckTests
         Dim sStatus As String = Nothing
         Dim server As New LokalerServer(Text.Encoding.ASCII.GetBytes("2.0.0.0" & vbCrLf & "1067625" & vbCrLf))
         Gui.Ausfuehren(Sub()
-                           Dim f As New Form()
-                           Dim uc As New updatecheck.Updatechecker()
-                           f.Controls.Add(uc)
-                           f.Show()
-                           uc.Aufrufer = Me
-                           uc.checkurl = "http://privira2version.vendor.example/privira2_version.txt"
-                           uc.useProxy = True
-                           uc.Proxy = server.Adresse
-                           CType(uc.Controls.Find("btn_check", True)(0), Button).PerformClick()
+                           Dim uc As updatecheck.Updatechecker = Geprueft(server)
                            server.Dispose()
                            Gui.Meldungen.Clear()
                            SpeichernBeantworten(uc, sZiel)
                            CType(uc.Controls.Find("btn_download", True)(0), Button).PerformClick()
                            sStatus = uc.labelStatusOnlineCheck
-                           f.Close()
+                           uc.FindForm().Close()
                        End Sub)
         Assert.Equal("Download nicht erfolgreich beendet.", sStatus)
         Assert.Contains("ConnectFailure", Gui.Meldungen.Single())
