@@ -14,6 +14,8 @@ Partial Module Module1
     ''' not measure the work done.
     ''' </summary>
     Public Sub html_code_write()
+        ' The pages show the saved settings, not the values read when a window was loaded.
+        appset_read()
         frmEinstellung.ProgressBar3.Value = 10
         If Not File.Exists(sWebRoot & "\index.html") Then
             'Die Datei index.html kann nicht gefunden werden. Sie wird neu geschrieben.

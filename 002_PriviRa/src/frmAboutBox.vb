@@ -37,6 +37,6 @@ Public Class frmAboutBox
     End Sub
 
     Private Sub frmAboutBox_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Me.NoFormCloseButton(Form.ActiveForm.Handle.ToInt32)
+        Me.NoFormCloseButton(Me.Handle.ToInt32)
     End Sub
 End Class

@@ -238,7 +238,7 @@ Public Class frmDatei
     End Sub
 
     Private Sub frmDatei_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Me.NoFormCloseButton(Form.ActiveForm.Handle.ToInt32)
+        Me.NoFormCloseButton(Me.Handle.ToInt32)
     End Sub
 
     Private Sub Button37_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button37.Click

@@ -73,6 +73,6 @@ Public Class frmDateisystem
     End Sub
 
     Private Sub frmDateisystem_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Me.NoFormCloseButton(Form.ActiveForm.Handle.ToInt32)
+        Me.NoFormCloseButton(Me.Handle.ToInt32)
     End Sub
 End Class

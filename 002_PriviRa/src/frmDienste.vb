@@ -316,7 +316,7 @@ err1:
     ''' </summary>
     Private Sub frmDienste_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         'Without Close Button control buttom
-        Call Me.NoFormCloseButton(Form.ActiveForm.Handle.ToInt32)
+        Call Me.NoFormCloseButton(Me.Handle.ToInt32)
 
     End Sub
 

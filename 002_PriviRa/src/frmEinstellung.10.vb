@@ -77,8 +77,8 @@ Partial Public Class frmEinstellung
         ' Input of zero or one character skips formatting and is written exactly as typed.
         If Len(TextBox5.Text) > 1 Then
             ' FormatNumber is called with no decimals, no leading digit and no digit grouping, so
-            ' a port like 8080 is stored as "8080", not "8.080".
-            TextBox5.Text = FormatNumber(TextBox5.Text, 0, TriState.False, TriState.UseDefault, TriState.False)
+            ' a port like 8080 is stored as "8080", not "8.080". Text that is no number gives "".
+            TextBox5.Text = If(IsNumeric(TextBox5.Text), FormatNumber(TextBox5.Text, 0, TriState.False, TriState.UseDefault, TriState.False), "")
             ' An empty formatting result falls back to port 80 before any value is written to the
             ' ini.
             If TextBox5.Text = "" Then

@@ -104,7 +104,7 @@ Partial Public Class frmEinstellung
     End Sub
 
     Private Sub frmEinstellung_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Me.NoFormCloseButton(Form.ActiveForm.Handle.ToInt32)
+        Me.NoFormCloseButton(Me.Handle.ToInt32)
 
         ' The New instance is replaced by the loop variable before it is used.
         Dim sc As New ServiceProcess.ServiceController

@@ -123,7 +123,7 @@ Partial Public Class frmEinstellung
     ''' </summary>
     Private Sub TextBox1_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Validated
         If File.Exists(sFileAppSet) Then
-            If sLine_setAppFile52 = TextBox1.Text Then
+            If sLine_setAppFile52.ToString = TextBox1.Text Then
             Else
                 Text_Save(TextBox1.Text, sFileAppSet, 51)
                 SaveLogFile(sFileLogSet, DateTime.Now & ";" & "Überwachungseinstellung" & ";" & "Anzahl gleiche Fehlermeldung geändert, jetzt neu" & " " & "<" & TextBox1.Text & ">.")

@@ -66,6 +66,6 @@ Public Class frmFernwartungService
     End Sub
 
     Private Sub frmFernwartungService_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Me.NoFormCloseButton(Form.ActiveForm.Handle.ToInt32)
+        Me.NoFormCloseButton(Me.Handle.ToInt32)
     End Sub
 End Class

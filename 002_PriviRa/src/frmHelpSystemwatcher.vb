@@ -19,6 +19,6 @@ Public Class frmHelpSystemwatcher
     End Sub
 
     Private Sub frmHelpSystemwatcher_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Me.NoFormCloseButton(Form.ActiveForm.Handle.ToInt32)
+        Me.NoFormCloseButton(Me.Handle.ToInt32)
     End Sub
 End Class

@@ -49,6 +49,6 @@ Public Class frmInputBox_setting_konto
     End Sub
 
     Private Sub frmInputBox_setting_konto_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Me.NoFormCloseButton(Form.ActiveForm.Handle.ToInt32)
+        Me.NoFormCloseButton(Me.Handle.ToInt32)
     End Sub
 End Class

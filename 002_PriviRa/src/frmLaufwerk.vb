@@ -120,9 +120,9 @@ Public Class frmLaufwerk
     End Sub
     Private Sub frmLaufwerk_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' Activated fires every time the form regains focus, so the removal is repeated.
-        ' Form.ActiveForm is this form at that moment. Once the entry is gone, RemoveMenu just
+        ' Me is the form being activated. Once the entry is gone, RemoveMenu just
         ' finds nothing to remove.
-        NoFormCloseButton(Form.ActiveForm.Handle.ToInt32)
+        NoFormCloseButton(Me.Handle.ToInt32)
     End Sub
 
     Private Sub frmLaufwerk_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

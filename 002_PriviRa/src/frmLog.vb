@@ -65,7 +65,7 @@ Public Class frmLog
     Private Sub frmLog_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' This runs on every activation. Once the close item is gone, RemoveMenu finds nothing to
         ' remove and returns 0, which is ignored here.
-        NoFormCloseButton(Form.ActiveForm.Handle.ToInt32)
+        NoFormCloseButton(Me.Handle.ToInt32)
     End Sub
 
     Private Sub frmLog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

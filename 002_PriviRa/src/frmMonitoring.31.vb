@@ -376,7 +376,7 @@ Partial Public Class frmMonitoring
         End If
     End Sub
 
-    Private Sub ComboBox_konto_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox_konto.TextChanged
+    Private Sub ComboBox_konto_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox_konto.SelectedIndexChanged
         If ComboBox_konto.Text = "" Then
             Button18.Enabled = False
             Button20.Enabled = False

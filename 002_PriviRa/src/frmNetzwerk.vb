@@ -42,7 +42,21 @@ Public Class frmNetzwerk
         mToSec = CInt(cboTimeOut.SelectedItem) * 1000
         ShowText("> Ping.SendAsync(" & txtHostIP.Text & ")")
         ' mUserToken reaches PingCompleted as e.UserState; the handler does not read it.
-        mPing.SendAsync(txtHostIP.Text, mToSec, CObj(mUserToken))
+        Try
+            mPing.SendAsync(txtHostIP.Text, mToSec, CObj(mUserToken))
+        Catch ex As Exception
+            ' A name that does not resolve can fail here at once (Mono) instead of in PingCompleted;
+            ' the device is then shown as unreachable, as there.
+            LabelPingOK.Visible = True
+            LabelPingOK.Text = "Gerät nicht ereichbar..."
+            LabelPingOK.BackColor = Color.LightCoral
+            TextBoxBemerkung.Enabled = True
+            ComboBox1.Enabled = True
+            Button1.Enabled = True
+            ShowText(ex.Message)
+            cmdPing.Text = mCmdText(0)
+            Exit Sub
+        End Try
         ' The caption shows "Cancel" while a ping is outstanding. cmdPing_Click uses the caption
         ' to decide whether to cancel first.
         cmdPing.Text = mCmdText(1)
@@ -244,8 +258,8 @@ Public Class frmNetzwerk
     End Sub
 
     Private Sub frmNetzwerk_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
-        ' Runs on every activation and passes the handle of Form.ActiveForm.
-        NoFormCloseButton(Form.ActiveForm.Handle.ToInt32)
+        ' Runs on every activation and passes the handle of this form.
+        NoFormCloseButton(Me.Handle.ToInt32)
     End Sub
 
     Private Sub frmNetzwerk_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load

@@ -17,7 +17,7 @@ Public Class frmUpdate
 
     End Function
     Private Sub frmUpdate_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Me.NoFormCloseButton(ActiveForm.Handle.ToInt32)
+        Me.NoFormCloseButton(Me.Handle.ToInt32)
     End Sub
     Private Sub frmUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Height = 141

@@ -357,6 +357,23 @@ Public Class PriviRaEinstellungTests
     End Sub
 
     <Fact>
+    Public Sub Fehleingaben_LeereAnzahlMeldungenUndPortMitBuchstaben_WerdenZuStandardwerten()
+        Vorbereiten()
+        ImFenster(Sub(f)
+                      Eingeben(f, f.TextBox1, "")
+                      Assert.Equal("3", f.TextBox1.Text)
+                      f.TextBox5.Text = "18a81"
+                      Druecken(f.Button16)
+                      Assert.Equal("80", f.TextBox5.Text)
+                      Assert.Equal(2, Gui.Meldungen.Count)
+                      Assert.StartsWith("Es muss eine Zahl sein", Gui.Meldungen(0))
+                      Assert.StartsWith("Achtung, weil Sie für Port falsche Zeichen", Gui.Meldungen(1))
+                  End Sub)
+        Assert.Equal("3", File.ReadAllLines(Datei("app_set.dat"))(51))
+        Assert.Equal("80", New PriviRa.IniReader(Datei("config.ini")).ReadString("GENERAL", "Port"))
+    End Sub
+
+    <Fact>
     Public Sub Testmail_OhneMarkiertenEmpfaenger_VerlangtAuswahlUndSendetNichts()
         Vorbereiten()
         Using smtp As New SmtpServer()
@@ -385,9 +402,10 @@ Public Class PriviRaEinstellungTests
     End Sub
 
     <Fact>
-    Public Sub Statusseiten_OhnePriviRaService_WebdienstBleibtAus_OhneProtokollHinweisImText()
+    Public Sub Statusseiten_OhnePriviRaService_WebdienstBleibtAus_OhneProtokollHinweisImText_MitGespeichertemBetreff()
         Vorbereiten("PriviRaService", "PriviRaWebService")
         ImFenster(Sub(f)
+                      Eingeben(f, f.TextBoxBetreff, "Neuer Betreff")
                       Gui.Meldungen.Clear()
                       Druecken(f.Button17)
                       Assert.StartsWith("PriviRaWebService Dienst kann nicht gestartet werden.", Gui.Meldungen.Single())
@@ -398,6 +416,27 @@ Public Class PriviRaEinstellungTests
         Dim sIndex As String = File.ReadAllText(Path.Combine(Datei("webservice"), "index.html"))
         Assert.Contains("PriviRaWebService: Achtung, Protokolldatei nicht vorhanden", sIndex)
         Assert.DoesNotContain("vbNewLine", sIndex)
+        Assert.Contains("<p>Betreff : Neuer Betreff</p>", sIndex)
+    End Sub
+
+    ''' <summary>
+    ''' Schließt ein Dialog, meldet Mono unter einem Fenstermanager dem Besitzer Activated, während
+    ''' Form.ActiveForm noch Nothing ist: jeder Activated-Handler entfernt den Schließen-Eintrag dann ohne Absturz.
+    ''' </summary>
+    <Fact>
+    Public Sub Activated_OhneAktivesFenster_BeendetPriviRaNicht()
+        Vorbereiten()
+        Gui.Ausfuehren(Sub()
+                           Fenstermanager.Aktivieren(Nothing)
+                           For Each t As Type In {GetType(PriviRa.frmDienste), GetType(PriviRa.frmEinstellung), GetType(PriviRa.frmLaufwerk), GetType(PriviRa.frmLog),
+                                                  GetType(PriviRa.frmNetzwerk), GetType(PriviRa.frmOrdner), GetType(PriviRa.frmUpdate), GetType(PriviRa.frmAboutBox),
+                                                  GetType(PriviRa.frmDatei), GetType(PriviRa.frmDateisystem), GetType(PriviRa.frmFernwartungService), GetType(PriviRa.frmHelp),
+                                                  GetType(PriviRa.frmHelpSystemwatcher), GetType(PriviRa.frmInputBox_setting_konto)}
+                               Using f As Form = CType(Activator.CreateInstance(t), Form)
+                                   Ereignis(f, "OnActivated", EventArgs.Empty)
+                               End Using
+                           Next
+                       End Sub)
     End Sub
 
     ' ---- Hilfen ----
@@ -543,6 +582,7 @@ Public Class PriviRaEinstellungTests
     ''' <summary>
     ''' Xvfb hat keinen Fenstermanager, so wird kein Fenster aktiv und Activated nie gemeldet. Wie ein
     ''' Fenstermanager setzt dies _NET_ACTIVE_WINDOW am Wurzelfenster; Mono meldet dem Formular dann Activated.
+    ''' Nothing: kein Fenster aktiv (Form.ActiveForm ist Nothing).
     ''' </summary>
     Private NotInheritable Class Fenstermanager
         Private Declare Function XOpenDisplay Lib "libX11.so.6" (ByVal name As IntPtr) As IntPtr
@@ -554,7 +594,7 @@ Public Class PriviRaEinstellungTests
 
         Public Shared Sub Aktivieren(ByVal f As Form)
             Dim d As IntPtr = XOpenDisplay(IntPtr.Zero)
-            Dim w As IntPtr = f.Handle
+            Dim w As IntPtr = If(f Is Nothing, IntPtr.Zero, f.Handle)
             XChangeProperty(d, XDefaultRootWindow(d), XInternAtom(d, "_NET_ACTIVE_WINDOW", 0), New IntPtr(33), 32, 0, w, 1)
             XCloseDisplay(d)
             WartenBis(Function() Form.ActiveForm Is f, 60)

@@ -12,7 +12,7 @@ Public Class PriviRaNetzwerkTests
     Private Const Fehlt As String = "nichtda.invalid"
 
     <Fact>
-    Public Sub J13_NetzwerkDurchsuchen_Geraet127001MitMacDiesesRechnersHinzufuegen()
+    Public Sub J13_NetzwerkDurchsuchen_Geraet127001MitMacDiesesRechnersHinzufuegen_UnbekanntenNamenNachRueckfrage()
         PriviRaFenster.DatenLoeschen()
         Dim sMac As String = Nothing
         Gui.Ausfuehren(Sub()
@@ -31,6 +31,19 @@ Public Class PriviRaNetzwerkTests
                            n.Button2.PerformClick()
                            Assert.Equal("127.0.0.1", m.ListView4.Items(0).Text)
                            sMac = Split(m.ListView4.Items(0).SubItems(2).Text, " | ")(0)
+                           ' Ein Name, der nicht aufgelöst wird: nicht erreichbar, nach Rückfrage hinzugefügt.
+                           m.Button14.PerformClick()
+                           n = PriviRa.My.MyProject.Forms.frmNetzwerk
+                           WartenBis(Function() n.Visible)
+                           n.txtHostIP.Text = Fehlt
+                           n.cmdPing.PerformClick()
+                           Assert.Equal({"Gerät nicht ereichbar...", "Ping"}, {n.LabelPingOK.Text, n.cmdPing.Text})
+                           WartenBis(Function() n.Button2.Enabled)
+                           Gui.Antwort = DialogResult.Yes
+                           n.Button2.PerformClick()
+                           Gui.Antwort = DialogResult.OK
+                           Assert.Equal(Fehlt, m.ListView4.Items(1).Text)
+                           Assert.EndsWith(" nicht erreichbar.", m.ListView4.Items(1).SubItems(2).Text)
                            PriviRaFenster.AlleSchliessen()
                        End Sub)
         Assert.Contains(sMac, Macs())
@@ -102,9 +115,10 @@ Public Class PriviRaNetzwerkTests
 
     ''' <summary>J16 Herunterfahren/Neustart und J17 Wake on LAN: in der Demo liegt Panel_fernwartung_demo über allen Schaltflächen der Fernwartung (18, 20, 27, auch 21 und 31).</summary>
     <Fact>
-    Public Sub J16_J17_FernwartungInDerDemo_SchaltflaechenAbgedeckt()
+    Public Sub J16_J17_FernwartungInDerDemo_SchaltflaechenAbgedeckt_KontoWaehlbar()
         Gui.Ausfuehren(Sub()
                            Dim m = GeraetAuswaehlen("127.0.0.1;Server;" & Macs()(0) & " | ;580;0;True")
+                           File.WriteAllText(Datei("konto.dat"), PriviRa.Module1.SimpleCrypt("Admin;verwalter;geheim") & vbLf)
                            Assert.Equal(Macs()(0), m.Label_mac.Text)
                            m.FernwartungToolStripMenuItem.PerformClick()
                            Assert.True(m.Panel16.Visible)
@@ -116,6 +130,9 @@ Public Class PriviRaNetzwerkTests
                            Next
                            Assert.False(m.Button18.Enabled)
                            Assert.False(m.Button20.Enabled)
+                           ' Der Weg einer Vollversion: Konto aus der Liste wählen.
+                           m.ComboBox_konto.SelectedIndex = 0
+                           Assert.Equal("Bemerkung: Admin" & vbCrLf & "Benutzername: verwalter" & vbCrLf & "Passwort: geheim", m.Label_combobox_konto_select.Text)
                            PriviRaFenster.AlleSchliessen()
                        End Sub)
     End Sub
