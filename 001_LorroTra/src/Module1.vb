@@ -8,11 +8,10 @@ Imports System.ServiceProcess
 ''' </summary>
 Module Module1
     ''' <summary>
-    ''' The folder is cut from the command line up to its last backslash, and the quotes are then
-    ''' removed. For example, a command line of "C:\Tools\app.exe" gives C:\Tools\config.ini.
+    ''' The folder is the one that holds the executable. For example, an executable at
+    ''' C:\Tools\app.exe gives C:\Tools\config.ini.
     ''' </summary>
-    Private ini As New IniReader(Replace(Mid(Environment.CommandLine, 1, InStrRev(Environment.CommandLine, "\") - 1) _
-                 & "\config.ini", """", ""))
+    Private ini As New IniReader(Application.StartupPath & "\config.ini")
 
     ''' <summary>
     ''' Action that IsAppRunning applies to the first matching process. DoNothing only tests whether
@@ -267,7 +266,7 @@ Module Module1
     Public Sub WriteAndOpenInNotepad(ByVal pContent As String, ByVal sFileNameTXT As String)
 
         ' Step 1: Create temp file path
-        Dim filePath As String = System.IO.Path.GetTempFileName & sFileNameTXT
+        Dim filePath As String = System.IO.Path.Combine(System.IO.Path.GetTempPath, System.IO.Path.GetRandomFileName & sFileNameTXT)
 
         ' Step 2: Write to temp file
         System.IO.File.WriteAllText(filePath, pContent, _
@@ -646,6 +645,7 @@ Module Module1
     Public Sub appset_read()
         ' StreamReader erzeugen
         Dim reader As New StreamReader(sFileAppSet)
+        Try
 
         ' Die Zeilen der Reihe nach lesen
         sLine_setAppFile1 = reader.ReadLine
@@ -815,8 +815,10 @@ Module Module1
         sLine_setAppFile155 = reader.ReadLine
         sLine_setAppFile156 = reader.ReadLine
 
+        Finally
         ' StreamReader schließen
         reader.Close()
+        End Try
     End Sub
 
     ''' <summary>
