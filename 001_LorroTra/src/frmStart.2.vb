@@ -409,7 +409,7 @@ L0:
                                 MsgBox(sFileTaskman_config & vbCrLf & "nicht vorhanden! Einstellung kann nicht gespeichert werden. Beenden Sie das Programm und starten es neu.", vbInformation)
                             End If
                             oService.Stop()
-                            oService.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
+                            WarteAufDienstStatus(oService, ServiceControllerStatus.Stopped)
                             sLineService = oService.Status.ToString
                             DienstDateienTempDelet()
                             TaskmanServiceBeenden = "beenden"
@@ -443,9 +443,8 @@ L0:
             If (oService.DisplayName = "PriviRaWebService") Then
                 If oService.Status = ServiceControllerStatus.Paused Then
                     oService.Continue()
-                    ' No timeout is given, so the UI thread waits until the service reports
-                    ' Running.
-                    oService.WaitForStatus(ServiceControllerStatus.Running)
+                    ' The UI thread waits at most 8 seconds for the service to report Running.
+                    WarteAufDienstStatus(oService, ServiceControllerStatus.Running)
                     If File.Exists(sFileAppSet) Then
                         If sLine_setAppFile153 = True Then
                             Text_Save("False", sFileAppSet, 152)
@@ -489,7 +488,7 @@ L0:
                                             MsgBox(sFileTaskman_config & vbCrLf & "nicht vorhanden! Einstellung kann nicht gespeichert werden. Beenden Sie das Programm und starten es neu.", vbInformation)
                                         End If
                                         oService2.Stop()
-                                        oService2.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
+                                        WarteAufDienstStatus(oService2, ServiceControllerStatus.Stopped)
                                     Case MsgBoxResult.No
                                 End Select
                             Else

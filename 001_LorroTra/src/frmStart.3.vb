@@ -74,10 +74,10 @@ Partial Public Class frmStart
                             '''#Dienst stoppen
                             sc.Stop()
                             '''#Wait
-                            sc.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
+                            WarteAufDienstStatus(sc, ServiceProcess.ServiceControllerStatus.Stopped)
                             slabelstart = sc.Status.ToString
                             ' Temporary service files are removed only after the wait for Stopped
-                            ' has returned.
+                            ' has returned or run out.
                             DienstDateienTempDelet()
                             Exit For
                         Case MsgBoxResult.No
@@ -90,7 +90,15 @@ Partial Public Class frmStart
         Exit Sub
 L0:
         If slabelstart = "Dienst wird gestartet..." Then
+            MsgBox("PriviRaService Überwachungsdienst kann nicht gestartet werden. Dienst ist deaktiviert, der Dienst ist bereits am starten oder die Anmelde Informationen vom PriviRaService - Dienst stimmen nicht weil der Benutzername nicht vorhanden ist oder das Passwort falsch ist.", vbInformation, "PriviRa Überwachungsdienst")
         End If
+    End Sub
+
+    Private Sub WarteAufDienstStatus(ByVal sc As System.ServiceProcess.ServiceController, ByVal status As System.ServiceProcess.ServiceControllerStatus)
+        Try
+            sc.WaitForStatus(status, TimeSpan.FromMilliseconds(8000))
+        Catch ex As System.ServiceProcess.TimeoutException
+        End Try
     End Sub
 
     Private Sub PriviRa2WebDienstToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PriviRa2WebDienstToolStripMenuItem.Click
@@ -102,9 +110,9 @@ L0:
             If String.Compare(sc.DisplayName, "PriviRaWebService", False) = 0 Then
                 If sc.Status = ServiceProcess.ServiceControllerStatus.Paused Then
                     sc.Continue()
-                    ' Without a timeout this wait blocks the UI thread until the service reports
+                    ' This wait holds the UI thread at most 8 seconds for the service to report
                     ' Running.
-                    sc.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running)
+                    WarteAufDienstStatus(sc, ServiceProcess.ServiceControllerStatus.Running)
                     ' After a resume the value at index 152 of sFileAppSet is reset to False, but
                     ' only when sLine_setAppFile153 is True. A missing file only produces a
                     ' message.
@@ -147,7 +155,7 @@ L0:
                                             MsgBox(sFileTaskman_config & vbCrLf & "nicht vorhanden! Einstellung kann nicht gespeichert werden. Beenden Sie das Programm und starten es neu.", MsgBoxStyle.Information)
                                         End If
                                         sc.Stop()
-                                        sc.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
+                                        WarteAufDienstStatus(sc, ServiceProcess.ServiceControllerStatus.Stopped)
                                     ' No leaves only the inner loop, and the outer loop then
                                     ' continues its scan.
                                     Case MsgBoxResult.No
@@ -316,9 +324,8 @@ L0:
                 If String.Compare(sc.DisplayName, "PriviRaWebService", False) = 0 Then
                     If sc.Status = ServiceProcess.ServiceControllerStatus.Paused Then
                         sc.Continue()
-                        ' The same unbounded wait runs inside a timer tick, so the form does not
-                        ' respond until the service reports Running.
-                        sc.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running)
+                        ' The same wait of at most 8 seconds runs inside a timer tick.
+                        WarteAufDienstStatus(sc, ServiceProcess.ServiceControllerStatus.Running)
                         If System.IO.File.Exists(sFileAppSet) Then
                             If sLine_setAppFile153 = True Then
                                 Text_Save("False", sFileAppSet, 152)
