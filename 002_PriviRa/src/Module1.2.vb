@@ -536,11 +536,9 @@ Module Module1
                 End If
             End With
             SmtpClient = New System.Net.Mail.SmtpClient(Emailserver)
-            ' Port and Timeout both go through Int16, so neither may exceed 32767. A timeout of
-            ' 30000 (30 seconds) works, while 60000 throws OverflowException; the Catch below then
-            ' reports the mail as not sent.
-            SmtpClient.Port = Convert.ToInt16(Port)
-            SmtpClient.Timeout = Convert.ToInt16(Timeout)
+            ' Port and Timeout are passed on as given; Timeout is in milliseconds.
+            SmtpClient.Port = Port
+            SmtpClient.Timeout = Timeout
             SmtpClient.Credentials = _
                 New System.Net.NetworkCredential( _
                     Username, _
@@ -559,6 +557,8 @@ Module Module1
             frmEinstellung.LabelSelectText.Text = Empfänger
             frmEinstellung.LabelSelectText.ForeColor = Color.Red
             frmEinstellung.ToolTip1.SetToolTip(frmEinstellung.LabelSelectText, "Test E-Mail konnte nicht gesendet werden!.")
+        Finally
+            MailMessage.Dispose()
         End Try
     End Sub
 

@@ -41,9 +41,9 @@ Partial Public Class frmEinstellung
             message_ = "Um eine Testnachricht zu senden müssen Sie unten in der Empfängerliste einen Empfänger markieren."
             MsgBox(message_, MsgBoxStyle.Information, "Testnachricht")
         Else
-            ' Port and timeout go through Convert.ToInt16, so each must be a whole number from
-            ' -32768 to 32767 or the conversion throws before Email is called.
-            Call Email(TextBoxAbsender.Text, TextBoxForm.Text, label_empfänger, TextBoxBetreff.Text, TextBoxNachrichtentext.Text, ComboBoxPriority.Text, TextBoxEmailserver.Text, Convert.ToInt16(TextBoxPort.Text), Convert.ToInt16(TextBoxTimeout.Text), TextBoxUsername.Text, TextBoxPassword.Text)
+            ' Port and timeout go through Convert.ToInt32, so each must be a whole number or the
+            ' conversion throws before Email is called.
+            Call Email(TextBoxAbsender.Text, TextBoxForm.Text, label_empfänger, TextBoxBetreff.Text, TextBoxNachrichtentext.Text, ComboBoxPriority.Text, TextBoxEmailserver.Text, Convert.ToInt32(TextBoxPort.Text), Convert.ToInt32(TextBoxTimeout.Text), TextBoxUsername.Text, TextBoxPassword.Text)
             ' In this method the checkbox only chooses which log text is written.
             If CheckBox5.Checked = True Then
                 Call SaveLogFile(sFileLogSet, Date.Now & ";" & "E-Mail Einstellung" & ";" & "Testnachricht wurde mit Systemprotokoll Anhang gesendet.")

@@ -248,6 +248,8 @@ Public Class PriviRaEinstellungTests
                           Eingeben(f, f.TextBoxAbsender, "privira@beispiel.ch")
                           Eingeben(f, f.TextBoxEmailserver, "127.0.0.1")
                           Eingeben(f, f.TextBoxPort, smtp.Port.ToString())
+                          ' Eine Minute, mehr als ein Int16 fasst.
+                          Eingeben(f, f.TextBoxTimeout, "60000")
                           Eingeben(f, f.TextBoxBetreff, "PriviRa2 Testnachricht")
                           Eingabe("admin@beispiel.ch", Sub() Druecken(f.Button7))
                           Auswaehlen(f.ListBox1, 0)
