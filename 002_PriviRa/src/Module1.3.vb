@@ -476,7 +476,9 @@ Partial Module Module1
     Public Sub priviraService_status()
         priviraDienst_gestartet_status = ""
         Dim serviceController As ServiceController = New ServiceController
-        For Each serviceController In ServiceController.GetServices
+        Dim services() As ServiceController = ServiceController.GetServices
+        Try
+        For Each serviceController In services
             If serviceController.DisplayName = "PriviRaService" Then
                 If serviceController.Status = ServiceControllerStatus.Running Then
                     priviraDienst_gestartet_ja_nein = True
@@ -497,12 +499,19 @@ Partial Module Module1
                 priviraDienst_gestartet_status = "nicht_installiert"
             End If
         Next
+        Finally
+            For Each sc As ServiceController In services
+                sc.Dispose()
+            Next
+        End Try
     End Sub
 
     Public Sub priviraWebService_status()
         priviraWebDienst_gestartet_status = ""
         Dim serviceController As ServiceController = New ServiceController
-        For Each serviceController In ServiceController.GetServices
+        Dim services() As ServiceController = ServiceController.GetServices
+        Try
+        For Each serviceController In services
             If serviceController.DisplayName = "PriviRaWebService" Then
                 If serviceController.Status = ServiceControllerStatus.Running Then
                     priviraWebDienst_gestartet_ja_nein = True
@@ -523,5 +532,10 @@ Partial Module Module1
                 priviraWebDienst_gestartet_status = "nicht_installiert"
             End If
         Next
+        Finally
+            For Each sc As ServiceController In services
+                sc.Dispose()
+            Next
+        End Try
     End Sub
 End Module

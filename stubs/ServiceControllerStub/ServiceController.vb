@@ -27,6 +27,8 @@ Namespace System.ServiceProcess
     End Class
 
     Public Class ServiceController
+        Inherits System.ComponentModel.Component
+
         Private sName As String
         Private bStatusGelesen As Boolean
         Private eStatus As ServiceControllerStatus
