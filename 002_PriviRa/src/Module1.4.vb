@@ -16,9 +16,10 @@ Partial Module Module1
     ''' this file must keep exactly this order.
     ''' </summary>
     Sub appset_read()
-        ' No Try here. A line that cannot be converted by the CType calls below raises the
-        ' exception to the caller before Close is reached.
+        ' A line that cannot be converted by the CType calls below raises the exception to the
+        ' caller. The Finally block still closes the reader.
         Dim read1 As StreamReader = New StreamReader(sFileAppSet)
+        Try
         sLine_setAppFile1 = read1.ReadLine
         sLine_setAppFile2 = read1.ReadLine
         sLine_setAppFile3 = read1.ReadLine
@@ -183,7 +184,9 @@ Partial Module Module1
         sLine_setAppFile160 = CType(read1.ReadLine, Boolean)
         sLine_setAppFile161 = read1.ReadLine
 
-        read1.Close()
+        Finally
+            read1.Close()
+        End Try
     End Sub
 
     ''' <summary>
