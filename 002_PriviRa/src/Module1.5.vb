@@ -86,6 +86,7 @@ Partial Module Module1
     Public Function GetFreeMemory() As Single
         ' A new counter is made on each call. "Available MBytes" is an instantaneous value, so the
         ' first read is already meaningful.
+        If perfCounterMem IsNot Nothing Then perfCounterMem.Dispose()
         perfCounterMem = New PerformanceCounter("Memory", "Available MBytes")
         Return perfCounterMem.NextValue
     End Function
@@ -256,6 +257,7 @@ Partial Module Module1
 
         ' Example: 93784 seconds gives 1 day, 2 hours, 3 minutes and 4 seconds.
         Dim timeSpan__ As TimeSpan = TimeSpan.FromSeconds(upTime.NextValue)
+        upTime.Dispose()
         ' A zero span is read as a failed read. With On Error Resume Next, a failed counter leaves
         ' the span at zero. A host up for under one second gets the same message.
         If timeSpan__.Days = Nothing And timeSpan__.Hours = Nothing And timeSpan__.Days = Nothing And timeSpan__.Hours = Nothing And timeSpan__.Minutes = Nothing And timeSpan__.Seconds = Nothing Then
