@@ -61,11 +61,12 @@ Public Class frmDienste
         ' Cleared before the query, so if GetServices throws, the list stays empty and Label2
         ' keeps its old count.
         ListView1.Items.Clear()
+        Dim services() As ServiceController = Nothing
 
         Try
 
             ' Query each service in this device and populate the ListView.
-            Dim services() As ServiceController = ServiceController.GetServices(MachineName)
+            services = ServiceController.GetServices(MachineName)
             Dim get_count As Integer
             For i = 0 To services.Length - 1
                 Dim itm As ListViewItem
@@ -102,6 +103,12 @@ Public Class frmDienste
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            If services IsNot Nothing Then
+                For Each sc As ServiceController In services
+                    sc.Dispose()
+                Next
+            End If
         End Try
     End Sub
 
