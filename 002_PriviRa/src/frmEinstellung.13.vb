@@ -21,14 +21,15 @@ Partial Public Class frmEinstellung
         'Email Benachrichtigung Dienste Re-Start Plan gestartet Textbaustein in Einstellungsdatei "PriviRaAlert_set.ini" Zeile 26 Index 25 schreiben. Neu
         If System.IO.File.Exists(sFileAlertLine_set) = True Then 'überprüfen ob PriviRaAlert_set.ini vorhanden
             ' Compares with the value loaded earlier. If nothing changed, the file is not
-            ' rewritten and no log entry is made. This handler does not update
-            ' sLine_setAlertFile26, so any later validation whose text differs from the loaded
-            ' value writes and logs again.
+            ' rewritten and no log entry is made. After a write this handler updates
+            ' sLine_setAlertFile26, so a later validation writes and logs only when the text
+            ' differs from the last saved value.
             If TextBox_alarmtext_email_dienst_restart_2.Text = sLine_setAlertFile26 Then
                 'Textbox Text ist gleich mit eingelesenem Text in Variable
                 Exit Sub
             Else
                 Text_Save(TextBox_alarmtext_email_dienst_restart_2.Text, sFileAlertLine_set, 26) 'schreiben und speichern. in Datei PriviRaAlert_set Zeile 26 Index 25 schreiben. 
+                sLine_setAlertFile26 = TextBox_alarmtext_email_dienst_restart_2.Text
                 ' The log entry carries the new text between angle brackets.
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung Dienste Re-Startplan gestartet;1. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_dienst_restart_2.Text & ">.")
                 ' The log form's list is reloaded from the file after each write, and the count is
