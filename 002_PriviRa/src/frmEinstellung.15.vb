@@ -458,15 +458,22 @@ Partial Public Class frmEinstellung
     Private Sub Label123_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label123.Click
         MsgBox("Lokaler Server PriviRa2 verwalten", MsgBoxStyle.Information, "Server verwalten")
     End Sub
+    ''' <summary>Start of the operating system (LastBootUpTime), read once on the first tick.</summary>
+    Private dSystemstart As Date
+
     ''' <summary>
     ''' The label is only as current as the Timer6 interval, since it is rebuilt on each tick.
     ''' </summary>
     Private Sub Timer6_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer6.Tick
-        Dim sss As New Microsoft.VisualBasic.Devices.ServerComputer
-        ' Clock.TickCount counts milliseconds since the system started, so the label shows the
-        ' time since the last boot. Example: 90061000 ms gives 1 day, 1 hour, 1 minute and 1
-        ' second.
-        Dim ts As TimeSpan = TimeSpan.FromMilliseconds(sss.Clock.TickCount)
+        ' The time since LastBootUpTime of the operating system is shown, so the label shows the
+        ' time since the last boot. Example: a boot 90061 seconds ago gives 1 day, 1 hour, 1
+        ' minute and 1 second.
+        If dSystemstart = Date.MinValue Then
+            For Each mo As ManagementObject In New ManagementObjectSearcher("SELECT LastBootUpTime FROM Win32_OperatingSystem").Get()
+                dSystemstart = ManagementDateTimeConverter.ToDateTime(CStr(mo("LastBootUpTime")))
+            Next
+        End If
+        Dim ts As TimeSpan = Date.Now - dSystemstart
         Label_Uptime.Text = "Up-Time: " & ts.Days & "Tagen " & " " & ts.Hours & "Stunden " & " " & ts.Minutes & "Minuten " & " " & ts.Seconds & "Sekunden"
 
     End Sub
