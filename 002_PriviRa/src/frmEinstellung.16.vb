@@ -297,7 +297,7 @@ Partial Public Class frmEinstellung
     ''' box becomes "0", so the field never stays blank.
     ''' </summary>
     Private Sub TextBox24_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox24.TextChanged
-        If Len(TextBox24.Text) > 1 Then
+        If Len(TextBox24.Text) > 1 AndAlso IsNumeric(TextBox24.Text) Then
             ' Assigning Text here raises TextChanged again. The reformatted string formats to
             ' itself, so it settles after that extra pass.
             TextBox24.Text = FormatNumber(TextBox24.Text, 0, TriState.False, TriState.UseDefault, TriState.False)
@@ -315,7 +315,7 @@ Partial Public Class frmEinstellung
     ''' Repeats the TextChanged normalisation as a last pass when the field is left.
     ''' </summary>
     Private Sub TextBox24_Validated(sender As System.Object, e As System.EventArgs) Handles TextBox24.Validated
-        If Len(TextBox24.Text) > 1 Then
+        If Len(TextBox24.Text) > 1 AndAlso IsNumeric(TextBox24.Text) Then
             TextBox24.Text = FormatNumber(TextBox24.Text, 0, TriState.False, TriState.UseDefault, TriState.False)
             If TextBox24.Text = "" Then
                 TextBox24.Text = "0"
