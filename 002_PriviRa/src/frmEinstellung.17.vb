@@ -372,6 +372,7 @@ Partial Public Class frmEinstellung
                 sFileLine = SimpleCrypt(sFileLine)
                 ComboBox10.Items.Add(sFileLine)
             Loop
+            objStreamReader.Close()
             ComboBox10.Visible = True
         End If
     End Sub
@@ -391,6 +392,7 @@ Partial Public Class frmEinstellung
                 ComboBox11.Items.Add(sFileLine)
 
             Loop
+            objStreamReader.Close()
             ComboBox11.Visible = True
         End If
 
