@@ -104,11 +104,15 @@ Partial Public Class frmEinstellung
                     ' Date parts are not zero-padded, so month 3 gives "_3_" and names do not sort
                     ' by time. Overwrite is True, so two archives in the same second keep only the
                     ' last. Date.Now is read six times, so the parts can straddle a second.
-                    System.IO.File.Copy(sFileLogSet, Label138.Text & "\acs_log_" & Date.Now.Year & "_" & Date.Now.Month & "_" & Date.Now.Day & "_" & Date.Now.Hour & "_" & Date.Now.Minute & "_" & Date.Now.Second & ".dat", True)
-                    ' Logged after the copy, so the archived file does not hold this entry.
-                    SaveLogFile(sFileLogSet, Date.Now & ";Archiv-Ordner;" & Label138.Text & " wurde im Programmordner erstellt und Systemprotokoll darin archiviert.")
-                    ListBox_Read(frmLog.ListBox1, sFileLogSet)
-                    frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString()
+                    Try
+                        System.IO.File.Copy(sFileLogSet, Label138.Text & "\acs_log_" & Date.Now.Year & "_" & Date.Now.Month & "_" & Date.Now.Day & "_" & Date.Now.Hour & "_" & Date.Now.Minute & "_" & Date.Now.Second & ".dat", True)
+                        ' Logged after the copy, so the archived file does not hold this entry.
+                        SaveLogFile(sFileLogSet, Date.Now & ";Archiv-Ordner;" & Label138.Text & " wurde im Programmordner erstellt und Systemprotokoll darin archiviert.")
+                        ListBox_Read(frmLog.ListBox1, sFileLogSet)
+                        frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString()
+                    Catch ex As Exception
+                        MsgBox("Kein Zugriff oder nicht verfügbar. Wählen Sie einen anderen Ordner aus!", MsgBoxStyle.Information, "Systemprotokoll archivieren")
+                    End Try
                 Else
                     ' Any exception from CreateDirectory or Copy gets the same
                     ' administrator-rights message.
@@ -150,8 +154,7 @@ Partial Public Class frmEinstellung
 
     Private Sub Button63_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button63.Click
         If File.Exists(sFileAppSet) Then
-            ' On Cancel the message is shown and the log entry below still records the unchanged
-            ' path.
+            ' On Cancel only the message is shown and nothing is logged.
             If FolderBrowserDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Text_Save(FolderBrowserDialog1.SelectedPath, sFileAppSet, 160)
                 Label138.Text = FolderBrowserDialog1.SelectedPath
@@ -160,12 +163,12 @@ Partial Public Class frmEinstellung
                 ' same as 186 + 104 from MouseLeave.
                 Label138.Left = 1
                 Label138.Width = 289
+                SaveLogFile(sFileLogSet, Date.Now & ";Sytemprotokoll archivieren;Archivierungspfad wurde geändert. Jetzt <" & Label138.Text & ">")
+                ListBox_Read(frmLog.ListBox1, sFileLogSet)
+                frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString()
             Else
                 MsgBox("Kein Zugriff oder nicht verfügbar. Wählen Sie einen anderen Ordner aus!", MsgBoxStyle.Information, "Ordner auswählen.")
             End If
-            SaveLogFile(sFileLogSet, Date.Now & ";Sytemprotokoll archivieren;Archivierungspfad wurde geändert. Jetzt <" & Label138.Text & ">")
-            ListBox_Read(frmLog.ListBox1, sFileLogSet)
-            frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString()
         Else
             MsgBox(sFileAppSet & vbNewLine & "nicht vorhanden!", MsgBoxStyle.Information)
         End If
