@@ -9,7 +9,7 @@ Partial Public Class frmEinstellung
         If Len(TextBoxTimeout.Text) > 1 Then
             ' Grouping is off, so "15000.4" becomes "15000" rather than "15,000" and stays
             ' parseable. A single character is left as typed.
-            TextBoxTimeout.Text = FormatNumber(TextBoxTimeout.Text, 0, TriState.False, TriState.UseDefault, TriState.False)
+            TextBoxTimeout.Text = If(IsNumeric(TextBoxTimeout.Text), FormatNumber(TextBoxTimeout.Text, 0, TriState.False, TriState.UseDefault, TriState.False), "")
             If TextBoxTimeout.Text = "" Then
                 TextBoxTimeout.Text = "15000"
             End If
