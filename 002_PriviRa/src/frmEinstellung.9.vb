@@ -171,18 +171,15 @@ Partial Public Class frmEinstellung
     End Sub
 
     Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
-        Dim sServiceInstaller As String
-
-        sServiceInstaller = Application.StartupPath & "\InstallUtil.exe " & Chr(34) & Application.StartupPath & "\PriviRaWebService.exe" & Chr(34)
-        ' Wait is True, so this blocks until InstallUtil exits, and it runs hidden. Its exit code
-        ' is not read; the buttons below are set from the service list instead. Chr(34) wraps the
-        ' service path so that a start folder with spaces is passed as one argument.
-        Shell(sServiceInstaller, vbHide, True)
-
-        SaveLogFile(sFileLogSet, DateTime.Now & ";" & "PriviRaWebService" & ";" _
-   & "Dienst wurde installiert.")
-        ListBox_Read(frmLog.ListBox1, sFileLogSet)
-        frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
+        ' This blocks until InstallUtil exits, and it runs hidden. The log entry is only written
+        ' when its exit code is 0; the buttons below are set from the service list. Chr(34) wraps
+        ' the service path so that a start folder with spaces is passed as one argument.
+        If InstallUtil_Ausfuehren(Chr(34) & Application.StartupPath & "\PriviRaWebService.exe" & Chr(34)) = 0 Then
+            SaveLogFile(sFileLogSet, DateTime.Now & ";" & "PriviRaWebService" & ";" _
+       & "Dienst wurde installiert.")
+            ListBox_Read(frmLog.ListBox1, sFileLogSet)
+            frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
+        End If
 
         Dim checkName As New System.ServiceProcess.ServiceController
         ' After the loop, Install is disabled and Uninstall enabled only if a service with display
@@ -422,9 +419,12 @@ Partial Public Class frmEinstellung
                         html_code_write()
                         Label23.Text = "Dienst wird fortgesetzt..."
                         sc.Continue()
-                        ' No timeout is given, so this waits on the UI thread until the service
-                        ' reports Running, unlike the 8-second limit used when starting.
-                        sc.WaitForStatus(ServiceControllerStatus.Running)
+                        ' This waits on the UI thread at most 8 seconds, the same limit used when
+                        ' starting, for the service to report Running.
+                        If Not WaitForServiceRunning(sc) Then
+                            Label23.Text = sc.Status.ToString
+                            Exit For
+                        End If
                         Button17.Enabled = False    'Starten
                         Button18.Enabled = True    'Fortsetzen
                         Button19.Enabled = True    'Stopen
@@ -512,4 +512,25 @@ nachricht:
         End If
 
     End Sub
+
+    ''' <summary>
+    ''' Runs InstallUtil.exe from the program folder hidden with the given arguments, waits until
+    ''' it exits and returns its exit code, which is 0 when it succeeded.
+    ''' </summary>
+    Private Function InstallUtil_Ausfuehren(ByVal sArgumente As String) As Integer
+        Dim psiInstaller As New ProcessStartInfo(Application.StartupPath & "\InstallUtil.exe", sArgumente)
+        psiInstaller.WindowStyle = ProcessWindowStyle.Hidden
+        Dim pInstaller As Process = Process.Start(psiInstaller)
+        pInstaller.WaitForExit()
+        Return pInstaller.ExitCode
+    End Function
+
+    Private Function WaitForServiceRunning(ByVal sc As ServiceController) As Boolean
+        Try
+            sc.WaitForStatus(ServiceControllerStatus.Running, TimeSpan.FromMilliseconds(8000))
+            Return True
+        Catch ex As System.ServiceProcess.TimeoutException
+            Return False
+        End Try
+    End Function
 End Class
