@@ -157,6 +157,10 @@ Public Class frmLaufwerk
 
         Label8.Visible = False
         Button2.Enabled = False
+        Timer1.Enabled = False
+        PictureBox7.Visible = False
+        PictureBox7.Left = 391
+        PictureBox7.Top = 16
         GroupBox16.Visible = False
         GroupBox17.Visible = False
         GroupBox18.Visible = False
@@ -191,9 +195,12 @@ Public Class frmLaufwerk
             TextBoxBemerkung.Enabled = True
             LabelLaufwerkGrösse.Visible = True
             TextBoxMaxGr.Enabled = True
+            TextBoxMaxGr.Text = ""
 
             TextBoxWarnung2.Enabled = True
+            TextBoxWarnung2.Text = ""
             TextBoxWarnung1.Enabled = True
+            TextBoxWarnung1.Text = ""
             Label4.ForeColor = Color.Blue
 
 
@@ -413,7 +420,7 @@ Public Class frmLaufwerk
             Else
             End If
         End If
-        If TextBoxMaxGr.Text = "" Then
+        If TextBoxMaxGr.Text = "" Or LabelLaufwerkGrösse.Text = "" Then
 
         Else
 
@@ -564,7 +571,7 @@ Public Class frmLaufwerk
                 Panel2.Visible = True
             End If
         End If
-        If TextBoxWarnung2.Text = "" Then
+        If TextBoxWarnung2.Text = "" Or LabelLaufwerkGrösse.Text = "" Then
 
         Else
             Dim LAuwerkgr As Long
@@ -589,6 +596,17 @@ Public Class frmLaufwerk
                     Panel2.Visible = True
                 End If
             End If
+            If TextBoxMaxGr.Text = "" Then
+
+            Else
+                Dim MaxGr As Long
+                MaxGr = TextBoxMaxGr.Text
+                If Wagr2 < MaxGr Then
+                    TextBoxWarnung2.Text = ""
+                    MsgBox("Der Wert der 2.Warnung darf nicht kleiner sein als Limite.", MsgBoxStyle.Exclamation, "Falsche Eingabe")
+                    Panel2.Visible = True
+                End If
+            End If
         End If
 
     End Sub
@@ -602,7 +620,7 @@ Public Class frmLaufwerk
                 Panel3.Visible = True
             End If
         End If
-        If TextBoxWarnung1.Text = "" Then
+        If TextBoxWarnung1.Text = "" Or LabelLaufwerkGrösse.Text = "" Then
 
         Else
             Dim LWgr As Long
@@ -610,7 +628,7 @@ Public Class frmLaufwerk
             Dim MaxGr As Long
             LWgr = LabelLaufwerkGrösse.Text
             WaGr1 = TextBoxWarnung1.Text
-            MaxGr = TextBoxMaxGr.Text
+            If TextBoxMaxGr.Text <> "" Then MaxGr = TextBoxMaxGr.Text
             ' Warning 1 must lie between the limit and the current free space, both ends
             ' inclusive, and must not be below warning 2.
             If LWgr < WaGr1 Then
