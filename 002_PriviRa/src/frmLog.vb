@@ -129,16 +129,15 @@ Public Class frmLog
         'listBox: Anzeige vom markierten Text in Text box und markierter ID in Label
 
         'liste Leer?
-        If ListBox1.Items.Count = 0 Then
-            ' An empty list hides the preview and clears the stored index.
+        If ListBox1.Items.Count = 0 Or ListBox1.SelectedIndex = -1 Then
+            ' An empty list or a missing selection hides the preview and clears the stored index.
             selectText.Visible = False
             selectText.Text = ""
             selectIndex.Text = ""
         Else
             'ansonsten Anzeige
             On Error GoTo l0
-            ' With no item selected, SelectedItem is Nothing and ToString throws. The jump to l0
-            ' then leaves the previous selection shown in both labels.
+            ' An item is selected here, so SelectedItem is set before ToString is called.
             selectText.Text = ListBox1.SelectedItem.ToString
             selectIndex.Text = ListBox1.SelectedIndex.ToString
             selectText.Visible = True
