@@ -1092,6 +1092,7 @@ Partial Public Class frmMonitoring
             ' run, a slot button's color only says whether its restart plan is set, not whether
             ' the slot is in use.
             ButtonDienst1.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst1, "")
         End If
 
         ' Slot 2's flag: 58 + 9 × 1 = 67, with the same conversion rule as slot 1.
@@ -1100,6 +1101,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst2, "Restart-Plan aktiviert.")
         Else
             ButtonDienst2.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst2, "")
         End If
 
         ' Slot 3's flag: 58 + 9 × 2 = 76.
@@ -1108,6 +1110,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst3, "Restart-Plan aktiviert.")
         Else
             ButtonDienst3.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst3, "")
         End If
 
         ' Slot 4's flag: 58 + 9 × 3 = 85.
@@ -1116,6 +1119,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst4, "Restart-Plan aktiviert.")
         Else
             ButtonDienst4.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst4, "")
         End If
 
         ' Slot 5's flag: 58 + 9 × 4 = 94.
@@ -1124,6 +1128,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst5, "Restart-Plan aktiviert.")
         Else
             ButtonDienst5.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst5, "")
         End If
 
         ' Slot 6's flag: 58 + 9 × 5 = 103.
@@ -1132,6 +1137,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst6, "Restart-Plan aktiviert.")
         Else
             ButtonDienst6.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst6, "")
         End If
 
         ' Slot 7's flag: 58 + 9 × 6 = 112.
@@ -1140,6 +1146,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst7, "Restart-Plan aktiviert.")
         Else
             ButtonDienst7.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst7, "")
         End If
 
         ' Slot 8's flag: 58 + 9 × 7 = 121.
@@ -1148,6 +1155,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst8, "Restart-Plan aktiviert.")
         Else
             ButtonDienst8.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst8, "")
         End If
 
         ' Slot 9's flag: 58 + 9 × 8 = 130.
@@ -1156,6 +1164,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst9, "Restart-Plan aktiviert.")
         Else
             ButtonDienst9.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst9, "")
         End If
 
         If sLine_setAppFile139 = True Then
@@ -1163,6 +1172,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst10, "Restart-Plan aktiviert.")
         Else
             ButtonDienst10.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst10, "")
         End If
 
 
