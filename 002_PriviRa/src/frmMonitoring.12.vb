@@ -1238,11 +1238,11 @@ Partial Public Class frmMonitoring
 
         If sLine_setAppFile58 = True Then
             ButtonDienst1.BackColor = Color.Gray
-            ' The tooltip is set only on the gray branch. The white branch changes the color
-            ' alone.
+            ' The gray branch sets the tooltip. The white branch clears it again.
             ToolTip1.SetToolTip(ButtonDienst1, "Restart-Plan aktiviert.")
         Else
             ButtonDienst1.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst1, "")
         End If
 
         If sLine_setAppFile67 = True Then
@@ -1250,6 +1250,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst2, "Restart-Plan aktiviert.")
         Else
             ButtonDienst2.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst2, "")
         End If
 
         If sLine_setAppFile76 = True Then
@@ -1257,6 +1258,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst3, "Restart-Plan aktiviert.")
         Else
             ButtonDienst3.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst3, "")
         End If
 
         If sLine_setAppFile85 = True Then
@@ -1264,6 +1266,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst4, "Restart-Plan aktiviert.")
         Else
             ButtonDienst4.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst4, "")
         End If
 
         If sLine_setAppFile94 = True Then
@@ -1271,6 +1274,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst5, "Restart-Plan aktiviert.")
         Else
             ButtonDienst5.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst5, "")
         End If
 
         If sLine_setAppFile103 = True Then
@@ -1278,6 +1282,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst6, "Restart-Plan aktiviert.")
         Else
             ButtonDienst6.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst6, "")
         End If
 
         If sLine_setAppFile112 = True Then
@@ -1285,6 +1290,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst7, "Restart-Plan aktiviert.")
         Else
             ButtonDienst7.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst7, "")
         End If
 
         If sLine_setAppFile121 = True Then
@@ -1292,6 +1298,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst8, "Restart-Plan aktiviert.")
         Else
             ButtonDienst8.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst8, "")
         End If
 
         If sLine_setAppFile130 = True Then
@@ -1299,6 +1306,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst9, "Restart-Plan aktiviert.")
         Else
             ButtonDienst9.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst9, "")
         End If
 
         If sLine_setAppFile139 = True Then
@@ -1306,6 +1314,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst10, "Restart-Plan aktiviert.")
         Else
             ButtonDienst10.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst10, "")
         End If
 
     End Sub
