@@ -1067,28 +1067,32 @@ Partial Public Class frmMonitoring
         ' when its flag is True.
         If sLine_setAppFile58 = True Then
             ButtonDienst1.BackColor = Color.Gray
-            ' The tooltip is only ever set here. The Else branch leaves any earlier tooltip text
-            ' on the button after its flag turns False.
+            ' The tooltip is only ever set here. The Else branch removes the tooltip text from
+            ' the button once its flag turns False.
             ToolTip1.SetToolTip(ButtonDienst1, "Restart-Plan aktiviert.")
         Else : ButtonDienst1.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst1, "")
         End If
         ' The flag for slot 2 is the eighth boolean after the text line sLine_setAppFile59.
         If sLine_setAppFile67 = True Then
             ButtonDienst2.BackColor = Color.Gray
             ToolTip1.SetToolTip(ButtonDienst2, "Restart-Plan aktiviert.")
         Else : ButtonDienst2.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst2, "")
         End If
         ' The flag for slot 3 is nine lines after slot 2's: 67 + 9 = 76.
         If sLine_setAppFile76 = True Then
             ButtonDienst3.BackColor = Color.Gray
             ToolTip1.SetToolTip(ButtonDienst3, "Restart-Plan aktiviert.")
         Else : ButtonDienst3.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst3, "")
         End If
         ' The flag for slot 4 is 76 + 9 = 85.
         If sLine_setAppFile85 = True Then
             ButtonDienst4.BackColor = Color.Gray
             ToolTip1.SetToolTip(ButtonDienst4, "Restart-Plan aktiviert.")
         Else : ButtonDienst4.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst4, "")
         End If
         ' The flag for slot 5 is 85 + 9 = 94. The button of the hovered slot is colored like the
         ' others.
@@ -1096,30 +1100,35 @@ Partial Public Class frmMonitoring
             ButtonDienst5.BackColor = Color.Gray
             ToolTip1.SetToolTip(ButtonDienst5, "Restart-Plan aktiviert.")
         Else : ButtonDienst5.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst5, "")
         End If
         ' The flag for slot 6 is 94 + 9 = 103.
         If sLine_setAppFile103 = True Then
             ButtonDienst6.BackColor = Color.Gray
             ToolTip1.SetToolTip(ButtonDienst6, "Restart-Plan aktiviert.")
         Else : ButtonDienst6.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst6, "")
         End If
         ' The flag for slot 7 is 103 + 9 = 112.
         If sLine_setAppFile112 = True Then
             ButtonDienst7.BackColor = Color.Gray
             ToolTip1.SetToolTip(ButtonDienst7, "Restart-Plan aktiviert.")
         Else : ButtonDienst7.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst7, "")
         End If
         ' The flag for slot 8 is 112 + 9 = 121.
         If sLine_setAppFile121 = True Then
             ButtonDienst8.BackColor = Color.Gray
             ToolTip1.SetToolTip(ButtonDienst8, "Restart-Plan aktiviert.")
         Else : ButtonDienst8.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst8, "")
         End If
         ' The flag for slot 9 is 121 + 9 = 130.
         If sLine_setAppFile130 = True Then
             ButtonDienst9.BackColor = Color.Gray
             ToolTip1.SetToolTip(ButtonDienst9, "Restart-Plan aktiviert.")
         Else : ButtonDienst9.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst9, "")
         End If
         ' The flag for slot 10 is 130 + 9 = 139, the last flag tested. Any later fields read above
         ' are not used for coloring.
@@ -1127,6 +1136,7 @@ Partial Public Class frmMonitoring
             ButtonDienst10.BackColor = Color.Gray
             ToolTip1.SetToolTip(ButtonDienst10, "Restart-Plan aktiviert.")
         Else : ButtonDienst10.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst10, "")
         End If
     End Sub
 
