@@ -1239,14 +1239,15 @@ Partial Class frmMonitoring
             ' Gray is the only visual sign of an active plan. It is set whether or not the slot is
             ' free and whether or not its service was found.
             ButtonDienst1.BackColor = Color.Gray
-            ' The tooltip is set only when the plan is active. The Else branch changes only the
-            ' color and does not touch the tooltip.
+            ' The tooltip is set only when the plan is active. The Else branch changes the color
+            ' and clears the tooltip.
             ToolTip1.SetToolTip(Me.ButtonDienst1, "Restart-Plan aktiviert.")
         Else
             ' White here also replaces the Gainsboro that a configured slot got above. A
             ' configured slot without an active plan therefore ends up White, the same as a free
             ' slot.
             ButtonDienst1.BackColor = Color.White
+            ToolTip1.SetToolTip(Me.ButtonDienst1, "")
         End If
 
         If sLine_setAppFile67 = True Then
@@ -1254,6 +1255,7 @@ Partial Class frmMonitoring
             ToolTip1.SetToolTip(Me.ButtonDienst2, "Restart-Plan aktiviert.")
         Else
             ButtonDienst2.BackColor = Color.White
+            ToolTip1.SetToolTip(Me.ButtonDienst2, "")
         End If
 
         If sLine_setAppFile76 = True Then
@@ -1261,6 +1263,7 @@ Partial Class frmMonitoring
             ToolTip1.SetToolTip(Me.ButtonDienst3, "Restart-Plan aktiviert.")
         Else
             ButtonDienst3.BackColor = Color.White
+            ToolTip1.SetToolTip(Me.ButtonDienst3, "")
         End If
 
         If sLine_setAppFile85 = True Then
@@ -1268,6 +1271,7 @@ Partial Class frmMonitoring
             ToolTip1.SetToolTip(Me.ButtonDienst4, "Restart-Plan aktiviert.")
         Else
             ButtonDienst4.BackColor = Color.White
+            ToolTip1.SetToolTip(Me.ButtonDienst4, "")
         End If
 
         If sLine_setAppFile94 = True Then
@@ -1275,6 +1279,7 @@ Partial Class frmMonitoring
             ToolTip1.SetToolTip(Me.ButtonDienst5, "Restart-Plan aktiviert.")
         Else
             ButtonDienst5.BackColor = Color.White
+            ToolTip1.SetToolTip(Me.ButtonDienst5, "")
         End If
 
         If sLine_setAppFile103 = True Then
@@ -1282,6 +1287,7 @@ Partial Class frmMonitoring
             ToolTip1.SetToolTip(Me.ButtonDienst6, "Restart-Plan aktiviert.")
         Else
             ButtonDienst6.BackColor = Color.White
+            ToolTip1.SetToolTip(Me.ButtonDienst6, "")
         End If
 
         If sLine_setAppFile112 = True Then
@@ -1289,6 +1295,7 @@ Partial Class frmMonitoring
             ToolTip1.SetToolTip(Me.ButtonDienst7, "Restart-Plan aktiviert.")
         Else
             ButtonDienst7.BackColor = Color.White
+            ToolTip1.SetToolTip(Me.ButtonDienst7, "")
         End If
 
         If sLine_setAppFile121 = True Then
@@ -1296,6 +1303,7 @@ Partial Class frmMonitoring
             ToolTip1.SetToolTip(Me.ButtonDienst8, "Restart-Plan aktiviert.")
         Else
             ButtonDienst8.BackColor = Color.White
+            ToolTip1.SetToolTip(Me.ButtonDienst8, "")
         End If
 
         If sLine_setAppFile130 = True Then
@@ -1303,6 +1311,7 @@ Partial Class frmMonitoring
             ToolTip1.SetToolTip(Me.ButtonDienst9, "Restart-Plan aktiviert.")
         Else
             ButtonDienst9.BackColor = Color.White
+            ToolTip1.SetToolTip(Me.ButtonDienst9, "")
         End If
 
         ' Slot 10's flag is the last one checked: 58 + 9 × 9 = 139.
@@ -1311,6 +1320,7 @@ Partial Class frmMonitoring
             ToolTip1.SetToolTip(Me.ButtonDienst10, "Restart-Plan aktiviert.")
         Else
             ButtonDienst10.BackColor = Color.White
+            ToolTip1.SetToolTip(Me.ButtonDienst10, "")
         End If
 
     End Sub
