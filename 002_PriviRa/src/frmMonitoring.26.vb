@@ -1086,14 +1086,14 @@ Partial Public Class frmMonitoring
 
         If sLine_setAppFile58 = True Then
             ButtonDienst1.BackColor = Color.Gray
-            ' The tooltip is set only when the flag is true. The Else branch changes only the
-            ' colour, so a tooltip attached on an earlier hover stays on the button after the flag
-            ' turns false.
+            ' The tooltip is set only when the flag is true. The Else branch removes it again, so
+            ' a tooltip attached on an earlier hover does not stay after the flag turns false.
             ToolTip1.SetToolTip(ButtonDienst1, "Restart-Plan aktiviert.")
         Else
             ' A free slot also ends up White here, because its flag is evaluated like any other
             ' slot's.
             ButtonDienst1.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst1, "")
         End If
 
         If sLine_setAppFile67 = True Then
@@ -1101,6 +1101,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst2, "Restart-Plan aktiviert.")
         Else
             ButtonDienst2.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst2, "")
         End If
 
         If sLine_setAppFile76 = True Then
@@ -1108,6 +1109,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst3, "Restart-Plan aktiviert.")
         Else
             ButtonDienst3.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst3, "")
         End If
 
         If sLine_setAppFile85 = True Then
@@ -1115,6 +1117,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst4, "Restart-Plan aktiviert.")
         Else
             ButtonDienst4.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst4, "")
         End If
 
         If sLine_setAppFile94 = True Then
@@ -1122,6 +1125,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst5, "Restart-Plan aktiviert.")
         Else
             ButtonDienst5.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst5, "")
         End If
 
         If sLine_setAppFile103 = True Then
@@ -1129,6 +1133,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst6, "Restart-Plan aktiviert.")
         Else
             ButtonDienst6.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst6, "")
         End If
 
         If sLine_setAppFile112 = True Then
@@ -1136,6 +1141,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst7, "Restart-Plan aktiviert.")
         Else
             ButtonDienst7.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst7, "")
         End If
 
         If sLine_setAppFile121 = True Then
@@ -1143,6 +1149,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst8, "Restart-Plan aktiviert.")
         Else
             ButtonDienst8.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst8, "")
         End If
 
         If sLine_setAppFile130 = True Then
@@ -1150,6 +1157,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst9, "Restart-Plan aktiviert.")
         Else
             ButtonDienst9.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst9, "")
         End If
 
         If sLine_setAppFile139 = True Then
@@ -1157,6 +1165,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst10, "Restart-Plan aktiviert.")
         Else
             ButtonDienst10.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst10, "")
         End If
 
     End Sub
