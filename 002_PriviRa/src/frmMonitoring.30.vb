@@ -1113,10 +1113,11 @@ Partial Public Class frmMonitoring
             ' replaces the White or Gainsboro chosen above, free slots included. Gray marks an
             ' active plan and White an inactive one, whether or not a service is assigned.
             ButtonDienst1.BackColor = Color.Gray
-            ' The tooltip is set only in the active case. The Else branch changes just the colour.
+            ' The tooltip is set in the active case and cleared in the Else branch.
             ToolTip1.SetToolTip(ButtonDienst1, "Restart-Plan aktiviert.")
         Else
             ButtonDienst1.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst1, "")
         End If
 
         If sLine_setAppFile67 = True Then
@@ -1124,6 +1125,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst2, "Restart-Plan aktiviert.")
         Else
             ButtonDienst2.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst2, "")
         End If
 
         If sLine_setAppFile76 = True Then
@@ -1131,6 +1133,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst3, "Restart-Plan aktiviert.")
         Else
             ButtonDienst3.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst3, "")
         End If
 
         If sLine_setAppFile85 = True Then
@@ -1138,6 +1141,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst4, "Restart-Plan aktiviert.")
         Else
             ButtonDienst4.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst4, "")
         End If
 
         If sLine_setAppFile94 = True Then
@@ -1145,6 +1149,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst5, "Restart-Plan aktiviert.")
         Else
             ButtonDienst5.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst5, "")
         End If
 
         If sLine_setAppFile103 = True Then
@@ -1152,6 +1157,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst6, "Restart-Plan aktiviert.")
         Else
             ButtonDienst6.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst6, "")
         End If
 
         If sLine_setAppFile112 = True Then
@@ -1159,6 +1165,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst7, "Restart-Plan aktiviert.")
         Else
             ButtonDienst7.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst7, "")
         End If
 
         If sLine_setAppFile121 = True Then
@@ -1166,6 +1173,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst8, "Restart-Plan aktiviert.")
         Else
             ButtonDienst8.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst8, "")
         End If
 
         If sLine_setAppFile130 = True Then
@@ -1173,6 +1181,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst9, "Restart-Plan aktiviert.")
         Else
             ButtonDienst9.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst9, "")
         End If
 
         If sLine_setAppFile139 = True Then
@@ -1180,6 +1189,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst10, "Restart-Plan aktiviert.")
         Else
             ButtonDienst10.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst10, "")
         End If
     End Sub
 #End Region
