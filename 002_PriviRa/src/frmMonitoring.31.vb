@@ -273,6 +273,7 @@ Partial Public Class frmMonitoring
                 ComboBox_konto.Items.Add(Line_35g_Konto_row)
                 'Beispiel= ';Default Administrator; Administrator;password'
             End While
+            Datateivar1.Close()
             Label_combobox_konto_select.Text = ""
 
             Label_combobox_konto_select.Text = "Wählen Sie oben einen Benutzer für diesen Server aus mit Lokalen Adminrechte Betreff Herunterfahren..."
@@ -300,6 +301,10 @@ Partial Public Class frmMonitoring
         Else
             'shutdown
             'check if numeric value
+            If Not IsNumeric(TextBox1.Text) Then
+                MsgBox("Bitte geben Sie die Sekunden als Zahl an.", MsgBoxStyle.Information, "Server Herunterfahren")
+                Exit Sub
+            End If
             If Len(TextBox1.Text) > 1 Then
                 TextBox1.Text = FormatNumber(TextBox1.Text, 0, TriState.False, TriState.UseDefault, TriState.False)
                 If TextBox1.Text = "" Then
@@ -332,7 +337,7 @@ Partial Public Class frmMonitoring
             start4.Arguments = "-s -m ""\\" & Label1_host_remot.Text & """ -c ""Windows wird heruntergefahren"" -t " & TextBox1.Text
             'Herunterfahren
 
-            Process.Start(start0)
+            Process.Start(start0).WaitForExit()
 
             Process.Start(start4)
 
@@ -431,7 +436,7 @@ Partial Public Class frmMonitoring
             start1.FileName = "C:\Windows\System32\shutdown.exe"
             start1.Arguments = "-r -m ""\\" & Label1_host_remot.Text & """ -c ""Windows wird neu gestartet"" -t " & TextBox1.Text
 
-            Process.Start(start0)
+            Process.Start(start0).WaitForExit()
             Process.Start(start1)
 
             Panel16.Visible = False
