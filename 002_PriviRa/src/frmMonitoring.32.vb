@@ -342,7 +342,7 @@ Partial Public Class frmMonitoring
 
 
     Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
-        If LabelSelectIndex5.Text = "" Or LabelSelectIndex5.Text = "-1" Then
+        If LabelSelectIndex5.Text = "" Or LabelSelectIndex5.Text = "-1" Or ListView5.SelectedItems.Count = 0 Then
             MsgBox("Markieren Sie zuerst einen Eintrag (Ordner) um irgendetwas löschen zu können!", MsgBoxStyle.Information, "Nichts markiert!")
         Else
             ' Removes the first selected item directly rather than going through the stored index.
@@ -383,12 +383,13 @@ Partial Public Class frmMonitoring
             Dim Server As String
             ' The argument passed to RunWorkerAsync is the host name whose uptime is read.
             Server = e.Argument.ToString()
-            Dim PC As New PerformanceCounter("System", "System Up Time", "", Server)
+            Using PC As New PerformanceCounter("System", "System Up Time", "", Server)
             PC.NextValue()
             ' The first NextValue only primes the counter and yields 0; the second returns the
             ' real uptime in seconds. 90061 seconds shows as 1 day, 1 hour, 1 minute and 1 second.
             Dim ts As TimeSpan = TimeSpan.FromSeconds(PC.NextValue)
             e.Result = "Das System <" & Server & "> hat bis jetzt eine Windows Laufzeit von " & ts.Days & " Tagen, " & ts.Hours & " Stunden, " & ts.Minutes & " Minuten,  und " & ts.Seconds & " Sekunden."
+            End Using
         Catch ex As Exception
             ' Any failure yields this exact text; RunWorkerCompleted compares against it to start
             ' the fallbacks, so both strings must stay identical.
