@@ -260,11 +260,16 @@ L0:
                         Cursor.Current = Cursors.WaitCursor
 
                         'Dienst stoppen
+                        On Error GoTo L0
+                        Dim laufendeAbhaengige As New List(Of ServiceProcess.ServiceController)
+                        For Each abhaengig As ServiceProcess.ServiceController In objService.DependentServices
+                            If abhaengig.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
+                        Next
                         objService.Stop()
                         ' Stop and start each wait up to 8000 ms, so one restart can hold the UI
                         ' thread for up to 16 seconds. Stop on a ServiceController also stops the
-                        ' services that depend on this one, and only this service is started again
-                        ' afterwards.
+                        ' services that depend on this one, and those that were active are started
+                        ' again afterwards.
                         objService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
                         'Wenn der Dienst aus Pause oder aus Aktiv gestoppt wird.
@@ -296,6 +301,10 @@ L0:
                         ButtonRestartDienst1.Enabled = True
 
                         GroupBoxDienst1.Text = objService.Status.ToString
+                        For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
+                            laufendeAbhaengige(i).Refresh()
+                            If laufendeAbhaengige(i).Status = ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
+                        Next
 
                         Cursor.Current = Cursors.Default
 
@@ -369,6 +378,11 @@ L0:
                         Cursor.Current = Cursors.WaitCursor
 
                         'Dienst stoppen
+                        On Error GoTo L0
+                        Dim laufendeAbhaengige As New List(Of ServiceProcess.ServiceController)
+                        For Each abhaengig As ServiceProcess.ServiceController In objService.DependentServices
+                            If abhaengig.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
+                        Next
                         objService.Stop()
                         objService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -398,6 +412,10 @@ L0:
                         ButtonRestartDienst2.Enabled = True
 
                         GroupBoxDienst2.Text = objService.Status.ToString
+                        For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
+                            laufendeAbhaengige(i).Refresh()
+                            If laufendeAbhaengige(i).Status = ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
+                        Next
 
                     Else
                         Cursor.Current = Cursors.Default
@@ -461,6 +479,11 @@ L0:
                         Cursor.Current = Cursors.WaitCursor
 
                         'Dienst stoppen
+                        On Error GoTo L0
+                        Dim laufendeAbhaengige As New List(Of ServiceProcess.ServiceController)
+                        For Each abhaengig As ServiceProcess.ServiceController In objService.DependentServices
+                            If abhaengig.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
+                        Next
                         objService.Stop()
                         objService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -490,6 +513,10 @@ L0:
                         ButtonRestartDienst3.Enabled = True
 
                         GroupBoxDienst3.Text = objService.Status.ToString
+                        For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
+                            laufendeAbhaengige(i).Refresh()
+                            If laufendeAbhaengige(i).Status = ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
+                        Next
 
                     Else
                         Cursor.Current = Cursors.Default
@@ -553,6 +580,11 @@ L0:
                         Cursor.Current = Cursors.WaitCursor
 
                         'Dienst stoppen
+                        On Error GoTo L0
+                        Dim laufendeAbhaengige As New List(Of ServiceProcess.ServiceController)
+                        For Each abhaengig As ServiceProcess.ServiceController In objService.DependentServices
+                            If abhaengig.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
+                        Next
                         objService.Stop()
                         objService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -582,6 +614,10 @@ L0:
                         ButtonRestartDienst4.Enabled = True
 
                         GroupBoxDienst4.Text = objService.Status.ToString
+                        For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
+                            laufendeAbhaengige(i).Refresh()
+                            If laufendeAbhaengige(i).Status = ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
+                        Next
 
                     Else
                         Cursor.Current = Cursors.Default
@@ -645,6 +681,11 @@ L0:
                         Cursor.Current = Cursors.WaitCursor
 
                         'Dienst stoppen
+                        On Error GoTo L0
+                        Dim laufendeAbhaengige As New List(Of ServiceProcess.ServiceController)
+                        For Each abhaengig As ServiceProcess.ServiceController In objService.DependentServices
+                            If abhaengig.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
+                        Next
                         objService.Stop()
                         objService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -674,6 +715,10 @@ L0:
                         ButtonRestartDienst5.Enabled = True
 
                         GroupBoxDienst5.Text = objService.Status.ToString
+                        For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
+                            laufendeAbhaengige(i).Refresh()
+                            If laufendeAbhaengige(i).Status = ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
+                        Next
 
                     Else
                         Cursor.Current = Cursors.Default

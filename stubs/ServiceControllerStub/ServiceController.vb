@@ -2,7 +2,7 @@
 ' nur ServiceController, ServiceControllerStatus, TimeoutException und ServiceBase mit den Membern,
 ' die PriviRa, LorroTra und PriviRaWebService aufrufen. Jeder Dienst ist eine Datei
 ' <Dienstordner>\<Dienstname>.dienst mit den Zeilen Status=<ServiceControllerStatus>, optional
-' Programm=<Pfad der .exe> und Pid=<Prozess>. Der Dienstordner ist die Umgebungsvariable
+' Programm=<Pfad der .exe>, Pid=<Prozess> und AbhaengigVon=<Dienstname>. Der Dienstordner ist die Umgebungsvariable
 ' PRIVIRA_DIENSTE, sonst der Ordner "dienste" neben dieser Assembly (im Programmordner).
 Imports System.IO
 Imports System.Threading
@@ -103,8 +103,19 @@ Namespace System.ServiceProcess
             Schreiben(sName, "Pid", Process.Start(psi).Id.ToString())
         End Sub
 
+        ''' <summary>Die Dienste, deren Eintrag AbhaengigVon=<dieser Dienst> nennt.</summary>
+        Public ReadOnly Property DependentServices() As ServiceController()
+            Get
+                Return Array.FindAll(GetServices(), Function(d) Eintrag(d.sName, "AbhaengigVon") = sName)
+            End Get
+        End Property
+
+        ''' <summary>Beendet wie unter Windows zuerst die laufenden abhängigen Dienste, dann diesen.</summary>
         Public Sub [Stop]()
             If Not CanStop Then Throw New InvalidOperationException("Der Dienst " & sName & " kann nicht beendet werden.")
+            For Each abhaengig As ServiceController In DependentServices
+                If abhaengig.CanStop Then abhaengig.Stop()
+            Next
             ' Ein gehosteter Dienst beendet sich selbst, sobald er StopPending liest.
             Schreiben(sName, "Status", If(Eintrag(sName, "Programm") = "", ServiceControllerStatus.Stopped, ServiceControllerStatus.StopPending).ToString())
         End Sub

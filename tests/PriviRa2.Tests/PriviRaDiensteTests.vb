@@ -88,6 +88,11 @@ Public Class PriviRaDiensteTests
                            m.ButtonRestartDienst1.PerformClick()
                            Assert.Equal(ServiceControllerStatus.Running, Programm.Dienst("Druckwarteschlange").Status)
                            Assert.True(m.PictureBoxRunDienst1.Visible)
+                           ' Der Neustart eines laufenden Dienstes beendet auch den abhängigen Dienst und startet ihn wieder.
+                           File.WriteAllLines(Path.Combine(ServiceController.Dienstordner(), "Faxdienst.dienst"), {"Status=Running", "AbhaengigVon=Druckwarteschlange"})
+                           m.ButtonRestartDienst1.PerformClick()
+                           Assert.Equal(ServiceControllerStatus.Running, Programm.Dienst("Druckwarteschlange").Status)
+                           Assert.Equal(ServiceControllerStatus.Running, Programm.Dienst("Faxdienst").Status)
                            PriviRaFenster.AlleSchliessen()
                        End Sub)
     End Sub
