@@ -35,6 +35,7 @@ Partial Public Class frmMonitoring
 						GroupBoxDienst6.Text = "Dienst wird beendet..."
 						Cursor.Current = Cursors.WaitCursor
 
+						On Error GoTo MyErrorWarning
 						_serviceController.Stop()
 						' WaitForStatus returns once Stopped is reached, or raises a
 						' TimeoutException after 8000 ms (8 s). The Start below must not begin
@@ -76,8 +77,8 @@ Partial Public Class frmMonitoring
 						MsgBox("Dienst kann nicht beendet werden, weil Sie keine Berrechtigung haben den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst neustarten")
 					End If
 				Else
-					' The error handler is armed only when this line runs, so it covers the start
-					' below but not the stop-and-start path above. Once armed, any error from
+					' The error handler is armed here for the start below, as it is before the stop
+					' in the stop-and-start path above. Once armed, any error from
 					' Start or WaitForStatus, including the timeout after 8000 ms, jumps to
 					' MyErrorWarning and leaves the loop.
 					On Error GoTo MyErrorWarning
@@ -133,6 +134,7 @@ MyErrorWarning:
 						GroupBoxDienst7.Text = "Dienst wird beendet..."
 						Cursor.Current = Cursors.WaitCursor
 
+						On Error GoTo MyErrorWarning
 						_serviceController.Stop()
 						_serviceController.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -164,7 +166,7 @@ MyErrorWarning:
 						MsgBox("Dienst kann nicht beendet werden, weil Sie keine Berrechtigung haben den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst neustarten")
 					End If
 				Else
-					' The handler covers only this start path, as in the Dienst6 handler.
+					' The handler is also armed before the stop above, as in the Dienst6 handler.
 					On Error GoTo MyErrorWarning
 					GroupBoxDienst7.Text = "Dienst wird gestartet..."
 					Cursor.Current = Cursors.WaitCursor
@@ -213,6 +215,7 @@ MyErrorWarning:
 						GroupBoxDienst8.Text = "Dienst wird beendet..."
 						Cursor.Current = Cursors.WaitCursor
 
+						On Error GoTo MyErrorWarning
 						_serviceController.Stop()
 						_serviceController.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -244,7 +247,7 @@ MyErrorWarning:
 						MsgBox("Dienst kann nicht beendet werden, weil Sie keine Berrechtigung haben den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst neustarten")
 					End If
 				Else
-					' The handler covers only this start path, as in the Dienst6 handler.
+					' The handler is also armed before the stop above, as in the Dienst6 handler.
 					On Error GoTo MyErrorWarning
 					GroupBoxDienst8.Text = "Dienst wird gestartet..."
 					Cursor.Current = Cursors.WaitCursor
@@ -293,6 +296,7 @@ MyErrorWarning:
 						GroupBoxDienst9.Text = "Dienst wird beendet..."
 						Cursor.Current = Cursors.WaitCursor
 
+						On Error GoTo MyErrorWarning
 						_serviceController.Stop()
 						_serviceController.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -324,7 +328,7 @@ MyErrorWarning:
 						MsgBox("Dienst kann nicht beendet werden, weil Sie keine Berrechtigung haben den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst neustarten")
 					End If
 				Else
-					' The handler covers only this start path, as in the Dienst6 handler.
+					' The handler is also armed before the stop above, as in the Dienst6 handler.
 					On Error GoTo MyErrorWarning
 					GroupBoxDienst9.Text = "Dienst wird gestartet..."
 					Cursor.Current = Cursors.WaitCursor
@@ -373,6 +377,7 @@ MyErrorWarning:
 						GroupBoxDienst10.Text = "Dienst wird beendet..."
 						Cursor.Current = Cursors.WaitCursor
 
+						On Error GoTo MyErrorWarning
 						_serviceController.Stop()
 						_serviceController.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -404,7 +409,7 @@ MyErrorWarning:
 						MsgBox("Dienst kann nicht beendet werden, weil Sie keine Berrechtigung haben den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst neustarten")
 					End If
 				Else
-					' The handler covers only this start path, as in the Dienst6 handler.
+					' The handler is also armed before the stop above, as in the Dienst6 handler.
 					On Error GoTo MyErrorWarning
 					GroupBoxDienst10.Text = "Dienst wird gestartet..."
 					Cursor.Current = Cursors.WaitCursor
