@@ -220,7 +220,7 @@ Public Class frmNetzwerk
                         Listview_TextSave(frmMonitoring.ListView4, sFileNetzwerkSet)
                         frmMonitoring.LabelCount4.Text = CStr(frmMonitoring.ListView4.Items.Count)
                         'Die Logdatei anlegen.
-                        Call SaveLogFile(sFileLogSet, Date.Now & ";Netzwerk Gerät <" & LabelNetzwerk.Text & "> hinzugefügt;" & _
+                        Call SaveLogFile(sFileLogSet, Date.Now & ";Netzwerk Gerät <" & txtHostIP.Text & "> hinzugefügt;" & _
                               "Das Netzwerkgerät wurde zur Überwachung hinzugefügt.")
                         ' Reloads the log view from the file so it shows the entry just written.
                         Call ListBox_Read(frmLog.ListBox1, sFileLogSet)
@@ -281,6 +281,12 @@ Public Class frmNetzwerk
 
     End Sub
 
+    Private Sub frmNetzwerk_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If cmdPing.Text = mCmdText(1) Then mPing.SendAsyncCancel()
+        mPing.Dispose()
+        mPing = Nothing
+    End Sub
+
     ''' <summary>
     ''' Starting Timer1 is what later enables Button2, whatever the ping result. Add stays disabled
     ''' until the animation ends.
@@ -318,6 +324,9 @@ Public Class frmNetzwerk
         ' Enter pings without starting Timer1 or clearing the result fields, so this route alone
         ' never enables Button2.
         If (e.KeyChar = Chr(13)) AndAlso (cmdPing.Enabled) Then
+            If cmdPing.Text = mCmdText(1) Then
+                mPing.SendAsyncCancel()
+            End If
             SendPing()
         End If
     End Sub
@@ -444,13 +453,17 @@ Public Class frmNetzwerk
                                 Case "Computer"
                                     ListBox1.Items.Add(mPCName.Name)
                             End Select
+                            mPCName.Dispose()
                         Next
+                        mGet.Dispose()
 
                 End Select
+                mListDomain.Dispose()
             Next
         Catch ex As Exception
             MsgBox("Error While Reading Directories")
         Finally
+            mListSeite.Dispose()
             mListSeite = Nothing
         End Try
 

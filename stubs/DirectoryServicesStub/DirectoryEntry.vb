@@ -1,5 +1,5 @@
 ' Stand-in für ADSI und System.DirectoryServices: nur DirectoryEntry (Path, Name, SchemaClassName,
-' Children) und DirectoryEntries mit dem Anbieter "WinNT:", wie PriviRa das Netzwerk durchsucht.
+' Children, Dispose) und DirectoryEntries mit dem Anbieter "WinNT:", wie PriviRa das Netzwerk durchsucht.
 ' "WinNT:" hat als einziges Kind die Arbeitsgruppe bzw. Domäne dieses Rechners (seine DNS-Domäne,
 ' ohne eine solche wie unter Windows "WORKGROUP"), diese hat als einziges Kind diesen Rechner.
 Imports System.Collections.Generic
@@ -8,6 +8,8 @@ Imports System.Net.NetworkInformation
 Namespace System.DirectoryServices
 
     Public Class DirectoryEntry
+        Inherits System.ComponentModel.Component
+
         Private sPfad As String = ""
 
         Public Sub New()
