@@ -280,10 +280,10 @@ Public Class frmOrdner
 
     Private Sub TextBoxMaxGr_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxMaxGr.Validated
         Panel1.Visible = False
-        If Len(TextBoxMaxGr.Text) > 1 Then
+        If Len(TextBoxMaxGr.Text) > 1 Or (TextBoxMaxGr.Text <> "" And Not IsNumeric(TextBoxMaxGr.Text)) Then
             ' Digit grouping is off so the text stays plain digits that convert to Long below and
             ' at 920 and 965.
-            TextBoxMaxGr.Text = FormatNumber(TextBoxMaxGr.Text, 0, TriState.False, TriState.UseDefault, TriState.False)
+            TextBoxMaxGr.Text = If(IsNumeric(TextBoxMaxGr.Text), FormatNumber(TextBoxMaxGr.Text, 0, TriState.False, TriState.UseDefault, TriState.False), "")
             If TextBoxMaxGr.Text = "" Then
                 MsgBox("Achtung, falsche Zeichen oder nur Null eingegeben. Textfeld wurde geleert.", MsgBoxStyle.Information, "Falsche Angaben")
                 TextBoxMaxGr.Text = ""
