@@ -101,6 +101,7 @@ Public Class Webserver
                     End If
                 End If
             Next
+            Throw New InvalidOperationException("PriviRaWebService kann nur gestartet werden wenn PriviRaService gestartet wurde.")
         End If
     End Sub
 
@@ -172,16 +173,24 @@ Public Class Webserver
 
         End If
 
-        ' IPAddress.Parse and Integer.Parse throw on an invalid value, which ends this thread
-        ' before anything listens.
-        ipAddress = IPAddress.Parse(ini.ReadString("GENERAL", "IPADDRESS"))
-        ipEopint = New IPEndPoint(ipAddress, Integer.Parse(ini.ReadString("GENERAL", "port")))
+        ' IPAddress.Parse and Integer.Parse throw on an invalid value; the error is logged and
+        ' this thread ends before anything listens.
+        localSocket = Nothing
+        Try
+            ipAddress = IPAddress.Parse(ini.ReadString("GENERAL", "IPADDRESS"))
+            ipEopint = New IPEndPoint(ipAddress, Integer.Parse(ini.ReadString("GENERAL", "port")))
 
-        localSocket = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
-        Log("Listening on: " + ini.ReadString("GENERAL", "IPADDRESS", "127.0.0.1") + " Port: " + ini.ReadString("GENERAL", "Port", "8080"))
-        localSocket.Bind(ipEopint)
-        ' Up to 20 connections may wait in the queue before they are accepted.
-        localSocket.Listen(20)
+            localSocket = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
+            Log("Listening on: " + ini.ReadString("GENERAL", "IPADDRESS", "127.0.0.1") + " Port: " + ini.ReadString("GENERAL", "Port", "8080"))
+            localSocket.Bind(ipEopint)
+            ' Up to 20 connections may wait in the queue before they are accepted.
+            localSocket.Listen(20)
+        Catch ex As Exception
+            If localSocket IsNot Nothing Then localSocket.Close()
+            Log("PriviRaWebService konnte nicht lauschen: " + ex.Message)
+            SaveLogFile(sFileLogSet, Date.Now + ";Webservice(Webserver); Webserver konnte nicht gestartet werden: " + ex.Message)
+            Exit Sub
+        End Try
 
         webServerPath = ini.ReadString("GENERAL", "WebServerPath", "c:\test1")
         defaultPage = ini.ReadString("GENERAL", "DefaultPage", "index.html")

@@ -75,6 +75,22 @@ Public Class WebServiceTests
         webdienst.Stop()
         webdienst.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(20))
         Assert.True(web.WaitForExit(20000))
+
+        ' Ist der Port belegt, protokolliert der Webdienst den Fehler und läuft weiter.
+        Dim belegt As New TcpListener(IPAddress.Loopback, 18089)
+        belegt.Start()
+        Dim iVorher As Integer = Protokollzeilen().Length
+        web = Starten("PriviRaWebService.exe")
+        For i As Integer = 1 To 80
+            If Protokollzeilen().Skip(iVorher).Any(Function(z) z.Contains("Webserver konnte nicht gestartet werden")) Then Exit For
+            Threading.Thread.Sleep(250)
+        Next
+        Assert.Contains(Protokollzeilen().Skip(iVorher), Function(z) z.Contains("Webserver konnte nicht gestartet werden"))
+        Assert.False(web.HasExited)
+        webdienst.Refresh()
+        webdienst.Stop()
+        Assert.True(web.WaitForExit(20000))
+        belegt.Stop()
         dienst.Stop()
         dienst.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(20))
     End Sub
