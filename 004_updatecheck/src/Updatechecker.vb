@@ -84,8 +84,8 @@ Public Class Updatechecker
             Dim sinversion As String
             'internet liest Textfile mit versioninfos
             Dim objRequest As System.Net.WebRequest
-            Dim objResponse As System.Net.WebResponse
-            Dim objSR As System.IO.StreamReader
+            Dim objResponse As System.Net.WebResponse = Nothing
+            Dim objSR As System.IO.StreamReader = Nothing
 
 
             'webrequest auf URL übergeben.
@@ -95,6 +95,7 @@ Public Class Updatechecker
             objRequest.Timeout = 120000
             objRequest.ContentType = Nothing
 
+            Try
             'Response entgegennehmen
             objResponse = objRequest.GetResponse()
             'Datenstream klemmen
@@ -109,6 +110,10 @@ Public Class Updatechecker
             objResponse = Nothing
             objSR.Close()
             objSR = Nothing
+            Finally
+                If objSR IsNot Nothing Then objSR.Close()
+                If objResponse IsNot Nothing Then objResponse.Close()
+            End Try
 
             Dim lokal As String
             lokal = tmp
@@ -193,9 +198,9 @@ Public Class Updatechecker
     Private Sub btn_download_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_download.Click
         If SaveFileDialog2.ShowDialog() = DialogResult.OK Then
             If chkboxProxy.Checked Then
-                DownloadFile("http://privira2version.example/privira2_v10.zip", SaveFileDialog2.FileName, txtProxyserver.Text, txtUser.Text, txtPasswort.Text)
+                DownloadFile(If(String.IsNullOrEmpty(_sdownloadUrl), "http://privira2version.example/privira2_v10.zip", _sdownloadUrl), SaveFileDialog2.FileName, txtProxyserver.Text, txtUser.Text, txtPasswort.Text)
             Else
-                DownloadFile("http://privira2version.example/privira2_v10.zip", SaveFileDialog2.FileName)
+                DownloadFile(If(String.IsNullOrEmpty(_sdownloadUrl), "http://privira2version.example/privira2_v10.zip", _sdownloadUrl), SaveFileDialog2.FileName)
             End If
 
             'reset progress bar
@@ -232,9 +237,10 @@ Public Class Updatechecker
     ''' </summary>
     Private Sub btn_create_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_create.Click
         Dim spath As String
-        SaveFileDialog1.ShowDialog()
-        spath = SaveFileDialog1.FileName
-        writeVersionsDatei(spath)
+        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
+            spath = SaveFileDialog1.FileName
+            writeVersionsDatei(spath)
+        End If
     End Sub
 #End Region
 
@@ -244,9 +250,12 @@ Public Class Updatechecker
         ' writer für das beschreiben desfiles in der lokalen Festplatte
         'File stream für die Verbindung zum Internet
 
+        Dim oStream As BinaryWriter = Nothing
+        Dim fstr As Stream = Nothing
+        Dim resp As System.Net.WebResponse = Nothing
+        Dim erfolg As Boolean = False
         Try
 
-            Dim oStream As BinaryWriter
 
             'neu proxy
             Dim proxyServer As New WebProxy(ProxyAddress)
@@ -261,14 +270,13 @@ Public Class Updatechecker
 
 
             'respronse anhand des webrequest abholen
-            Dim resp As System.Net.WebResponse
             resp = req.GetResponse()
             'stream zur verfügung stellen
             strmPath = resp.GetResponseStream()
             ' Open Stream from the remote request.
             ' Open File In the local machine.
 
-            Dim fstr As Stream = System.IO.File.Open(DestFile, IO.FileMode.Create, IO.FileAccess.Write)
+            fstr = System.IO.File.Open(DestFile, IO.FileMode.Create, IO.FileAccess.Write)
             'writer beschreibt das File.
             oStream = New BinaryWriter(fstr)
 
@@ -279,6 +287,7 @@ Public Class Updatechecker
                 iBytes = strmPath.Read(File_Buffer, 0, File_Buffer.Length)
                 If iBytes > 0 Then
                     oStream.Write(File_Buffer, 0, iBytes)
+                    ProgressBar1.Value = Math.Min(ProgressBar1.Maximum, ProgressBar1.Value + iBytes)
                     ProgressBar1.Visible = True
                     Application.DoEvents()
                 End If
@@ -292,15 +301,21 @@ Public Class Updatechecker
             oStream.Close()
             fstr.Close()
             resp.Close()
+            erfolg = True
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             Me.LabelStatus.Text = "Download nicht erfolgreich beendet."
         Finally
-
+            If oStream IsNot Nothing Then oStream.Close()
+            If fstr IsNot Nothing Then fstr.Close()
+            If resp IsNot Nothing Then resp.Close()
+            If Not erfolg AndAlso fstr IsNot Nothing Then
+                System.IO.File.Delete(DestFile)
+            End If
         End Try
 
-        Return True
+        Return erfolg
     End Function
 #End Region
 

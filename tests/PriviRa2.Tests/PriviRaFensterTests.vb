@@ -105,6 +105,8 @@ Public Class PriviRaFensterTests
                                    Assert.Equal(" Verfügbare Version: 2.0.0.0", uc.Controls.Find("Label2", True)(0).Text)
                                    Gui.Meldungen.Clear()
                                    UpdatecheckTests.SpeichernBeantworten(uc, sZiel)
+                                   ' frmUpdate setzt eine https-Adresse; der lokale Proxy spricht nur http.
+                                   uc.downloadUrl = "http://download.vendor.example/privira2_v10.zip"
                                    Knopf(uc, "btn_download").PerformClick()
                                    Assert.Equal({"Download erfolgreich beendet."}, Gui.Meldungen)
                                    Assert.Equal(inhalt, File.ReadAllBytes(sZiel))
@@ -117,7 +119,7 @@ Public Class PriviRaFensterTests
                                End Try
                            End Sub)
             Assert.Equal({"GET http://privira2version.vendor.example/privira2_version.txt HTTP/1.1",
-                          "GET http://privira2version.example/privira2_v10.zip HTTP/1.1"}, server.Anfragen)
+                          "GET http://download.vendor.example/privira2_v10.zip HTTP/1.1"}, server.Anfragen)
             Assert.Equal({"True", server.Adresse, "neu", PriviRa.Module1.SimpleCrypt("geheim")}, {Zeile(53), Zeile(54), Zeile(55), Zeile(56)})
         End Using
         Assert.EndsWith(";Download neue Version;Download erfolgreich beendet.", Programm.Protokollzeilen().Last())
