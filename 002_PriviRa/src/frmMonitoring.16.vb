@@ -1215,6 +1215,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst1, "Restart-Plan aktiviert.")
         Else
             ButtonDienst1.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst1, "")
         End If
 
         If sLine_setAppFile67 = True Then
@@ -1222,6 +1223,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst2, "Restart-Plan aktiviert.")
         Else
             ButtonDienst2.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst2, "")
         End If
 
         If sLine_setAppFile76 = True Then
@@ -1229,6 +1231,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst3, "Restart-Plan aktiviert.")
         Else
             ButtonDienst3.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst3, "")
         End If
 
         If sLine_setAppFile85 = True Then
@@ -1236,6 +1239,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst4, "Restart-Plan aktiviert.")
         Else
             ButtonDienst4.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst4, "")
         End If
 
 
@@ -1244,6 +1248,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst5, "Restart-Plan aktiviert.")
         Else
             ButtonDienst5.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst5, "")
         End If
 
         If sLine_setAppFile103 = True Then
@@ -1251,6 +1256,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst6, "Restart-Plan aktiviert.")
         Else
             ButtonDienst6.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst6, "")
         End If
 
         If sLine_setAppFile112 = True Then
@@ -1258,6 +1264,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst7, "Restart-Plan aktiviert.")
         Else
             ButtonDienst7.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst7, "")
         End If
 
         If sLine_setAppFile121 = True Then
@@ -1265,6 +1272,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst8, "Restart-Plan aktiviert.")
         Else
             ButtonDienst8.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst8, "")
         End If
 
 
@@ -1273,6 +1281,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst9, "Restart-Plan aktiviert.")
         Else
             ButtonDienst9.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst9, "")
         End If
 
         If sLine_setAppFile139 = True Then
@@ -1280,6 +1289,7 @@ Partial Public Class frmMonitoring
             ToolTip1.SetToolTip(ButtonDienst10, "Restart-Plan aktiviert.")
         Else
             ButtonDienst10.BackColor = Color.White
+            ToolTip1.SetToolTip(ButtonDienst10, "")
         End If
     End Sub
 

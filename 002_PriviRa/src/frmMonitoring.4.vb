@@ -2159,6 +2159,7 @@ Partial Public Class frmMonitoring
             Me.ToolTip1.SetToolTip(Me.ButtonDienst1, "Restart-Plan aktiviert.")
         Else
             Me.ButtonDienst1.BackColor = Color.White
+            Me.ToolTip1.SetToolTip(Me.ButtonDienst1, "")
         End If
 
         If sLine_setAppFile67 = True Then
@@ -2166,6 +2167,7 @@ Partial Public Class frmMonitoring
             Me.ToolTip1.SetToolTip(Me.ButtonDienst2, "Restart-Plan aktiviert.")
         Else
             Me.ButtonDienst2.BackColor = Color.White
+            Me.ToolTip1.SetToolTip(Me.ButtonDienst2, "")
         End If
 
         If sLine_setAppFile76 = True Then
@@ -2173,6 +2175,7 @@ Partial Public Class frmMonitoring
             Me.ToolTip1.SetToolTip(Me.ButtonDienst3, "Restart-Plan aktiviert.")
         Else
             Me.ButtonDienst3.BackColor = Color.White
+            Me.ToolTip1.SetToolTip(Me.ButtonDienst3, "")
         End If
 
         If sLine_setAppFile85 = True Then
@@ -2180,6 +2183,7 @@ Partial Public Class frmMonitoring
             Me.ToolTip1.SetToolTip(Me.ButtonDienst4, "Restart-Plan aktiviert.")
         Else
             Me.ButtonDienst4.BackColor = Color.White
+            Me.ToolTip1.SetToolTip(Me.ButtonDienst4, "")
         End If
 
         If sLine_setAppFile94 = True Then
@@ -2187,6 +2191,7 @@ Partial Public Class frmMonitoring
             Me.ToolTip1.SetToolTip(Me.ButtonDienst5, "Restart-Plan aktiviert.")
         Else
             Me.ButtonDienst5.BackColor = Color.White
+            Me.ToolTip1.SetToolTip(Me.ButtonDienst5, "")
         End If
 
         If sLine_setAppFile103 = True Then
@@ -2194,6 +2199,7 @@ Partial Public Class frmMonitoring
             Me.ToolTip1.SetToolTip(Me.ButtonDienst6, "Restart-Plan aktiviert.")
         Else
             Me.ButtonDienst6.BackColor = Color.White
+            Me.ToolTip1.SetToolTip(Me.ButtonDienst6, "")
         End If
 
         If sLine_setAppFile112 = True Then
@@ -2201,6 +2207,7 @@ Partial Public Class frmMonitoring
             Me.ToolTip1.SetToolTip(Me.ButtonDienst7, "Restart-Plan aktiviert.")
         Else
             Me.ButtonDienst7.BackColor = Color.White
+            Me.ToolTip1.SetToolTip(Me.ButtonDienst7, "")
         End If
 
         If sLine_setAppFile121 = True Then
@@ -2208,6 +2215,7 @@ Partial Public Class frmMonitoring
             Me.ToolTip1.SetToolTip(Me.ButtonDienst8, "Restart-Plan aktiviert.")
         Else
             Me.ButtonDienst8.BackColor = Color.White
+            Me.ToolTip1.SetToolTip(Me.ButtonDienst8, "")
         End If
 
         If sLine_setAppFile130 = True Then
@@ -2215,6 +2223,7 @@ Partial Public Class frmMonitoring
             Me.ToolTip1.SetToolTip(Me.ButtonDienst9, "Restart-Plan aktiviert.")
         Else
             Me.ButtonDienst9.BackColor = Color.White
+            Me.ToolTip1.SetToolTip(Me.ButtonDienst9, "")
         End If
 
         If sLine_setAppFile139 = True Then
@@ -2222,6 +2231,7 @@ Partial Public Class frmMonitoring
             Me.ToolTip1.SetToolTip(Me.ButtonDienst10, "Restart-Plan aktiviert.")
         Else
             Me.ButtonDienst10.BackColor = Color.White
+            Me.ToolTip1.SetToolTip(Me.ButtonDienst10, "")
         End If
 
         alert_new_read()
