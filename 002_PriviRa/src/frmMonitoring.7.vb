@@ -36,6 +36,10 @@ Partial Public Class frmMonitoring
 						Cursor.Current = Cursors.WaitCursor
 
 						On Error GoTo MyErrorWarning
+						Dim laufendeAbhaengige As New List(Of ServiceController)
+						For Each abhaengig As ServiceController In _serviceController.DependentServices
+							If abhaengig.Status <> ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
+						Next
 						_serviceController.Stop()
 						' WaitForStatus returns once Stopped is reached, or raises a
 						' TimeoutException after 8000 ms (8 s). The Start below must not begin
@@ -72,6 +76,10 @@ Partial Public Class frmMonitoring
 						' checkbox handlers test for exactly this text before they allow
 						' monitoring.
 						GroupBoxDienst6.Text = _serviceController.Status.ToString
+						For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
+							laufendeAbhaengige(i).Refresh()
+							If laufendeAbhaengige(i).Status = ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
+						Next
 					Else
 						Cursor.Current = Cursors.Default
 						MsgBox("Dienst kann nicht beendet werden, weil Sie keine Berrechtigung haben den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst neustarten")
@@ -135,6 +143,10 @@ MyErrorWarning:
 						Cursor.Current = Cursors.WaitCursor
 
 						On Error GoTo MyErrorWarning
+						Dim laufendeAbhaengige As New List(Of ServiceController)
+						For Each abhaengig As ServiceController In _serviceController.DependentServices
+							If abhaengig.Status <> ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
+						Next
 						_serviceController.Stop()
 						_serviceController.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -161,6 +173,10 @@ MyErrorWarning:
 						ButtonRestartDienst7.Enabled = True
 
 						GroupBoxDienst7.Text = _serviceController.Status.ToString
+						For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
+							laufendeAbhaengige(i).Refresh()
+							If laufendeAbhaengige(i).Status = ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
+						Next
 					Else
 						Cursor.Current = Cursors.Default
 						MsgBox("Dienst kann nicht beendet werden, weil Sie keine Berrechtigung haben den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst neustarten")
@@ -216,6 +232,10 @@ MyErrorWarning:
 						Cursor.Current = Cursors.WaitCursor
 
 						On Error GoTo MyErrorWarning
+						Dim laufendeAbhaengige As New List(Of ServiceController)
+						For Each abhaengig As ServiceController In _serviceController.DependentServices
+							If abhaengig.Status <> ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
+						Next
 						_serviceController.Stop()
 						_serviceController.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -242,6 +262,10 @@ MyErrorWarning:
 						ButtonRestartDienst8.Enabled = True
 
 						GroupBoxDienst8.Text = _serviceController.Status.ToString
+						For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
+							laufendeAbhaengige(i).Refresh()
+							If laufendeAbhaengige(i).Status = ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
+						Next
 					Else
 						Cursor.Current = Cursors.Default
 						MsgBox("Dienst kann nicht beendet werden, weil Sie keine Berrechtigung haben den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst neustarten")
@@ -297,6 +321,10 @@ MyErrorWarning:
 						Cursor.Current = Cursors.WaitCursor
 
 						On Error GoTo MyErrorWarning
+						Dim laufendeAbhaengige As New List(Of ServiceController)
+						For Each abhaengig As ServiceController In _serviceController.DependentServices
+							If abhaengig.Status <> ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
+						Next
 						_serviceController.Stop()
 						_serviceController.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -323,6 +351,10 @@ MyErrorWarning:
 						ButtonRestartDienst9.Enabled = True
 
 						GroupBoxDienst9.Text = _serviceController.Status.ToString
+						For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
+							laufendeAbhaengige(i).Refresh()
+							If laufendeAbhaengige(i).Status = ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
+						Next
 					Else
 						Cursor.Current = Cursors.Default
 						MsgBox("Dienst kann nicht beendet werden, weil Sie keine Berrechtigung haben den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst neustarten")
@@ -378,6 +410,10 @@ MyErrorWarning:
 						Cursor.Current = Cursors.WaitCursor
 
 						On Error GoTo MyErrorWarning
+						Dim laufendeAbhaengige As New List(Of ServiceController)
+						For Each abhaengig As ServiceController In _serviceController.DependentServices
+							If abhaengig.Status <> ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
+						Next
 						_serviceController.Stop()
 						_serviceController.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -404,6 +440,10 @@ MyErrorWarning:
 						ButtonRestartDienst10.Enabled = True
 
 						GroupBoxDienst10.Text = _serviceController.Status.ToString
+						For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
+							laufendeAbhaengige(i).Refresh()
+							If laufendeAbhaengige(i).Status = ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
+						Next
 					Else
 						Cursor.Current = Cursors.Default
 						MsgBox("Dienst kann nicht beendet werden, weil Sie keine Berrechtigung haben den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst neustarten")
