@@ -212,7 +212,7 @@ Public Class frmDatei
     Private Sub TextBoxMaxGr_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxMaxGr.Validated
         Panel1.Visible = False
         If Len(TextBoxMaxGr.Text) > 1 Then
-            TextBoxMaxGr.Text = FormatNumber(TextBoxMaxGr.Text, 0, TriState.False, TriState.UseDefault, TriState.False)
+            TextBoxMaxGr.Text = If(IsNumeric(TextBoxMaxGr.Text), FormatNumber(TextBoxMaxGr.Text, 0, TriState.False, TriState.UseDefault, TriState.False), "")
             If TextBoxMaxGr.Text = "" Then
                 MsgBox("Achtung, falsche Zeichen oder nur Null eingegeben. Textfeld wurde geleert.", MsgBoxStyle.Information, "Falsche Angaben")
                 TextBoxMaxGr.Text = ""
@@ -323,7 +323,7 @@ Public Class frmDatei
     Private Sub TextBoxWarnung1_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxWarnung1.Validated
         Panel3.Visible = False
         If Len(TextBoxWarnung1.Text) > 1 Then
-            TextBoxWarnung1.Text = FormatNumber(TextBoxWarnung1.Text, 0, TriState.False, TriState.UseDefault, TriState.False)
+            TextBoxWarnung1.Text = If(IsNumeric(TextBoxWarnung1.Text), FormatNumber(TextBoxWarnung1.Text, 0, TriState.False, TriState.UseDefault, TriState.False), "")
             If TextBoxWarnung1.Text = "" Then
                 MsgBox("Es darf keine führenden 0 haben und Die Zahl muss grösser als 0 sein.", MsgBoxStyle.Information, "Falsche Angaben")
                 TextBoxWarnung1.Text = ""
@@ -367,7 +367,7 @@ Public Class frmDatei
     Private Sub TextBoxWarnung2_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxWarnung2.Validated
         Panel2.Visible = False
         If Len(TextBoxWarnung2.Text) > 1 Then
-            TextBoxWarnung2.Text = FormatNumber(TextBoxWarnung2.Text, 0, TriState.False, TriState.UseDefault, TriState.False)
+            TextBoxWarnung2.Text = If(IsNumeric(TextBoxWarnung2.Text), FormatNumber(TextBoxWarnung2.Text, 0, TriState.False, TriState.UseDefault, TriState.False), "")
             If TextBoxWarnung2.Text = "" Then
                 MsgBox("Es darf keine führenden 0 haben und Die Zahl muss grösser als 0 sein.", MsgBoxStyle.Information, "Falsche Angaben")
                 TextBoxWarnung2.Text = ""

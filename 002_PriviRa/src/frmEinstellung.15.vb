@@ -353,7 +353,7 @@ Partial Public Class frmEinstellung
 #Region "Tab Maschinen-Steuerung Server Service verwalten TextBox_log                                "
     Private Sub Button47_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button47.Click
 
-        If Len(TextBox24.Text) > 1 Then
+        If Len(TextBox24.Text) > 1 AndAlso IsNumeric(TextBox24.Text) Then
             ' Zero decimals and no digit grouping turn the text into a plain integer for the -t
             ' argument. For example, "0030" becomes "30" and "1500" stays "1500" without a
             ' thousands separator. A single character is left as it is.
@@ -405,7 +405,7 @@ Partial Public Class frmEinstellung
     Private Sub Button48_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button48.Click
 
         ' Same normalisation as in Button47_Click; keep both in step.
-        If Len(TextBox24.Text) > 1 Then
+        If Len(TextBox24.Text) > 1 AndAlso IsNumeric(TextBox24.Text) Then
             TextBox24.Text = FormatNumber(TextBox24.Text, 0, TriState.False, TriState.UseDefault, TriState.False)
         End If
         If TextBox24.Text = "" Then TextBox24.Text = "0"

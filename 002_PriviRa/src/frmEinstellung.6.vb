@@ -599,7 +599,7 @@ fin:
         ' Only text of two or more characters is reformatted. FormatNumber with no decimals and no
         ' grouping turns "0025" into "25". Empty or single-digit text is stored as typed.
         If Len(TextBoxPort.Text) > 1 Then
-            TextBoxPort.Text = FormatNumber(TextBoxPort.Text, 0, TriState.False, TriState.UseDefault, TriState.False)
+            TextBoxPort.Text = If(IsNumeric(TextBoxPort.Text), FormatNumber(TextBoxPort.Text, 0, TriState.False, TriState.UseDefault, TriState.False), "")
 
             If TextBoxPort.Text = "" Then
                 TextBoxPort.Text = "25"

@@ -412,7 +412,7 @@ Public Class frmLaufwerk
             ' Formats with 0 decimals and no digit grouping, so the text stays a plain integer.
             ' The Long conversions and the ListView columns expect that form. Single-character
             ' input is not reformatted.
-            TextBoxMaxGr.Text = FormatNumber(TextBoxMaxGr.Text, 0, TriState.False, , TriState.False)
+            TextBoxMaxGr.Text = If(IsNumeric(TextBoxMaxGr.Text), FormatNumber(TextBoxMaxGr.Text, 0, TriState.False, , TriState.False), "")
             If TextBoxMaxGr.Text = "" Then
                 MsgBox("Es darf keine führenden 0 haben und Die Zahl muss grösser als 0 sein.", MsgBoxStyle.Information, "Falsche Angaben")
                 TextBoxMaxGr.Text = ""
@@ -564,7 +564,7 @@ Public Class frmLaufwerk
     Private Sub TextBoxWarnung2_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxWarnung2.Validated
         Panel2.Visible = False
         If Len(TextBoxWarnung2.Text) > 1 Then
-            TextBoxWarnung2.Text = FormatNumber(TextBoxWarnung2.Text, 0, TriState.False, , TriState.False)
+            TextBoxWarnung2.Text = If(IsNumeric(TextBoxWarnung2.Text), FormatNumber(TextBoxWarnung2.Text, 0, TriState.False, , TriState.False), "")
             If TextBoxWarnung2.Text = "" Then
                 MsgBox("Es darf keine führenden 0 haben und Die Zahl muss grösser als 0 sein.", MsgBoxStyle.Information, "Falsche Angaben")
                 TextBoxWarnung2.Text = ""
@@ -613,7 +613,7 @@ Public Class frmLaufwerk
     Private Sub TextBoxWarnung1_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxWarnung1.Validated
         Panel3.Visible = False
         If Len(TextBoxWarnung1.Text) > 1 Then
-            TextBoxWarnung1.Text = FormatNumber(TextBoxWarnung1.Text, 0, TriState.False, , TriState.False)
+            TextBoxWarnung1.Text = If(IsNumeric(TextBoxWarnung1.Text), FormatNumber(TextBoxWarnung1.Text, 0, TriState.False, , TriState.False), "")
             If TextBoxWarnung1.Text = "" Then
                 MsgBox("Es darf keine führenden 0 haben und Die Zahl muss grösser als 0 sein.", MsgBoxStyle.Information, "Falsche Angaben")
                 TextBoxWarnung1.Text = ""

@@ -406,6 +406,10 @@ Partial Public Class frmMonitoring
             MsgBox("Der Befehl Neustart kann nicht ausgeführt werden da das Netzwerkgerät schon ausgeschaltet ist. Der Befehl wird nicht ausgeführt! Versuchen Sie das Gerät mit der Funktion WOL einzuschalten, auch in der Fernwartung verfügbar.", MsgBoxStyle.Information, "Fernwartung Herunterfahren")
         Else
             'check if numeric value
+            If Not IsNumeric(TextBox1.Text) Then
+                MsgBox("Bitte geben Sie die Sekunden als Zahl an.", MsgBoxStyle.Information, "Server Neustart")
+                Exit Sub
+            End If
             If Len(TextBox1.Text) > 1 Then
                 TextBox1.Text = FormatNumber(TextBox1.Text, 0, TriState.False, TriState.UseDefault, TriState.False)
                 If TextBox1.Text = "" Then

@@ -417,7 +417,7 @@ Public Class frmOrdner
     Private Sub TextBoxWarnung1_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxWarnung1.Validated
         Panel3.Visible = False
         If Len(TextBoxWarnung1.Text) > 1 Then
-            TextBoxWarnung1.Text = FormatNumber(TextBoxWarnung1.Text, 0, TriState.False, TriState.UseDefault, TriState.False)
+            TextBoxWarnung1.Text = If(IsNumeric(TextBoxWarnung1.Text), FormatNumber(TextBoxWarnung1.Text, 0, TriState.False, TriState.UseDefault, TriState.False), "")
             If TextBoxWarnung1.Text = "" Then
                 MsgBox("Es darf keine führenden 0 haben und Die Zahl muss grösser als 0 sein.", MsgBoxStyle.Information, "Falsche Angaben")
                 TextBoxWarnung1.Text = ""
@@ -465,7 +465,7 @@ Public Class frmOrdner
     Private Sub TextBoxWarnung2_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxWarnung2.Validated
         Panel2.Visible = False
         If Len(TextBoxWarnung2.Text) > 1 Then
-            TextBoxWarnung2.Text = FormatNumber(TextBoxWarnung2.Text, 0, TriState.False, TriState.UseDefault, TriState.False)
+            TextBoxWarnung2.Text = If(IsNumeric(TextBoxWarnung2.Text), FormatNumber(TextBoxWarnung2.Text, 0, TriState.False, TriState.UseDefault, TriState.False), "")
             If TextBoxWarnung2.Text = "" Then
                 MsgBox("Es darf keine führenden 0 haben und Die Zahl muss grösser als 0 sein.", MsgBoxStyle.Information, "Falsche Angaben")
                 TextBoxWarnung2.Text = ""
