@@ -85,16 +85,14 @@ Partial Public Class frmEinstellung
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim strContent As String
         ' The service path is wrapped in Chr(34) quotes so a start folder containing spaces stays
-        ' one argument.
-        strContent = System.Windows.Forms.Application.StartupPath & "\InstallUtil.exe " & Chr(34) & System.Windows.Forms.Application.StartupPath & "\PriviRaService.exe" & Chr(34)
-        ' Wait is True, so the call blocks until InstallUtil exits, and the service list below is
-        ' read after installation has finished.
-        Shell(strContent, AppWinStyle.Hide, True)
-        SaveLogFile(sFileLogSet, Now & ";" & "PriviRaService" & ";" & "PriviRa Überwachungsdienst wurde installiert.")
-        ListBox_Read(frmLog.ListBox1, sFileLogSet)
-        frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
+        ' one argument. The call blocks until InstallUtil exits, so the service list below is read
+        ' after installation has finished; the log entry is only written when it succeeded.
+        If InstallUtil_Ausfuehren(Chr(34) & System.Windows.Forms.Application.StartupPath & "\PriviRaService.exe" & Chr(34)) = 0 Then
+            SaveLogFile(sFileLogSet, Now & ";" & "PriviRaService" & ";" & "PriviRa Überwachungsdienst wurde installiert.")
+            ListBox_Read(frmLog.ListBox1, sFileLogSet)
+            frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
+        End If
         Dim scDienst As New ServiceController
         ' Only a match leaves the loop early. Without a match, the last service listed leaves the
         ' buttons in the "not installed" state. An empty list leaves them unchanged.
@@ -123,12 +121,11 @@ Partial Public Class frmEinstellung
         Resp = MsgBox(MB, MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2 Or MsgBoxStyle.Information, "PriviRaService deinstallieren")
         Select Case Resp
             Case MsgBoxResult.Yes
-                Dim strContent As String
-                strContent = System.Windows.Forms.Application.StartupPath & "\InstallUtil.exe" & " -u " & Chr(34) & System.Windows.Forms.Application.StartupPath & "\PriviRaService.exe" & Chr(34)
-                Shell(strContent, AppWinStyle.Hide, True)
-                SaveLogFile(sFileLogSet, Now & ";" & "PriviRaService" & ";" & "PriviRa Überwachungsdienst wurde deinstalliert.")
-                ListBox_Read(frmLog.ListBox1, sFileLogSet)
-                frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
+                If InstallUtil_Ausfuehren("-u " & Chr(34) & System.Windows.Forms.Application.StartupPath & "\PriviRaService.exe" & Chr(34)) = 0 Then
+                    SaveLogFile(sFileLogSet, Now & ";" & "PriviRaService" & ";" & "PriviRa Überwachungsdienst wurde deinstalliert.")
+                    ListBox_Read(frmLog.ListBox1, sFileLogSet)
+                    frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
+                End If
                 Dim scDienst As New ServiceController
                 For Each scDienst In ServiceController.GetServices
                     If scDienst.DisplayName = "PriviRaService" Then

@@ -210,7 +210,6 @@ Partial Public Class frmEinstellung
     End Sub
 
     Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
-        Dim sInfoInstaller As String
         Dim messageBoxAntwortDeinstallieren As MsgBoxResult
         Dim messageBoxTextDeinstallieren As String
         Dim messageBoxStylDeinstallieren As MsgBoxStyle
@@ -226,13 +225,12 @@ Partial Public Class frmEinstellung
         If messageBoxAntwortDeinstallieren = MsgBoxResult.Yes Then
             ' The -u switch makes InstallUtil remove the service instead of installing it, with
             ' the same quoted path as for installing.
-            sInfoInstaller = Application.StartupPath & "\InstallUtil.exe -u " & Chr(34) & Application.StartupPath & "\PriviRaWebService.exe" & Chr(34)
-            Shell(sInfoInstaller, vbHide, True)
-
-            SaveLogFile(sFileLogSet, DateTime.Now & ";" & "PriviRaWebService" & ";" _
-          & "Dienst wurde deinstalliert.")
-            ListBox_Read(frmLog.ListBox1, sFileLogSet)
-            frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
+            If InstallUtil_Ausfuehren("-u " & Chr(34) & Application.StartupPath & "\PriviRaWebService.exe" & Chr(34)) = 0 Then
+                SaveLogFile(sFileLogSet, DateTime.Now & ";" & "PriviRaWebService" & ";" _
+              & "Dienst wurde deinstalliert.")
+                ListBox_Read(frmLog.ListBox1, sFileLogSet)
+                frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
+            End If
             LinkLabel1.Enabled = False
 
             Dim checkName As New System.ServiceProcess.ServiceController
