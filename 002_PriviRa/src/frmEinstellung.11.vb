@@ -18,6 +18,7 @@ Partial Public Class frmEinstellung
                 ' The third argument is the global slot, not the position in the group. For
                 ' example, Ordner_3 passes 14 while its log line calls it the 3rd block.
                 Call Text_Save(TextBox_alarmtext_email_dienst_deaktiv_1.Text, Module1.sFileAlertLine_set, 0)
+                sLine_setAlertFile0 = TextBox_alarmtext_email_dienst_deaktiv_1.Text
 
                 ' The log entry has three fields separated by ';': the DateTime.Now text in the
                 ' current culture, the group name, and the message. The new text is placed between
@@ -103,6 +104,7 @@ Partial Public Class frmEinstellung
 
                 ' Slot 1 is the second dienst_deaktiv block.
                 Call Text_Save(TextBox_alarmtext_email_dienst_deaktiv_2.Text, Module1.sFileAlertLine_set, 1)
+                sLine_setAlertFile1 = TextBox_alarmtext_email_dienst_deaktiv_2.Text
 
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung Dienste Re-Startplan;2. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_dienst_deaktiv_2.Text & ">.")
                 Call ListBox_Read(frmLog.ListBox1, Module1.sFileLogSet)
@@ -127,6 +129,7 @@ Partial Public Class frmEinstellung
 
                 ' Slot 2 is the third dienst_deaktiv block.
                 Call Text_Save(TextBox_alarmtext_email_dienst_deaktiv_3.Text, Module1.sFileAlertLine_set, 2)
+                sLine_setAlertFile2 = TextBox_alarmtext_email_dienst_deaktiv_3.Text
 
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung Dienste Re-Startplan;3. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_dienst_deaktiv_3.Text & ">.")
                 Call ListBox_Read(frmLog.ListBox1, Module1.sFileLogSet)
@@ -155,6 +158,7 @@ Partial Public Class frmEinstellung
 
                 ' Slot 3 is the last block of the "Re-Startplan" group.
                 Call Text_Save(TextBox_alarmtext_email_dienst_deaktiv_4.Text, Module1.sFileAlertLine_set, 3)
+                sLine_setAlertFile3 = TextBox_alarmtext_email_dienst_deaktiv_4.Text
 
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung Dienste Re-Startplan;4. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_dienst_deaktiv_4.Text & ">.")
                 Call ListBox_Read(frmLog.ListBox1, Module1.sFileLogSet)
@@ -186,6 +190,7 @@ Partial Public Class frmEinstellung
                 ' Slot 4 starts the "Dienste Überwachung" group. Its log text uses that group
                 ' name, not "Re-Startplan".
                 Call Text_Save(TextBox_alarmtext_email_dienst_beendet_1.Text, Module1.sFileAlertLine_set, 4)
+                sLine_setAlertFile4 = TextBox_alarmtext_email_dienst_beendet_1.Text
 
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung Dienste Überwachung;1. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_dienst_beendet_1.Text & ">.")
                 Call ListBox_Read(frmLog.ListBox1, Module1.sFileLogSet)
@@ -210,6 +215,7 @@ Partial Public Class frmEinstellung
             If sLine_setAlertFile5 <> TextBox_alarmtext_email_dienst_beendet_2.Text Then
 
                 Call Text_Save(TextBox_alarmtext_email_dienst_beendet_2.Text, Module1.sFileAlertLine_set, 5)
+                sLine_setAlertFile5 = TextBox_alarmtext_email_dienst_beendet_2.Text
 
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung Dienste Überwachung;2. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_dienst_beendet_2.Text & ">.")
                 Call ListBox_Read(frmLog.ListBox1, Module1.sFileLogSet)
@@ -232,6 +238,7 @@ Partial Public Class frmEinstellung
 
                 ' Slot 6 is the third dienst_beendet block.
                 Call Text_Save(TextBox_alarmtext_email_dienst_beendet_3.Text, Module1.sFileAlertLine_set, 6)
+                sLine_setAlertFile6 = TextBox_alarmtext_email_dienst_beendet_3.Text
 
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung Dienste Überwachung;3. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_dienst_beendet_3.Text & ">.")
                 Call ListBox_Read(frmLog.ListBox1, Module1.sFileLogSet)
@@ -254,6 +261,7 @@ Partial Public Class frmEinstellung
             If sLine_setAlertFile7 <> TextBox_alarmtext_email_dienst_beendet_4.Text Then
 
                 Call Text_Save(TextBox_alarmtext_email_dienst_beendet_4.Text, Module1.sFileAlertLine_set, 7)
+                sLine_setAlertFile7 = TextBox_alarmtext_email_dienst_beendet_4.Text
 
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung Dienste Überwachung;4. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_dienst_beendet_4.Text & ">.")
                 Call ListBox_Read(frmLog.ListBox1, Module1.sFileLogSet)
@@ -284,6 +292,7 @@ Partial Public Class frmEinstellung
 
                 ' Slot 8 starts the "Dateiüberwachung" group.
                 Call Text_Save(TextBox_alarmtext_email_datei_1.Text, Module1.sFileAlertLine_set, 8)
+                sLine_setAlertFile8 = TextBox_alarmtext_email_datei_1.Text
 
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung Dateiüberwachung;1. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_datei_1.Text & ">.")
                 Call ListBox_Read(frmLog.ListBox1, Module1.sFileLogSet)
@@ -311,6 +320,7 @@ Partial Public Class frmEinstellung
             If sLine_setAlertFile9 <> TextBox_alarmtext_email_datei_2.Text Then
 
                 Call Text_Save(TextBox_alarmtext_email_datei_2.Text, Module1.sFileAlertLine_set, 9)
+                sLine_setAlertFile9 = TextBox_alarmtext_email_datei_2.Text
 
 
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung Dateiüberwachung;2. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_datei_2.Text & ">.")
@@ -334,6 +344,7 @@ Partial Public Class frmEinstellung
 
                 ' Slot 10 is the third datei block.
                 Call Text_Save(TextBox_alarmtext_email_datei_3.Text, Module1.sFileAlertLine_set, 10)
+                sLine_setAlertFile10 = TextBox_alarmtext_email_datei_3.Text
 
 
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung Dateiüberwachung;3. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_datei_3.Text & ">.")
@@ -357,6 +368,7 @@ Partial Public Class frmEinstellung
 
                 ' Slot 11 is the last datei block.
                 Call Text_Save(TextBox_alarmtext_email_datei_4.Text, Module1.sFileAlertLine_set, 11)
+                sLine_setAlertFile11 = TextBox_alarmtext_email_datei_4.Text
 
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung Dateiüberwachung;4. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_datei_4.Text & ">.")
                 Call ListBox_Read(frmLog.ListBox1, Module1.sFileLogSet)
@@ -438,6 +450,7 @@ Partial Public Class frmEinstellung
 
                 ' Slot 12 starts the "Ordnerüberwachung" group.
                 Call Text_Save(TextBox_alarmtext_email_Ordner_1.Text, Module1.sFileAlertLine_set, 12)
+                sLine_setAlertFile12 = TextBox_alarmtext_email_Ordner_1.Text
 
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung Ordnerüberwachung;1. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_Ordner_1.Text & ">.")
                 Call ListBox_Read(frmLog.ListBox1, Module1.sFileLogSet)
@@ -463,6 +476,7 @@ Partial Public Class frmEinstellung
 
                 ' Slot 13 is the second Ordner block.
                 Call Text_Save(TextBox_alarmtext_email_Ordner_2.Text, Module1.sFileAlertLine_set, 13)
+                sLine_setAlertFile13 = TextBox_alarmtext_email_Ordner_2.Text
 
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung Ordnerüberwachung;2. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_Ordner_2.Text & ">.")
                 Call ListBox_Read(frmLog.ListBox1, Module1.sFileLogSet)
@@ -485,6 +499,7 @@ Partial Public Class frmEinstellung
 
                 ' Slot 14 is the third Ordner block.
                 Call Text_Save(TextBox_alarmtext_email_Ordner_3.Text, Module1.sFileAlertLine_set, 14)
+                sLine_setAlertFile14 = TextBox_alarmtext_email_Ordner_3.Text
 
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung Ordnerüberwachung;3. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_Ordner_3.Text & ">.")
                 Call ListBox_Read(frmLog.ListBox1, Module1.sFileLogSet)

@@ -13,6 +13,7 @@ Partial Public Class frmEinstellung
             ' without an edit adds no log entry.
             If sLine_setAlertFile15 <> TextBox_alarmtext_email_Ordner_4.Text Then
                 Text_Save(TextBox_alarmtext_email_Ordner_4.Text, sFileAlertLine_set, 15)
+                sLine_setAlertFile15 = TextBox_alarmtext_email_Ordner_4.Text
                 ' The log entry has three fields split by ";": date, alert area, and the change
                 ' message with the new text in angle brackets. A ";" inside the text would add a
                 ' field to the entry.
@@ -45,6 +46,7 @@ Partial Public Class frmEinstellung
         If System.IO.File.Exists(sFileAlertLine_set) = True Then
             If sLine_setAlertFile16 <> TextBox_alarmtext_email_Laufwek_1.Text Then
                 Text_Save(TextBox_alarmtext_email_Laufwek_1.Text, sFileAlertLine_set, 16)
+                sLine_setAlertFile16 = TextBox_alarmtext_email_Laufwek_1.Text
                 SaveLogFile(sFileLogSet, CStr(Date.Now) & ";" & "Email Benachrichtigung Laufwerküberwachung;" & "1. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_Laufwek_1.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
@@ -64,6 +66,7 @@ Partial Public Class frmEinstellung
         If System.IO.File.Exists(sFileAlertLine_set) = True Then
             If sLine_setAlertFile17 <> TextBox_alarmtext_email_Laufwek_2.Text Then
                 Text_Save(TextBox_alarmtext_email_Laufwek_2.Text, sFileAlertLine_set, 17)
+                sLine_setAlertFile17 = TextBox_alarmtext_email_Laufwek_2.Text
                 SaveLogFile(sFileLogSet, CStr(Date.Now) & ";" & "Email Benachrichtigung Laufwerküberwachung;" & "2. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_Laufwek_2.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
@@ -85,6 +88,7 @@ Partial Public Class frmEinstellung
         If System.IO.File.Exists(sFileAlertLine_set) = True Then
             If sLine_setAlertFile18 <> TextBox_alarmtext_email_Laufwek_3.Text Then
                 Text_Save(TextBox_alarmtext_email_Laufwek_3.Text, sFileAlertLine_set, 18)
+                sLine_setAlertFile18 = TextBox_alarmtext_email_Laufwek_3.Text
                 SaveLogFile(sFileLogSet, CStr(Date.Now) & ";" & "Email Benachrichtigung Laufwerküberwachung;" & "3. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_Laufwek_3.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
@@ -103,6 +107,7 @@ Partial Public Class frmEinstellung
         If System.IO.File.Exists(sFileAlertLine_set) = True Then
             If sLine_setAlertFile19 <> TextBox_alarmtext_email_Laufwek_4.Text Then
                 Text_Save(TextBox_alarmtext_email_Laufwek_4.Text, sFileAlertLine_set, 19)
+                sLine_setAlertFile19 = TextBox_alarmtext_email_Laufwek_4.Text
                 SaveLogFile(sFileLogSet, CStr(Date.Now) & ";" & "Email Benachrichtigung Laufwerküberwachung;" & "4. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_Laufwek_4.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
@@ -127,6 +132,7 @@ Partial Public Class frmEinstellung
         If System.IO.File.Exists(sFileAlertLine_set) = True Then
             If sLine_setAlertFile20 <> TextBox_alarmtext_email_Netzwerk_1.Text Then
                 Text_Save(TextBox_alarmtext_email_Netzwerk_1.Text, sFileAlertLine_set, 20)
+                sLine_setAlertFile20 = TextBox_alarmtext_email_Netzwerk_1.Text
                 SaveLogFile(sFileLogSet, CStr(Date.Now) & ";" & "Email Benachrichtigung Netzwerküberwachung;" & "1. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_Netzwerk_1.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
@@ -146,6 +152,7 @@ Partial Public Class frmEinstellung
         If System.IO.File.Exists(sFileAlertLine_set) = True Then
             If sLine_setAlertFile21 <> TextBox_alarmtext_email_Netzwerk_2.Text Then
                 Text_Save(TextBox_alarmtext_email_Netzwerk_2.Text, sFileAlertLine_set, 21)
+                sLine_setAlertFile21 = TextBox_alarmtext_email_Netzwerk_2.Text
                 SaveLogFile(sFileLogSet, CStr(Date.Now) & ";" & "Email Benachrichtigung Netzwerküberwachung;" & "2. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_Netzwerk_2.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
@@ -165,6 +172,7 @@ Partial Public Class frmEinstellung
         If System.IO.File.Exists(sFileAlertLine_set) = True Then
             If sLine_setAlertFile22 <> TextBox_alarmtext_email_Netzwerk_3.Text Then
                 Text_Save(TextBox_alarmtext_email_Netzwerk_3.Text, sFileAlertLine_set, 22)
+                sLine_setAlertFile22 = TextBox_alarmtext_email_Netzwerk_3.Text
                 SaveLogFile(sFileLogSet, CStr(Date.Now) & ";" & "Email Benachrichtigung Netzwerküberwachung;" & "3. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_Netzwerk_3.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
@@ -183,6 +191,7 @@ Partial Public Class frmEinstellung
         If System.IO.File.Exists(sFileAlertLine_set) = True Then
             If sLine_setAlertFile23 <> TextBox_alarmtext_email_Netzwerk_4.Text Then
                 Text_Save(TextBox_alarmtext_email_Netzwerk_4.Text, sFileAlertLine_set, 23)
+                sLine_setAlertFile23 = TextBox_alarmtext_email_Netzwerk_4.Text
                 SaveLogFile(sFileLogSet, CStr(Date.Now) & ";" & "Email Benachrichtigung Netzwerküberwachung;" & "4. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_Netzwerk_4.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
@@ -202,6 +211,7 @@ Partial Public Class frmEinstellung
         If System.IO.File.Exists(sFileAlertLine_set) = True Then
             If sLine_setAlertFile24 <> TextBox_alarmtext_email_Netzwerk_5.Text Then
                 Text_Save(TextBox_alarmtext_email_Netzwerk_5.Text, sFileAlertLine_set, 24)
+                sLine_setAlertFile24 = TextBox_alarmtext_email_Netzwerk_5.Text
                 SaveLogFile(sFileLogSet, CStr(Date.Now) & ";" & "Email Benachrichtigung Netzwerküberwachung;" & "5. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_Netzwerk_5.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
@@ -401,6 +411,7 @@ Partial Public Class frmEinstellung
         If System.IO.File.Exists(sFileAlertLine_set) = True Then
             If sLine_setAlertFile25 <> TextBox_alarmtext_email_dienst_restart_1.Text Then
                 Text_Save(TextBox_alarmtext_email_dienst_restart_1.Text, sFileAlertLine_set, 25)
+                sLine_setAlertFile25 = TextBox_alarmtext_email_dienst_restart_1.Text
                 SaveLogFile(sFileLogSet, CStr(Date.Now) & ";" & "Email Benachrichtigung Dienste Re-Startplan gestartet;" & "1. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_dienst_restart_1.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString

@@ -65,6 +65,7 @@ Partial Public Class frmEinstellung
                 Exit Sub
             Else
                 Text_Save(TextBox_alarmtext_email_dienst_restart_3.Text, sFileAlertLine_set, 27) 'schreiben und speichern. in Datei PriviRaAlert_set.ini Zeile 27 Index 26 schreiben. 
+                sLine_setAlertFile27 = TextBox_alarmtext_email_dienst_restart_3.Text
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung Dienste Re-Startplan gestartet;1. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_dienst_restart_3.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 ' Reloading the log form here keeps it in step with each write.
@@ -122,6 +123,7 @@ Partial Public Class frmEinstellung
                 Exit Sub
             Else
                 Text_Save(TextBox_alarmtext_email_dienst_restart_4.Text, sFileAlertLine_set, 28) 'schreiben und speichern. in Datei PriviRaAlert_set Zeile 28 Index 27 schreiben. 
+                sLine_setAlertFile28 = TextBox_alarmtext_email_dienst_restart_4.Text
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung Dienste Re-Startplan gestartet;1. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_dienst_restart_4.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 ' Reloading the log form here keeps it in step with each write.
@@ -517,6 +519,7 @@ Partial Public Class frmEinstellung
                 Exit Sub
             Else
                 Text_Save(TextBox_alarmtext_email_CPU_1.Text, sFileAlertLine_set, 29) 'schreiben und speichern. in Datei PriviRaAlert_set Zeile 29 Index 28 schreiben. 
+                sLine_setAlertFile29 = TextBox_alarmtext_email_CPU_1.Text
                 ' The new CPU text is written into the log entry between angle brackets.
                 SaveLogFile(sFileLogSet, DateTime.Now & ";Email Benachrichtigung CPUüberwachung;1. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_CPU_1.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)

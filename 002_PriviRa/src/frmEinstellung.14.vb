@@ -13,6 +13,7 @@ Partial Public Class frmEinstellung
         Exit Sub
       Else
         Call Text_Save(TextBox_alarmtext_email_CPU_2.Text, sFileAlertLine_set, 30)
+        sLine_setAlertFile30 = TextBox_alarmtext_email_CPU_2.Text
         ' Log entries are date, area and message, separated by semicolons. The & operator turns
         ' DateTime.Now into text using the current culture, so the date format follows the
         ' machine's settings.
@@ -48,6 +49,7 @@ Partial Public Class frmEinstellung
         Exit Sub
       Else
         Call Text_Save(TextBox_alarmtext_email_CPU_3.Text, sFileAlertLine_set, 31)
+        sLine_setAlertFile31 = TextBox_alarmtext_email_CPU_3.Text
         Call SaveLogFile(sFileLogSet, CStr(DateTime.Now & ";Email Benachrichtigung CPUüberwachung;" & _
         "3. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_CPU_3.Text & ">."))
         Call ListBox_Read(frmLog.ListBox1, sFileLogSet)
@@ -109,6 +111,7 @@ Partial Public Class frmEinstellung
         Exit Sub
       Else
         Call Text_Save(TextBox_alarmtext_email_CPU_4.Text, sFileAlertLine_set, 32)
+        sLine_setAlertFile32 = TextBox_alarmtext_email_CPU_4.Text
         Call SaveLogFile(sFileLogSet, CStr(DateTime.Now & ";Email Benachrichtigung CPUüberwachung;" & _
           "4. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_CPU_4.Text & ">."))
         Call ListBox_Read(frmLog.ListBox1, sFileLogSet)
@@ -191,6 +194,7 @@ Partial Public Class frmEinstellung
         Exit Sub
       Else
         Call Text_Save(TextBox_alarmtext_email_RAM_1.Text, sFileAlertLine_set, 33)
+        sLine_setAlertFile33 = TextBox_alarmtext_email_RAM_1.Text
         Call SaveLogFile(sFileLogSet, CStr(DateTime.Now & ";Email Benachrichtigung RAMüberwachung;" & _
           "1. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_RAM_1.Text & ">."))
         Call ListBox_Read(frmLog.ListBox1, sFileLogSet)
@@ -216,6 +220,7 @@ Partial Public Class frmEinstellung
         Exit Sub
       Else
         Call Text_Save(TextBox_alarmtext_email_RAM_2.Text, sFileAlertLine_set, 34)
+        sLine_setAlertFile34 = TextBox_alarmtext_email_RAM_2.Text
         Call SaveLogFile(sFileLogSet, CStr(DateTime.Now & ";Email Benachrichtigung RAMüberwachung;" & _
           "2. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_RAM_2.Text & ">."))
         Call ListBox_Read(frmLog.ListBox1, sFileLogSet)
@@ -241,6 +246,7 @@ Partial Public Class frmEinstellung
         Exit Sub
       Else
         Call Text_Save(TextBox_alarmtext_email_RAM_3.Text, sFileAlertLine_set, 35)
+        sLine_setAlertFile35 = TextBox_alarmtext_email_RAM_3.Text
         Call SaveLogFile(sFileLogSet, CStr(DateTime.Now & ";Email Benachrichtigung RAMüberwachung;" & _
           "3. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_RAM_3.Text & ">."))
         Call ListBox_Read(frmLog.ListBox1, sFileLogSet)
@@ -265,6 +271,7 @@ Partial Public Class frmEinstellung
         Exit Sub
       Else
         Call Text_Save(TextBox_alarmtext_email_RAM_4.Text, sFileAlertLine_set, 36)
+        sLine_setAlertFile36 = TextBox_alarmtext_email_RAM_4.Text
         Call SaveLogFile(sFileLogSet, CStr(DateTime.Now & ";Email Benachrichtigung RAMüberwachung;" & _
           "4. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_RAM_4.Text & ">."))
         Call ListBox_Read(frmLog.ListBox1, sFileLogSet)

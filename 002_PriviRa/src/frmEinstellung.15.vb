@@ -527,6 +527,7 @@ Partial Public Class frmEinstellung
             ' 37 is both the slot compared above and the one passed to Text_Save; they must stay
             ' the same number.
             Text_Save(TextBox_Warnung1_text_email_Laufwek.Text, sFileAlertLine_set, 37)
+            sLine_setAlertFile37 = TextBox_Warnung1_text_email_Laufwek.Text
 
             ' The entry is built as date;area;message with ";" separators, which is one reason the
             ' box rejects typed semicolons.
@@ -546,6 +547,7 @@ Partial Public Class frmEinstellung
             If sLine_setAlertFile38 = TextBox_Warnung2_text_email_Laufwek.Text Then Exit Sub
             ' Same as for the first warning, with slot 38 and sLine_setAlertFile38 kept paired.
             Text_Save(TextBox_Warnung2_text_email_Laufwek.Text, sFileAlertLine_set, 38)
+            sLine_setAlertFile38 = TextBox_Warnung2_text_email_Laufwek.Text
 
             SaveLogFile(sFileLogSet, Date.Now & ";" & "Email 2.Warnung Laufwerküberwachung;4. Textbaustein wurde geändert, jetzt neu <" & TextBox_Warnung2_text_email_Laufwek.Text & ">.")
 

@@ -19,6 +19,7 @@ Partial Public Class frmEinstellung
             If sLine_setAlertFile39 = TextBox_Warnung1_text_email_Ordner.Text Then
             Else
                 Text_Save((TextBox_Warnung1_text_email_Ordner.Text), sFileAlertLine_set, 39)
+                sLine_setAlertFile39 = TextBox_Warnung1_text_email_Ordner.Text
                 ' Log lines have the form date;area;message, separated by semicolons. The new text
                 ' is embedded between angle brackets.
                 SaveLogFile(sFileLogSet, CStr(DateTime.Now) & ";" & "Email 1.Warnung Ordnerüberwachung" & ";" & "1. Textbaustein wurde geändert, jetzt neu <" & TextBox_Warnung1_text_email_Ordner.Text & ">.")
@@ -38,6 +39,7 @@ Partial Public Class frmEinstellung
             If sLine_setAlertFile40 = TextBox_Warnung2_text_email_Ordner.Text Then
             Else
                 Text_Save((TextBox_Warnung2_text_email_Ordner.Text), sFileAlertLine_set, 40)
+                sLine_setAlertFile40 = TextBox_Warnung2_text_email_Ordner.Text
                 SaveLogFile(sFileLogSet, CStr(DateTime.Now) & ";" & "Email 2.Warnung Ordnerüberwachung" & ";" & "1. Textbaustein wurde geändert, jetzt neu <" & TextBox_Warnung2_text_email_Ordner.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString()
@@ -104,6 +106,7 @@ Partial Public Class frmEinstellung
             If sLine_setAlertFile41 = TextBox_Warnung1_text_email_Datei.Text Then
             Else
                 Text_Save((TextBox_Warnung1_text_email_Datei.Text), sFileAlertLine_set, 41)
+                sLine_setAlertFile41 = TextBox_Warnung1_text_email_Datei.Text
                 SaveLogFile(sFileLogSet, CStr(DateTime.Now) & ";" & "Email 1.Warnung Dateiüberwachung" & ";" & "1. Textbaustein wurde geändert, jetzt neu <" & TextBox_Warnung1_text_email_Datei.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString()
@@ -119,6 +122,7 @@ Partial Public Class frmEinstellung
             If sLine_setAlertFile42 = TextBox_Warnung2_text_email_Datei.Text Then
             Else
                 Text_Save((TextBox_Warnung2_text_email_Datei.Text), sFileAlertLine_set, 42)
+                sLine_setAlertFile42 = TextBox_Warnung2_text_email_Datei.Text
                 SaveLogFile(sFileLogSet, CStr(DateTime.Now) & ";" & "Email 2.Warnung Dateiüberwachung" & ";" & "1. Textbaustein wurde geändert, jetzt neu <" & TextBox_Warnung2_text_email_Datei.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString()
@@ -247,6 +251,7 @@ Partial Public Class frmEinstellung
             If sLine_setAlertFile43 = TextBox_alarmtext_email_Systemprotokoll_1.Text Then
             Else
                 Text_Save((TextBox_alarmtext_email_Systemprotokoll_1.Text), sFileAlertLine_set, 43)
+                sLine_setAlertFile43 = TextBox_alarmtext_email_Systemprotokoll_1.Text
                 SaveLogFile(sFileLogSet, CStr(DateTime.Now) & ";" & "Systemprotokoll Versand" & ";" & "1. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_Systemprotokoll_1.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString()
@@ -262,6 +267,7 @@ Partial Public Class frmEinstellung
             If sLine_setAlertFile44 = TextBox_alarmtext_email_Systemprotokoll_2.Text Then
             Else
                 Text_Save((TextBox_alarmtext_email_Systemprotokoll_2.Text), sFileAlertLine_set, 44)
+                sLine_setAlertFile44 = TextBox_alarmtext_email_Systemprotokoll_2.Text
                 SaveLogFile(sFileLogSet, CStr(DateTime.Now) & ";" & "Systemprotokoll Versand" & ";" & "2. Textbaustein wurde geändert, jetzt neu <" & TextBox_alarmtext_email_Systemprotokoll_2.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString()

@@ -364,6 +364,7 @@ fin:
             ' below. Keep each pair together when changing indexes.
             If sLine_setAppFile21 <> TextBoxUsername.Text Then
                 Text_Save(TextBoxUsername.Text, sFileAppSet, 20)
+                sLine_setAppFile21 = TextBoxUsername.Text
                 SaveLogFile(sFileLogSet, Now & ";" & "Emaileinstellung" & ";" & "Benutzername wurde geändert, jetzt neu <" & TextBoxUsername.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
@@ -389,6 +390,7 @@ fin:
         If IO.File.Exists(sFileAppSet) = True Then
             If sLine_setAppFile22 <> TextBoxPassword.Text Then
                 Text_Save(TextBoxPassword.Text, sFileAppSet, 21)
+                sLine_setAppFile22 = TextBoxPassword.Text
                 ' The log entry for the password leaves out the new value, unlike the other e-mail
                 ' settings, which quote it in angle brackets.
                 SaveLogFile(sFileLogSet, Now & ";" & "Emaileinstellung" & ";" & "Passwort wurde geändert.")
@@ -478,6 +480,7 @@ fin:
         If IO.File.Exists(sFileAppSet) = True Then
             If sLine_setAppFile24 <> TextBoxForm.Text Then
                 Text_Save(TextBoxForm.Text, sFileAppSet, 23)
+                sLine_setAppFile24 = TextBoxForm.Text
                 SaveLogFile(sFileLogSet, Now & ";" & "Emaileinstellung" & ";" & "Anzeigename wurde geändert, jetzt neu <" & TextBoxForm.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
@@ -498,6 +501,7 @@ fin:
         If IO.File.Exists(sFileAppSet) = True Then
             If sLine_setAppFile25 <> TextBoxBetreff.Text Then
                 Text_Save(TextBoxBetreff.Text, sFileAppSet, 24)
+                sLine_setAppFile25 = TextBoxBetreff.Text
                 SaveLogFile(sFileLogSet, Now & ";" & "Emaileinstellung" & ";" & "Betreff wurde geändert, jetzt neu <" & TextBoxBetreff.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
@@ -517,6 +521,7 @@ fin:
         If IO.File.Exists(sFileAppSet) = True Then
             If sLine_setAppFile26 <> TextBoxNachrichtentext.Text Then
                 Text_Save(TextBoxNachrichtentext.Text, sFileAppSet, 25)
+                sLine_setAppFile26 = TextBoxNachrichtentext.Text
                 SaveLogFile(sFileLogSet, Now & ";" & "Emaileinstellung" & ";" & "Nachrichtentext wurde geändert, jetzt neu <" & TextBoxNachrichtentext.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
@@ -560,6 +565,7 @@ fin:
         If IO.File.Exists(sFileAppSet) = True Then
             If sLine_setAppFile27 <> TextBoxEmailserver.Text Then
                 Text_Save(TextBoxEmailserver.Text, sFileAppSet, 26)
+                sLine_setAppFile27 = TextBoxEmailserver.Text
                 SaveLogFile(sFileLogSet, Now & ";" & "Emaileinstellung" & ";" & "Emailserver wurde geändert, jetzt neu <" & TextBoxEmailserver.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString
@@ -613,6 +619,7 @@ fin:
             If sLine_setAppFile28 <> TextBoxPort.Text Then
 
                 Text_Save(TextBoxPort.Text, sFileAppSet, 27)
+                sLine_setAppFile28 = TextBoxPort.Text
                 SaveLogFile(sFileLogSet, Now & ";" & "Emaileinstellung" & ";" & "Anschluss wurde geändert, jetzt neu <" & TextBoxPort.Text & ">.")
                 ListBox_Read(frmLog.ListBox1, sFileLogSet)
                 frmLog.listCount.Text = frmLog.ListBox1.Items.Count.ToString

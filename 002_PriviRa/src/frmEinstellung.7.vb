@@ -21,6 +21,7 @@ Partial Public Class frmEinstellung
                 Exit Sub
             Else
                 Call Text_Save(TextBoxTimeout.Text, sFileAppSet, 28)
+                sLine_setAppFile29 = TextBoxTimeout.Text
                 Call SaveLogFile(sFileLogSet, Date.Now & ";" & "Emaileinstellung" & ";" & "Timeout wurde geändert, jetzt neu <" & TextBoxTimeout.Text & ">.")
                 ' Reload the log list after each write so frmLog and its count show the new entry.
                 Call ListBox_Read(frmLog.ListBox1, sFileLogSet)

@@ -401,6 +401,13 @@ Public Class PriviRaEinstellungTests
                   End Sub)
         Dim a() As String = File.ReadAllLines(Datei("alert_line.dat"))
         Assert.Equal({"PriviRa Alarmmeldung - CPU Überwachung", "Rechnername"}, {a(29), a(30)})
+        ' Ein zweites Verlassen ohne Änderung schreibt und protokolliert nichts mehr.
+        ImFenster(Sub(f)
+                      Eingeben(f, f.TextBox_alarmtext_email_CPU_2, "Rechner")
+                      Dim iZeilen As Integer = Programm.Protokollzeilen().Length
+                      Eingeben(f, f.TextBox_alarmtext_email_CPU_2, "Rechner")
+                      Assert.Equal(iZeilen, Programm.Protokollzeilen().Length)
+                  End Sub)
     End Sub
 
     <Fact>
