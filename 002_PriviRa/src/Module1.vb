@@ -64,7 +64,7 @@ Partial Module Module1
     ''' contain a backslash: with none, InStrRev gives 0 and Mid gets length -1, which throws while
     ''' the module initializes.
     ''' </summary>
-    Private ini As New IniReader(Replace(Mid(Environment.CommandLine, 1, InStrRev(Environment.CommandLine, "\") - 1) & "\config.ini", """", "")) ' eine Instanz erzeugen
+    Private ini As New IniReader(System.Windows.Forms.Application.StartupPath & "\config.ini") ' eine Instanz erzeugen
     Public Rechnername As String = System.Environment.MachineName
     Public Uhrzeit As String
     Public ConnectMonAvailable_aktuell As Boolean 'Status von connect_monitoring Funktion ob dieser Rechner erreichbar ist oder nicht wird hier übergeben. Diese Vvariable wird nach Rechner ping und push übergeben.

@@ -253,8 +253,24 @@ Public Class LorroTraTests
             Threading.Thread.Sleep(250)
         Next
         Assert.NotNull(privira)
-        ' Läuft nach einigen Sekunden noch: Module1 fand seinen Ordner in der Befehlszeile.
+        ' Läuft nach einigen Sekunden noch: Module1 fand config.ini in seinem Programmordner.
         Assert.False(privira.WaitForExit(5000))
         privira.Kill()
+    End Sub
+
+    ''' <summary>Ohne Pfad aus dem Programmordner gestartet finden LorroTra und PriviRa ihre config.ini und laufen.</summary>
+    <Fact>
+    Public Sub StartOhnePfad_LorroTraUndPriviRaLaufen()
+        Vorbereiten()
+        Dienste(Nothing, Nothing)
+        For Each sProgramm As String In {"LorroTra.exe", "PriviRa.exe"}
+            Dim psi As New ProcessStartInfo("mono", sProgramm)
+            psi.UseShellExecute = False
+            psi.WorkingDirectory = Programm.Ordner
+            psi.EnvironmentVariables("MONO_IOMAP") = "all"
+            Dim p As Process = Process.Start(psi)
+            Assert.False(p.WaitForExit(5000))
+            p.Kill()
+        Next
     End Sub
 End Class
