@@ -10,6 +10,15 @@ Imports System.Management
 Partial Public Class frmEinstellung
     Inherits System.Windows.Forms.Form
 
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
     'Wird vom Windows Form-Designer benötigt.
     Private components As System.ComponentModel.IContainer
 

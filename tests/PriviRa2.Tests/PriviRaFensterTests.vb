@@ -160,7 +160,10 @@ Public Class PriviRaFensterTests
                                Hauptfenster().EinstellungToolStripMenuItem1.PerformClick()
                                Assert.True(f.frmEinstellung.Visible)
                                Assert.Equal("frmMonitoring", f.frmEinstellung.Label1.Text)
-                               f.frmEinstellung.ZurückToolStripMenuItem.PerformClick()
+                               Dim einstellung = f.frmEinstellung
+                               einstellung.ZurückToolStripMenuItem.PerformClick()
+                               ' Die Zeitgeber des geschlossenen Fensters laufen nicht weiter.
+                               Assert.False(einstellung.Timer5.Enabled)
 
                                f.frmMonitoring.LogAnsehenToolStripMenuItem1.PerformClick()
                                Assert.True(f.frmLog.Visible)
