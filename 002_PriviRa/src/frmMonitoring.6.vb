@@ -232,6 +232,26 @@ L0:
 
 #Region "Sub's ' Dienst neu starten' Diensteaufruf"
     ''' <summary>
+    ''' The services depending on this one that are not stopped. Stop on a ServiceController stops
+    ''' them too, so a restart starts them again afterwards with AbhaengigeDiensteStarten.
+    ''' </summary>
+    Private Function LaufendeAbhaengigeDienste(ByVal objService As ServiceProcess.ServiceController) As List(Of ServiceProcess.ServiceController)
+        Dim laufendeAbhaengige As New List(Of ServiceProcess.ServiceController)
+        For Each abhaengig As ServiceProcess.ServiceController In objService.DependentServices
+            If abhaengig.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
+        Next
+        Return laufendeAbhaengige
+    End Function
+
+    ''' <summary>Starts those of the given services that are stopped now, in reverse order.</summary>
+    Private Sub AbhaengigeDiensteStarten(ByVal laufendeAbhaengige As List(Of ServiceProcess.ServiceController))
+        For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
+            laufendeAbhaengige(i).Refresh()
+            If laufendeAbhaengige(i).Status = ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Restarts the service whose display name matches the caption of checkbox 1. It stops and then
     ''' starts the service when it is running or paused, and otherwise only starts it. The other
     ''' restart handlers repeat these steps for their own slot, so a change here must be made in
@@ -261,10 +281,7 @@ L0:
 
                         'Dienst stoppen
                         On Error GoTo L0
-                        Dim laufendeAbhaengige As New List(Of ServiceProcess.ServiceController)
-                        For Each abhaengig As ServiceProcess.ServiceController In objService.DependentServices
-                            If abhaengig.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
-                        Next
+                        Dim laufendeAbhaengige As List(Of ServiceProcess.ServiceController) = LaufendeAbhaengigeDienste(objService)
                         objService.Stop()
                         ' Stop and start each wait up to 8000 ms, so one restart can hold the UI
                         ' thread for up to 16 seconds. Stop on a ServiceController also stops the
@@ -301,10 +318,7 @@ L0:
                         ButtonRestartDienst1.Enabled = True
 
                         GroupBoxDienst1.Text = objService.Status.ToString
-                        For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
-                            laufendeAbhaengige(i).Refresh()
-                            If laufendeAbhaengige(i).Status = ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
-                        Next
+                        AbhaengigeDiensteStarten(laufendeAbhaengige)
 
                         Cursor.Current = Cursors.Default
 
@@ -379,10 +393,7 @@ L0:
 
                         'Dienst stoppen
                         On Error GoTo L0
-                        Dim laufendeAbhaengige As New List(Of ServiceProcess.ServiceController)
-                        For Each abhaengig As ServiceProcess.ServiceController In objService.DependentServices
-                            If abhaengig.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
-                        Next
+                        Dim laufendeAbhaengige As List(Of ServiceProcess.ServiceController) = LaufendeAbhaengigeDienste(objService)
                         objService.Stop()
                         objService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -412,10 +423,7 @@ L0:
                         ButtonRestartDienst2.Enabled = True
 
                         GroupBoxDienst2.Text = objService.Status.ToString
-                        For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
-                            laufendeAbhaengige(i).Refresh()
-                            If laufendeAbhaengige(i).Status = ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
-                        Next
+                        AbhaengigeDiensteStarten(laufendeAbhaengige)
 
                     Else
                         Cursor.Current = Cursors.Default
@@ -480,10 +488,7 @@ L0:
 
                         'Dienst stoppen
                         On Error GoTo L0
-                        Dim laufendeAbhaengige As New List(Of ServiceProcess.ServiceController)
-                        For Each abhaengig As ServiceProcess.ServiceController In objService.DependentServices
-                            If abhaengig.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
-                        Next
+                        Dim laufendeAbhaengige As List(Of ServiceProcess.ServiceController) = LaufendeAbhaengigeDienste(objService)
                         objService.Stop()
                         objService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -513,10 +518,7 @@ L0:
                         ButtonRestartDienst3.Enabled = True
 
                         GroupBoxDienst3.Text = objService.Status.ToString
-                        For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
-                            laufendeAbhaengige(i).Refresh()
-                            If laufendeAbhaengige(i).Status = ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
-                        Next
+                        AbhaengigeDiensteStarten(laufendeAbhaengige)
 
                     Else
                         Cursor.Current = Cursors.Default
@@ -581,10 +583,7 @@ L0:
 
                         'Dienst stoppen
                         On Error GoTo L0
-                        Dim laufendeAbhaengige As New List(Of ServiceProcess.ServiceController)
-                        For Each abhaengig As ServiceProcess.ServiceController In objService.DependentServices
-                            If abhaengig.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
-                        Next
+                        Dim laufendeAbhaengige As List(Of ServiceProcess.ServiceController) = LaufendeAbhaengigeDienste(objService)
                         objService.Stop()
                         objService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -614,10 +613,7 @@ L0:
                         ButtonRestartDienst4.Enabled = True
 
                         GroupBoxDienst4.Text = objService.Status.ToString
-                        For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
-                            laufendeAbhaengige(i).Refresh()
-                            If laufendeAbhaengige(i).Status = ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
-                        Next
+                        AbhaengigeDiensteStarten(laufendeAbhaengige)
 
                     Else
                         Cursor.Current = Cursors.Default
@@ -682,10 +678,7 @@ L0:
 
                         'Dienst stoppen
                         On Error GoTo L0
-                        Dim laufendeAbhaengige As New List(Of ServiceProcess.ServiceController)
-                        For Each abhaengig As ServiceProcess.ServiceController In objService.DependentServices
-                            If abhaengig.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
-                        Next
+                        Dim laufendeAbhaengige As List(Of ServiceProcess.ServiceController) = LaufendeAbhaengigeDienste(objService)
                         objService.Stop()
                         objService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -715,10 +708,7 @@ L0:
                         ButtonRestartDienst5.Enabled = True
 
                         GroupBoxDienst5.Text = objService.Status.ToString
-                        For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
-                            laufendeAbhaengige(i).Refresh()
-                            If laufendeAbhaengige(i).Status = ServiceProcess.ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
-                        Next
+                        AbhaengigeDiensteStarten(laufendeAbhaengige)
 
                     Else
                         Cursor.Current = Cursors.Default

@@ -36,10 +36,7 @@ Partial Public Class frmMonitoring
 						Cursor.Current = Cursors.WaitCursor
 
 						On Error GoTo MyErrorWarning
-						Dim laufendeAbhaengige As New List(Of ServiceController)
-						For Each abhaengig As ServiceController In _serviceController.DependentServices
-							If abhaengig.Status <> ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
-						Next
+						Dim laufendeAbhaengige As List(Of ServiceController) = LaufendeAbhaengigeDienste(_serviceController)
 						_serviceController.Stop()
 						' WaitForStatus returns once Stopped is reached, or raises a
 						' TimeoutException after 8000 ms (8 s). The Start below must not begin
@@ -76,10 +73,7 @@ Partial Public Class frmMonitoring
 						' checkbox handlers test for exactly this text before they allow
 						' monitoring.
 						GroupBoxDienst6.Text = _serviceController.Status.ToString
-						For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
-							laufendeAbhaengige(i).Refresh()
-							If laufendeAbhaengige(i).Status = ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
-						Next
+						AbhaengigeDiensteStarten(laufendeAbhaengige)
 					Else
 						Cursor.Current = Cursors.Default
 						MsgBox("Dienst kann nicht beendet werden, weil Sie keine Berrechtigung haben den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst neustarten")
@@ -143,10 +137,7 @@ MyErrorWarning:
 						Cursor.Current = Cursors.WaitCursor
 
 						On Error GoTo MyErrorWarning
-						Dim laufendeAbhaengige As New List(Of ServiceController)
-						For Each abhaengig As ServiceController In _serviceController.DependentServices
-							If abhaengig.Status <> ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
-						Next
+						Dim laufendeAbhaengige As List(Of ServiceController) = LaufendeAbhaengigeDienste(_serviceController)
 						_serviceController.Stop()
 						_serviceController.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -173,10 +164,7 @@ MyErrorWarning:
 						ButtonRestartDienst7.Enabled = True
 
 						GroupBoxDienst7.Text = _serviceController.Status.ToString
-						For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
-							laufendeAbhaengige(i).Refresh()
-							If laufendeAbhaengige(i).Status = ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
-						Next
+						AbhaengigeDiensteStarten(laufendeAbhaengige)
 					Else
 						Cursor.Current = Cursors.Default
 						MsgBox("Dienst kann nicht beendet werden, weil Sie keine Berrechtigung haben den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst neustarten")
@@ -232,10 +220,7 @@ MyErrorWarning:
 						Cursor.Current = Cursors.WaitCursor
 
 						On Error GoTo MyErrorWarning
-						Dim laufendeAbhaengige As New List(Of ServiceController)
-						For Each abhaengig As ServiceController In _serviceController.DependentServices
-							If abhaengig.Status <> ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
-						Next
+						Dim laufendeAbhaengige As List(Of ServiceController) = LaufendeAbhaengigeDienste(_serviceController)
 						_serviceController.Stop()
 						_serviceController.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -262,10 +247,7 @@ MyErrorWarning:
 						ButtonRestartDienst8.Enabled = True
 
 						GroupBoxDienst8.Text = _serviceController.Status.ToString
-						For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
-							laufendeAbhaengige(i).Refresh()
-							If laufendeAbhaengige(i).Status = ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
-						Next
+						AbhaengigeDiensteStarten(laufendeAbhaengige)
 					Else
 						Cursor.Current = Cursors.Default
 						MsgBox("Dienst kann nicht beendet werden, weil Sie keine Berrechtigung haben den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst neustarten")
@@ -321,10 +303,7 @@ MyErrorWarning:
 						Cursor.Current = Cursors.WaitCursor
 
 						On Error GoTo MyErrorWarning
-						Dim laufendeAbhaengige As New List(Of ServiceController)
-						For Each abhaengig As ServiceController In _serviceController.DependentServices
-							If abhaengig.Status <> ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
-						Next
+						Dim laufendeAbhaengige As List(Of ServiceController) = LaufendeAbhaengigeDienste(_serviceController)
 						_serviceController.Stop()
 						_serviceController.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -351,10 +330,7 @@ MyErrorWarning:
 						ButtonRestartDienst9.Enabled = True
 
 						GroupBoxDienst9.Text = _serviceController.Status.ToString
-						For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
-							laufendeAbhaengige(i).Refresh()
-							If laufendeAbhaengige(i).Status = ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
-						Next
+						AbhaengigeDiensteStarten(laufendeAbhaengige)
 					Else
 						Cursor.Current = Cursors.Default
 						MsgBox("Dienst kann nicht beendet werden, weil Sie keine Berrechtigung haben den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst neustarten")
@@ -410,10 +386,7 @@ MyErrorWarning:
 						Cursor.Current = Cursors.WaitCursor
 
 						On Error GoTo MyErrorWarning
-						Dim laufendeAbhaengige As New List(Of ServiceController)
-						For Each abhaengig As ServiceController In _serviceController.DependentServices
-							If abhaengig.Status <> ServiceControllerStatus.Stopped Then laufendeAbhaengige.Add(abhaengig)
-						Next
+						Dim laufendeAbhaengige As List(Of ServiceController) = LaufendeAbhaengigeDienste(_serviceController)
 						_serviceController.Stop()
 						_serviceController.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromMilliseconds(8000))
 
@@ -440,10 +413,7 @@ MyErrorWarning:
 						ButtonRestartDienst10.Enabled = True
 
 						GroupBoxDienst10.Text = _serviceController.Status.ToString
-						For i As Integer = laufendeAbhaengige.Count - 1 To 0 Step -1
-							laufendeAbhaengige(i).Refresh()
-							If laufendeAbhaengige(i).Status = ServiceControllerStatus.Stopped Then laufendeAbhaengige(i).Start()
-						Next
+						AbhaengigeDiensteStarten(laufendeAbhaengige)
 					Else
 						Cursor.Current = Cursors.Default
 						MsgBox("Dienst kann nicht beendet werden, weil Sie keine Berrechtigung haben den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst neustarten")
