@@ -168,6 +168,8 @@ L0:
         Dim a As Integer
         Dim b As ServiceController() = ServiceController.GetServices
 
+        ' A stop that has not ended after 8000 ms or a refused start jumps to L0.
+        On Error GoTo L0
         For a = 0 To b.Length - 1
             oService = b(a)
             If (oService.DisplayName = "PriviRaService") Then
@@ -186,6 +188,9 @@ L0:
                 End If
             End If
         Next a
+        Exit Sub
+L0:
+        MsgBox("PriviRaService Überwachungsdienst kann nicht neu gestartet werden. Der Dienst wurde nicht rechtzeitig beendet oder kann nicht gestartet werden.", vbInformation, "PriviRa Überwachungsdienst")
     End Sub
 
     Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
@@ -238,11 +243,16 @@ L0:
     End Sub
 
     Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
-        ' Only the first line of the event file is read, shown and compared.
-        Dim sr As New System.IO.StreamReader(sFileTaskman_event)
-        'den Text aus der Datei lesen
-        sLine_Taskman_event1 = sr.ReadLine()
-        sr.Close()
+        ' Only the first line of the event file is read, shown and compared. A missing or locked
+        ' file is read again at the next tick.
+        Try
+            Using sr As New System.IO.StreamReader(sFileTaskman_event)
+                'den Text aus der Datei lesen
+                sLine_Taskman_event1 = sr.ReadLine()
+            End Using
+        Catch ex As IOException
+            Exit Sub
+        End Try
         TextBox1.Text = sLine_Taskman_event1
         If CheckBox1.Checked Then
             ' ReadLine returns Nothing for an empty file, which compares equal to "" here. An
@@ -321,10 +331,14 @@ L0:
         If zähler_refresh_icon = 1 Then
             zähler_refresh_icon = zähler_refresh_icon + 1
             PictureBox12.BackgroundImage = My.Resources.reload_icon_black_90grad1_16
-            Dim sr As New System.IO.StreamReader(sFileTaskman_event)
-            'den Text aus der Datei lesen
-            sLine_Taskman_event1 = sr.ReadLine()
-            sr.Close()
+            Try
+                Using sr As New System.IO.StreamReader(sFileTaskman_event)
+                    'den Text aus der Datei lesen
+                    sLine_Taskman_event1 = sr.ReadLine()
+                End Using
+            Catch ex As IOException
+                Exit Sub
+            End Try
             TextBox1.Text = sLine_Taskman_event1
         ElseIf zähler_refresh_icon = 2 Then
             zähler_refresh_icon = zähler_refresh_icon + 1
@@ -380,9 +394,11 @@ L0:
             If (oService.DisplayName = "PriviRaService") Then
                 If oService.Status = ServiceControllerStatus.Paused Then
                     sLineService = "Dienst wird fortgesetzt..."
-                    oService.Continue()
                     ' sLine_setAppFile13 gives the wait in milliseconds. WaitForStatus throws
-                    ' System.ServiceProcess.TimeoutException when Running is not reached in time.
+                    ' System.ServiceProcess.TimeoutException when Running is not reached in time,
+                    ' which jumps to L0.
+                    On Error GoTo L0
+                    oService.Continue()
                     oService.WaitForStatus(ServiceControllerStatus.Running, TimeSpan.FromMilliseconds(CInt(sLine_setAppFile13)))
                     sLineService = oService.Status.ToString
                 ElseIf oService.Status = ServiceControllerStatus.Stopped Then
@@ -422,8 +438,8 @@ L0:
         '-----------------------------
 L0:
         ' TaskmanServiceBeenden becomes "beenden" only after a confirmed stop, and every other
-        ' path leaves here.
-        If TaskmanServiceBeenden = "nicht_beenden" Then Exit Sub
+        ' path leaves here unless an error jumped to L0.
+        If TaskmanServiceBeenden = "nicht_beenden" And Err.Number = 0 Then Exit Sub
         If sLineService = "Dienst wird gestartet..." Then
             MsgBox("PriviRaService Überwachungsdienst kann nicht gestartet werden. Dienst ist deaktiviert, der Dienst ist bereits am starten oder die Anmelde Informationen vom PriviRaService - Dienst stimmen nicht weil der Benutzername nicht vorhanden ist oder das Passwort falsch ist.", vbInformation, "PriviRa Überwachungsdienst")
         End If
@@ -502,7 +518,7 @@ L0:
         Next a
         '-----------------------------
 L0:
-        If Label4.Text = "Dienst wird gestartet..." Then
+        If Err.Number <> 0 Then
             MsgBox("PriviRaWebService kann nicht gestartet werden. Der Dienst ist deaktiviert oder der Dienst ist bereits am starten.", vbInformation, "PriviRaWebService Webserver - Dienst")
         End If
     End Sub

@@ -35,7 +35,9 @@ Partial Public Class frmStart
                 If sc.Status = ServiceProcess.ServiceControllerStatus.Paused Then
                     slabelstart = "Dienst wird fortgesetzt..."
                     ' Continue is followed by a wait whose timeout is taken from
-                    ' sLine_setAppFile13 through CInt and read as milliseconds.
+                    ' sLine_setAppFile13 through CInt and read as milliseconds. Running out of
+                    ' time jumps to L0.
+                    On Error GoTo L0
                     sc.Continue()
                     '''Wait 
                     sc.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromMilliseconds(CInt(sLine_setAppFile13)))
@@ -172,9 +174,8 @@ L0:
         Next
         Exit Sub
 L0:
-        ' Label4 is not set in this handler. The message appears only when its text already reads
-        ' "Dienst wird gestartet..." from elsewhere.
-        If Label4.Text = "Dienst wird gestartet..." Then
+        ' Only the error jump from a failed start reaches this label.
+        If Err.Number <> 0 Then
             MsgBox("PriviRaWebService kann nicht gestartet werden. Der Dienst ist deaktiviert oder der Dienst ist bereits am starten.", MsgBoxStyle.Information, "PriviRaWebService Webserver - Dienst")
         End If
     End Sub
@@ -259,6 +260,8 @@ L0:
                 sc = service
                 If String.Compare(sc.DisplayName, "PriviRaService", False) = 0 Then
                     If sc.Status = ServiceProcess.ServiceControllerStatus.Paused Then
+                        ' A resume that runs out of time jumps to L0 like a failed start.
+                        On Error GoTo L0
                         sc.Continue()
                         ' The second wait uses the configured timeout from sLine_setAppFile13. It
                         ' returns at once if the first 8000 ms wait has already seen Running.

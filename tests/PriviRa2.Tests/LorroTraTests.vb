@@ -136,6 +136,7 @@ Public Class LorroTraTests
                                    Assert.Equal("False", File.ReadAllLines(sConfig)(3))
                                    Assert.Contains(Gui.Meldungen, Function(m) m.StartsWith("Wollen Sie den Dienst(PriviRaWebService) wirklich beenden?"))
                                    Assert.Contains(Gui.Meldungen, Function(m) m.StartsWith("Wollen Sie den Dienst(PriviRaService) wirklich beenden?"))
+                                   Assert.DoesNotContain(Gui.Meldungen, Function(m) m.Contains("kann nicht gestartet werden"))
                                Finally
                                    f.Dispose()
                                End Try
@@ -148,6 +149,50 @@ Public Class LorroTraTests
                     Dienst(sName).WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(20))
                 End If
             Next
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Ein Start, der scheitert (Programm fehlt), und ein Neustart, dessen Stopp nicht in 8 s endet (der
+    ''' Dienstprozess bleibt), werden gemeldet statt als Ausnahme aus dem Klick zu fallen.
+    ''' </summary>
+    <Fact>
+    Public Sub StartUndNeustart_Scheitern_WerdenGemeldet()
+        Vorbereiten()
+        Dienste("Stopped", "Stopped")
+        Dim sDienste As String = Environment.GetEnvironmentVariable("PRIVIRA_DIENSTE")
+        For Each sName As String In {"PriviRaService", "PriviRaWebService"}
+            File.AppendAllText(Path.Combine(sDienste, sName & ".dienst"), "Programm=" & Path.Combine(Ordner, "fehlt.exe") & vbLf)
+        Next
+        Gui.Meldungen.Clear()
+        Gui.Ausfuehren(Sub()
+                           Dim f As Form = Laden()
+                           Try
+                               Klicken(f, "Button5")
+                               Klicken(f, "Button6")
+                           Finally
+                               f.Dispose()
+                           End Try
+                       End Sub)
+        Assert.Equal(2, Gui.Meldungen.Count)
+        Assert.StartsWith("PriviRaService Überwachungsdienst kann nicht gestartet werden.", Gui.Meldungen(0))
+        Assert.StartsWith("PriviRaWebService kann nicht gestartet werden.", Gui.Meldungen(1))
+
+        Dim haengt As Process = Process.Start("sleep", "60")
+        Try
+            File.WriteAllLines(Path.Combine(sDienste, "PriviRaService.dienst"), {"Status=Running", "Programm=/bin/sleep", "Pid=" & haengt.Id})
+            Gui.Meldungen.Clear()
+            Gui.Ausfuehren(Sub()
+                               Dim f As Form = Laden()
+                               Try
+                                   Klicken(f, "Button4")
+                               Finally
+                                   f.Dispose()
+                               End Try
+                           End Sub)
+            Assert.StartsWith("PriviRaService Überwachungsdienst kann nicht neu gestartet werden.", Gui.Meldungen.Single())
+        Finally
+            haengt.Kill()
         End Try
     End Sub
 
@@ -228,6 +273,12 @@ Public Class LorroTraTests
                                Assert.Equal(sZeile, alarm.BalloonTipText)
                                Ticken(f, "Timer4")
                                Assert.False(alarm.Visible)
+                               ' Fehlt die Datei, bleibt die letzte Zeile stehen (auch beim Aktualisieren mit Timer5).
+                               File.Delete(sEvent)
+                               For Each sTimer As String In {"Timer4", "Timer5", "Timer5", "Timer5"}
+                                   Ticken(f, sTimer)
+                               Next
+                               Assert.Equal(sZeile, CType(Glied(f, "TextBox1"), TextBox).Text)
                            Finally
                                f.Dispose()
                            End Try
