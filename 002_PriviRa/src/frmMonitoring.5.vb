@@ -46,11 +46,12 @@ Partial Public Class frmMonitoring
                     ' Set before Stop because Stop and the wait run on the UI thread and can block
                     ' it for up to 8 seconds.
                     Cursor.Current = Cursors.WaitCursor
+                    On Error GoTo Fehler
                     oService.Stop()
                     Timeout = TimeSpan.FromMilliseconds(8000)
                     ' If Stopped is not reached within 8000 ms, WaitForStatus throws a
-                    ' TimeoutException. This method has no handler, so the control updates below
-                    ' are skipped in that case.
+                    ' TimeoutException. It jumps to Fehler, like a refused Stop, so the control
+                    ' updates below are skipped in that case.
                     oService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, Timeout)
                     Cursor.Current = Cursors.Default
                     ' Icon and button state for a stopped service: Start and Restart enabled, Stop
@@ -78,6 +79,10 @@ Partial Public Class frmMonitoring
                 End If
             End If
         Next
+        Exit Sub
+Fehler:
+        Cursor.Current = Cursors.Default
+        MsgBox("Dienst kann nicht beendet werden. Der Dienst wurde nicht innerhalb von 8 Sekunden beendet oder Sie haben keine Berechtigung den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst stoppen")
     End Sub
     ' *****************************************************************************************************
     ' Dienste: Button: Stop Dienst2 ausführen
@@ -104,6 +109,7 @@ Partial Public Class frmMonitoring
             If oService.DisplayName = CheckBoxDienst2.Text Then
                 If oService.CanStop Then
                     Cursor.Current = Cursors.WaitCursor
+                    On Error GoTo Fehler
                     oService.Stop()
                     Timeout = TimeSpan.FromMilliseconds(8000)
                     ' Throws a TimeoutException after 8000 ms without Stopped; the updates below
@@ -127,6 +133,10 @@ Partial Public Class frmMonitoring
                 End If
             End If
         Next
+        Exit Sub
+Fehler:
+        Cursor.Current = Cursors.Default
+        MsgBox("Dienst kann nicht beendet werden. Der Dienst wurde nicht innerhalb von 8 Sekunden beendet oder Sie haben keine Berechtigung den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst stoppen")
     End Sub
 
     ' *****************************************************************************************************
@@ -153,6 +163,7 @@ Partial Public Class frmMonitoring
             If oService.DisplayName = CheckBoxDienst3.Text Then
                 If oService.CanStop Then
                     Cursor.Current = Cursors.WaitCursor
+                    On Error GoTo Fehler
                     oService.Stop()
                     Timeout = TimeSpan.FromMilliseconds(8000)
                     ' Throws a TimeoutException after 8000 ms without Stopped; the updates below
@@ -175,6 +186,10 @@ Partial Public Class frmMonitoring
                 End If
             End If
         Next
+        Exit Sub
+Fehler:
+        Cursor.Current = Cursors.Default
+        MsgBox("Dienst kann nicht beendet werden. Der Dienst wurde nicht innerhalb von 8 Sekunden beendet oder Sie haben keine Berechtigung den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst stoppen")
     End Sub
 
     ' *****************************************************************************************************
@@ -201,6 +216,7 @@ Partial Public Class frmMonitoring
             If oService.DisplayName = CheckBoxDienst4.Text Then
                 If oService.CanStop Then
                     Cursor.Current = Cursors.WaitCursor
+                    On Error GoTo Fehler
                     oService.Stop()
                     Timeout = TimeSpan.FromMilliseconds(8000)
                     ' Throws a TimeoutException after 8000 ms without Stopped; the updates below
@@ -224,6 +240,10 @@ Partial Public Class frmMonitoring
                 End If
             End If
         Next
+        Exit Sub
+Fehler:
+        Cursor.Current = Cursors.Default
+        MsgBox("Dienst kann nicht beendet werden. Der Dienst wurde nicht innerhalb von 8 Sekunden beendet oder Sie haben keine Berechtigung den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst stoppen")
     End Sub
 
     ' *****************************************************************************************************
@@ -250,6 +270,7 @@ Partial Public Class frmMonitoring
             If oService.DisplayName = CheckBoxDienst5.Text Then
                 If oService.CanStop Then
                     Cursor.Current = Cursors.WaitCursor
+                    On Error GoTo Fehler
                     oService.Stop()
                     Timeout = TimeSpan.FromMilliseconds(8000)
                     ' Throws a TimeoutException after 8000 ms without Stopped; the updates below
@@ -273,6 +294,10 @@ Partial Public Class frmMonitoring
                 End If
             End If
         Next
+        Exit Sub
+Fehler:
+        Cursor.Current = Cursors.Default
+        MsgBox("Dienst kann nicht beendet werden. Der Dienst wurde nicht innerhalb von 8 Sekunden beendet oder Sie haben keine Berechtigung den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst stoppen")
     End Sub
 
     ' *****************************************************************************************************
@@ -299,6 +324,7 @@ Partial Public Class frmMonitoring
             If oService.DisplayName = CheckBoxDienst6.Text Then
                 If oService.CanStop Then
                     Cursor.Current = Cursors.WaitCursor
+                    On Error GoTo Fehler
                     oService.Stop()
                     Timeout = TimeSpan.FromMilliseconds(8000)
                     ' Throws a TimeoutException after 8000 ms without Stopped; the updates below
@@ -322,6 +348,10 @@ Partial Public Class frmMonitoring
                 End If
             End If
         Next
+        Exit Sub
+Fehler:
+        Cursor.Current = Cursors.Default
+        MsgBox("Dienst kann nicht beendet werden. Der Dienst wurde nicht innerhalb von 8 Sekunden beendet oder Sie haben keine Berechtigung den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst stoppen")
     End Sub
 
     ' *****************************************************************************************************
@@ -348,6 +378,7 @@ Partial Public Class frmMonitoring
             If oService.DisplayName = CheckBoxDienst7.Text Then
                 If oService.CanStop Then
                     Cursor.Current = Cursors.WaitCursor
+                    On Error GoTo Fehler
                     oService.Stop()
                     Timeout = TimeSpan.FromMilliseconds(8000)
                     ' Throws a TimeoutException after 8000 ms without Stopped; the updates below
@@ -371,6 +402,10 @@ Partial Public Class frmMonitoring
                 End If
             End If
         Next
+        Exit Sub
+Fehler:
+        Cursor.Current = Cursors.Default
+        MsgBox("Dienst kann nicht beendet werden. Der Dienst wurde nicht innerhalb von 8 Sekunden beendet oder Sie haben keine Berechtigung den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst stoppen")
     End Sub
 
     ' *****************************************************************************************************
@@ -397,6 +432,7 @@ Partial Public Class frmMonitoring
             If oService.DisplayName = CheckBoxDienst8.Text Then
                 If oService.CanStop Then
                     Cursor.Current = Cursors.WaitCursor
+                    On Error GoTo Fehler
                     oService.Stop()
                     Timeout = TimeSpan.FromMilliseconds(8000)
                     ' Throws a TimeoutException after 8000 ms without Stopped; the updates below
@@ -420,6 +456,10 @@ Partial Public Class frmMonitoring
                 End If
             End If
         Next
+        Exit Sub
+Fehler:
+        Cursor.Current = Cursors.Default
+        MsgBox("Dienst kann nicht beendet werden. Der Dienst wurde nicht innerhalb von 8 Sekunden beendet oder Sie haben keine Berechtigung den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst stoppen")
     End Sub
 
     ' *****************************************************************************************************
@@ -446,6 +486,7 @@ Partial Public Class frmMonitoring
             If oService.DisplayName = CheckBoxDienst9.Text Then
                 If oService.CanStop Then
                     Cursor.Current = Cursors.WaitCursor
+                    On Error GoTo Fehler
                     oService.Stop()
                     Timeout = TimeSpan.FromMilliseconds(8000)
                     ' Throws a TimeoutException after 8000 ms without Stopped; the updates below
@@ -469,6 +510,10 @@ Partial Public Class frmMonitoring
                 End If
             End If
         Next
+        Exit Sub
+Fehler:
+        Cursor.Current = Cursors.Default
+        MsgBox("Dienst kann nicht beendet werden. Der Dienst wurde nicht innerhalb von 8 Sekunden beendet oder Sie haben keine Berechtigung den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst stoppen")
     End Sub
 
     ' *****************************************************************************************************
@@ -495,6 +540,7 @@ Partial Public Class frmMonitoring
             If oService.DisplayName = CheckBoxDienst10.Text Then
                 If oService.CanStop Then
                     Cursor.Current = Cursors.WaitCursor
+                    On Error GoTo Fehler
                     oService.Stop()
                     Timeout = TimeSpan.FromMilliseconds(8000)
                     ' Throws a TimeoutException after 8000 ms without Stopped; the updates below
@@ -518,6 +564,10 @@ Partial Public Class frmMonitoring
                 End If
             End If
         Next
+        Exit Sub
+Fehler:
+        Cursor.Current = Cursors.Default
+        MsgBox("Dienst kann nicht beendet werden. Der Dienst wurde nicht innerhalb von 8 Sekunden beendet oder Sie haben keine Berechtigung den Dienst zu kontrollieren.", MsgBoxStyle.Information, "Dienst stoppen")
     End Sub
 
     ' *****************************************************************************************************

@@ -93,6 +93,14 @@ Public Class PriviRaDiensteTests
                            m.ButtonRestartDienst1.PerformClick()
                            Assert.Equal(ServiceControllerStatus.Running, Programm.Dienst("Druckwarteschlange").Status)
                            Assert.Equal(ServiceControllerStatus.Running, Programm.Dienst("Faxdienst").Status)
+                           ' Endet der Stopp nicht in 8 s (der Dienstprozess bleibt), meldet der Knopf es.
+                           Dim haengt As Process = Process.Start("sleep", "60")
+                           Dienst("Druckwarteschlange", "Running" & vbLf & "Programm=/bin/sleep" & vbLf & "Pid=" & haengt.Id)
+                           Gui.Meldungen.Clear()
+                           m.ButtonStoppDienst1.PerformClick()
+                           haengt.Kill()
+                           Assert.StartsWith("Dienst kann nicht beendet werden.", Gui.Meldungen.Single())
+                           Assert.Equal(Cursors.Default, Cursor.Current)
                            PriviRaFenster.AlleSchliessen()
                        End Sub)
     End Sub
