@@ -587,6 +587,14 @@ Partial Module Module1
                     ' else throws and ends the list.
                     datei_alarm_mail = array1(9)
 
+                    ' The current size is read for every row, and a file that no longer exists
+                    ' shows 0 kb. Length / 1024 is a Double, so 1536 bytes show as 1.5 kb and
+                    ' 1535 bytes as 1.4990234375 kb. The decimal separator follows the current
+                    ' culture.
+                    Dim dateigroesse As New IO.FileInfo(dateipfad)
+                    ' in kb
+                    dateigroesseaktuell = If(dateigroesse.Exists, dateigroesse.Length / 1024, 0)
+
                     ' Rows with the alarm flag get a checked box and the path in Stil17
                     ' (orange). Other rows are unchecked and shown entirely in Stil14 (white).
                     ' Every row uses the input name "Datei1".
@@ -602,15 +610,6 @@ Partial Module Module1
                             Exceptions_interface = "<span class=""Stil12"">Anzahl Fehler: " & Error_counter & "</span>"
                         End If
 
-
-                        ' The current size is read only for rows with the alarm flag.
-                        ' FileInfo.Length throws FileNotFoundException when the path does not
-                        ' exist, which ends the file list through the Catch below. Length /
-                        ' 1024 is a Double, so 1536 bytes show as 1.5 kb and 1535 bytes as
-                        ' 1.4990234375 kb. The decimal separator follows the current culture.
-                        Dim dateigroesse As New IO.FileInfo(dateipfad)
-                        ' in kb
-                        dateigroesseaktuell = dateigroesse.Length / 1024
 
                         'Wenn nur ein Max einstellt ist
                         If warnung1 = 0 Then
@@ -812,6 +811,13 @@ Partial Module Module1
                     ' This value is set on every row, so the bar stays between 65 and 70 for
                     ' the whole folder loop rather than advancing per folder.
                     frmEinstellung.ProgressBar3.Value = 65
+                    verzeichnisgroessegesamt = GetDirectorySize(verzeichnisname)
+                    ' The result of GetDirectorySize is divided by 1024 and rounded by
+                    ' CLng, which rounds halves to the even number. For example, 2560
+                    ' gives 2.5 and becomes 2, while 3584 gives 3.5 and becomes 4.
+                    cpu_nehmen = CLng(verzeichnisgroessegesamt / 1024)
+
+                    verzeichnisgroesseaktuell = cpu_nehmen
                     If alarm_mail = True Then
                         If error_counter = 0 Then
                             color_Orientation = """Stil16"""
@@ -821,14 +827,6 @@ Partial Module Module1
                             Exceptions_interface = "<span class=""Stil12"">Anzahl Fehler: " & error_counter & "</span>"
                         End If
 
-                        verzeichnisgroessegesamt = GetDirectorySize(verzeichnisname)
-                        ' The result of GetDirectorySize is divided by 1024 and rounded by
-                        ' CLng, which rounds halves to the even number. For example, 2560
-                        ' gives 2.5 and becomes 2, while 3584 gives 3.5 and becomes 4.
-                        ' GetDirectorySize is called only for rows with the alarm flag.
-                        cpu_nehmen = CLng(verzeichnisgroessegesamt / 1024)
-
-                        verzeichnisgroesseaktuell = cpu_nehmen
                         frmEinstellung.ProgressBar3.Value = 70
                         'Wenn nur ein Max einstellt ist
                         If warnung1 = 0 Then
@@ -1022,6 +1020,45 @@ Partial Module Module1
                     w_counter_2 = array3(8)
                     alarm_mail = array3(9)
 
+                    ' Drives are matched by exact string equality with DriveInfo.Name,
+                    ' which has the form "C:\". The stored name therefore has to include
+                    ' the colon and the backslash. When no drive matches, or the matching
+                    ' drive is not ready, the row shows 0 kb.
+                    LAWavailable = 0
+                    For Each objDrive As DriveInfo In DriveInfo.GetDrives()
+                        If objDrive.Name = laufwerkname Then
+                            ' In a Windows Forms application this console output has no
+                            ' visible window unless a console is attached or output is
+                            ' redirected. None of it reaches the page.
+                            Console.WriteLine("Drive {0}", objDrive.Name)
+                            Console.WriteLine("  File type: {0}", objDrive.DriveType)
+                            If objDrive.IsReady = True Then
+
+                                Console.WriteLine("  Volume label: {0}", objDrive.VolumeLabel)
+                                Console.WriteLine("  File system: {0}", objDrive.DriveFormat)
+                                Console.WriteLine(
+                                    "  Available space to current user:{0, 15} bytes",
+                                    objDrive.AvailableFreeSpace)
+                                Console.WriteLine(
+                                    "  Total available space:          {0, 15} bytes",
+                                    objDrive.TotalFreeSpace)
+
+                                Console.WriteLine(
+                                    "  Total size of drive:            {0, 15} bytes ",
+                                    objDrive.TotalSize)
+
+
+                                ' TotalFreeSpace counts all free bytes on the volume, not
+                                ' the quota-limited AvailableFreeSpace of the current
+                                ' user. Divided by 1024 it is shown in kb, so 10737418240
+                                ' bytes give 10485760 kb.
+                                letzterwerttotal = objDrive.TotalFreeSpace
+                                LAWavailable = letzterwerttotal / 1024
+
+                            End If
+                        End If
+                    Next
+
                     If alarm_mail = True Then
                         If err_counter = 0 Then
                             color_Orientation = """Stil16"""
@@ -1031,44 +1068,6 @@ Partial Module Module1
                             Exceptions_interface = "<span class=""Stil12"">Anzahl Fehler: " & err_counter & "</span>"
                         End If
 
-
-                        ' Drives are matched by exact string equality with DriveInfo.Name,
-                        ' which has the form "C:\". The stored name therefore has to include
-                        ' the colon and the backslash. When no drive matches, or the matching
-                        ' drive is not ready, LAWavailable is not assigned in this row.
-                        For Each objDrive As DriveInfo In DriveInfo.GetDrives()
-                            If objDrive.Name = laufwerkname Then
-                                ' In a Windows Forms application this console output has no
-                                ' visible window unless a console is attached or output is
-                                ' redirected. None of it reaches the page.
-                                Console.WriteLine("Drive {0}", objDrive.Name)
-                                Console.WriteLine("  File type: {0}", objDrive.DriveType)
-                                If objDrive.IsReady = True Then
-
-                                    Console.WriteLine("  Volume label: {0}", objDrive.VolumeLabel)
-                                    Console.WriteLine("  File system: {0}", objDrive.DriveFormat)
-                                    Console.WriteLine(
-                                        "  Available space to current user:{0, 15} bytes",
-                                        objDrive.AvailableFreeSpace)
-                                    Console.WriteLine(
-                                        "  Total available space:          {0, 15} bytes",
-                                        objDrive.TotalFreeSpace)
-
-                                    Console.WriteLine(
-                                        "  Total size of drive:            {0, 15} bytes ",
-                                        objDrive.TotalSize)
-
-
-                                    ' TotalFreeSpace counts all free bytes on the volume, not
-                                    ' the quota-limited AvailableFreeSpace of the current
-                                    ' user. Divided by 1024 it is shown in kb, so 10737418240
-                                    ' bytes give 10485760 kb.
-                                    letzterwerttotal = objDrive.TotalFreeSpace
-                                    LAWavailable = letzterwerttotal / 1024
-
-                                End If
-                            End If
-                        Next
                         'Wenn nur ein Max einstellt ist
                         If warnung1 = 0 Then
                             ' Here the thresholds are minimum free-space values, but the
