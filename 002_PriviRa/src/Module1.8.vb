@@ -113,6 +113,8 @@ Partial Module Module1
             For Each Val In strMAC
                 If ((((Asc(Mid(Val, 1)) >= Asc("A")) And (Asc(Mid(Val, 1)) <= Asc("F"))) Or ((Asc(Mid(Val, 1)) >= Asc("0")) And (Asc(Mid(Val, 1)) <= Asc("9")))) And (((Asc(Mid(Val, 2)) >= Asc("A")) And (Asc(Mid(Val, 2)) <= Asc("F"))) Or ((Asc(Mid(Val, 2)) >= Asc("0")) And (Asc(Mid(Val, 2)) <= Asc("9"))))) Then
                     'OK...
+                Else
+                    isMAC = False
                 End If
             Next
         Else
@@ -139,12 +141,12 @@ Partial Module Module1
         Try
             For Each FanObject As ManagementObject In WMISearcher.Get()
                 For Each prop As PropertyData In FanObject.Properties
-                    Dim strValue As String
+                    Dim strValue As String = ""
                     If (Not FanObject.Item(prop.Name) Is Nothing) Then
                         If (TypeOf FanObject.Item(prop.Name) Is System.Array) Then
-                            Dim s As String = FanObject.Item(prop.Name).ToString()
+                            Dim s As System.Array = FanObject.Item(prop.Name)
                             For i As Integer = 0 To s.Length - 1
-                                Dim c As Char = s.Chars(i)
+                                Dim c As Object = s.GetValue(i)
                                 strValue = strValue + c.ToString() + ", "
                             Next
                         Else

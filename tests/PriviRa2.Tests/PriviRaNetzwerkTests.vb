@@ -171,6 +171,14 @@ Public Class PriviRaNetzwerkTests
                        End Sub)
     End Sub
 
+    ''' <summary>isMAC: sechs Gruppen aus je zwei Hex-Zeichen, getrennt durch Leerzeichen.</summary>
+    <Fact>
+    Public Sub IsMac_NurHexGruppen()
+        Assert.True(PriviRa.Module1.isMAC("00 1A 2B 3C 4D 5E"))
+        Assert.False(PriviRa.Module1.isMAC("00 1A 2B 3C 4D XY"))
+        Assert.False(PriviRa.Module1.isMAC("00 1A 2B 3C 4D"))
+    End Sub
+
     ''' <summary>
     ''' Erster Start mit einer Zeile in netzwerk_set.dat (Nothing: keine); die Zeile wird markiert und
     ''' angeklickt wie vom Benutzer (ListView4_Click). Auf dem Oberflächen-Thread aufrufen.
