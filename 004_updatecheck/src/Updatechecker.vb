@@ -198,9 +198,9 @@ Public Class Updatechecker
     Private Sub btn_download_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_download.Click
         If SaveFileDialog2.ShowDialog() = DialogResult.OK Then
             If chkboxProxy.Checked Then
-                DownloadFile(If(String.IsNullOrEmpty(_sdownloadUrl), "http://privira2version.example/privira2_v10.zip", _sdownloadUrl), SaveFileDialog2.FileName, txtProxyserver.Text, txtUser.Text, txtPasswort.Text)
+                DownloadFile(If(String.IsNullOrEmpty(_sdownloadUrl), "https://privira2version.example/privira2_v10.zip", _sdownloadUrl), SaveFileDialog2.FileName, txtProxyserver.Text, txtUser.Text, txtPasswort.Text)
             Else
-                DownloadFile(If(String.IsNullOrEmpty(_sdownloadUrl), "http://privira2version.example/privira2_v10.zip", _sdownloadUrl), SaveFileDialog2.FileName)
+                DownloadFile(If(String.IsNullOrEmpty(_sdownloadUrl), "https://privira2version.example/privira2_v10.zip", _sdownloadUrl), SaveFileDialog2.FileName)
             End If
 
             'reset progress bar

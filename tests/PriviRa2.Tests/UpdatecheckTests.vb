@@ -85,6 +85,21 @@ Public Class UpdatecheckTests
         Assert.False(IO.File.Exists(sZiel))
     End Sub
 
+    ''' <summary>Ohne gesetzte Download-Adresse holt der Download das Archiv über https (am Proxy ein CONNECT, kein GET im Klartext).</summary>
+    <Fact>
+    Public Sub Download_OhneAdresse_UeberHttps()
+        Dim sZiel As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".zip")
+        Using server As New LokalerServer(Text.Encoding.ASCII.GetBytes("2.0.0.0" & vbCrLf & "1067625" & vbCrLf))
+            Gui.Ausfuehren(Sub()
+                               Dim uc As updatecheck.Updatechecker = Geprueft(server)
+                               SpeichernBeantworten(uc, sZiel)
+                               CType(uc.Controls.Find("btn_download", True)(0), Button).PerformClick()
+                               uc.FindForm().Close()
+                           End Sub)
+            Assert.StartsWith("CONNECT privira2version.example:443 ", server.Anfragen(1))
+        End Using
+    End Sub
+
     ''' <summary>U3: die Versionsdatei enthält die Version des Aufrufers und die Dateigröße aus dem Feld.</summary>
     <Fact>
     Public Sub Versionsdatei_VersionDesAufrufersUndDateigroesse()
